@@ -1,0 +1,6 @@
+Option Compare Text
+Option Explicit On
+
+Partial Public Class ChinaLanguage
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,2728 @@
+Partial Class frmWatch_821
+    Inherits System.Windows.Forms.Form
+
+<System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmWatch_821))
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Panel1 = New System.Windows.Forms.Panel
+        Me.Panel11 = New System.Windows.Forms.Panel
+        Me.PictureBox70 = New System.Windows.Forms.PictureBox
+        Me.PictureBox67 = New System.Windows.Forms.PictureBox
+        Me.PictureBox66 = New System.Windows.Forms.PictureBox
+        Me.PictureBox65 = New System.Windows.Forms.PictureBox
+        Me.PictureBox64 = New System.Windows.Forms.PictureBox
+        Me.PictureBox63 = New System.Windows.Forms.PictureBox
+        Me.Label31 = New System.Windows.Forms.Label
+        Me.Label30 = New System.Windows.Forms.Label
+        Me.Label29 = New System.Windows.Forms.Label
+        Me.Label28 = New System.Windows.Forms.Label
+        Me.Label27 = New System.Windows.Forms.Label
+        Me.Label24 = New System.Windows.Forms.Label
+        Me.PictureBox69 = New System.Windows.Forms.PictureBox
+        Me.PictureBox68 = New System.Windows.Forms.PictureBox
+        Me.PictureBox62 = New System.Windows.Forms.PictureBox
+        Me.Label23 = New System.Windows.Forms.Label
+        Me.Label41 = New System.Windows.Forms.Label
+        Me.Label89 = New System.Windows.Forms.Label
+        Me.Label22 = New System.Windows.Forms.Label
+        Me.PictureBox49 = New System.Windows.Forms.PictureBox
+        Me.PictureBox27 = New System.Windows.Forms.PictureBox
+        Me.PictureBox31 = New System.Windows.Forms.PictureBox
+        Me.PictureBox47 = New System.Windows.Forms.PictureBox
+        Me.PictureBox55 = New System.Windows.Forms.PictureBox
+        Me.Label25 = New System.Windows.Forms.Label
+        Me.Label86 = New System.Windows.Forms.Label
+        Me.Label85 = New System.Windows.Forms.Label
+        Me.Label84 = New System.Windows.Forms.Label
+        Me.Label88 = New System.Windows.Forms.Label
+        Me.Label87 = New System.Windows.Forms.Label
+        Me.Label26 = New System.Windows.Forms.Label
+        Me.PictureBox9 = New System.Windows.Forms.PictureBox
+        Me.PictureBox61 = New System.Windows.Forms.PictureBox
+        Me.PictureBox38 = New System.Windows.Forms.PictureBox
+        Me.PictureBox57 = New System.Windows.Forms.PictureBox
+        Me.PictureBox50 = New System.Windows.Forms.PictureBox
+        Me.PictureBox51 = New System.Windows.Forms.PictureBox
+        Me.PictureBox52 = New System.Windows.Forms.PictureBox
+        Me.PicL4 = New System.Windows.Forms.PictureBox
+        Me.PicL2 = New System.Windows.Forms.PictureBox
+        Me.PicLed2 = New System.Windows.Forms.PictureBox
+        Me.PicLed1 = New System.Windows.Forms.PictureBox
+        Me.PicL3 = New System.Windows.Forms.PictureBox
+        Me.PicL1 = New System.Windows.Forms.PictureBox
+        Me.PictureBox48 = New System.Windows.Forms.PictureBox
+        Me.GroupBox4 = New System.Windows.Forms.GroupBox
+        Me.Label21 = New System.Windows.Forms.Label
+        Me.GroupBox9 = New System.Windows.Forms.GroupBox
+        Me.Panel10 = New System.Windows.Forms.Panel
+        Me.Label9 = New System.Windows.Forms.Label
+        Me.Label20 = New System.Windows.Forms.Label
+        Me.Label53 = New System.Windows.Forms.Label
+        Me.Label54 = New System.Windows.Forms.Label
+        Me.Label58 = New System.Windows.Forms.Label
+        Me.Label59 = New System.Windows.Forms.Label
+        Me.Label66 = New System.Windows.Forms.Label
+        Me.Label75 = New System.Windows.Forms.Label
+        Me.Label76 = New System.Windows.Forms.Label
+        Me.Label77 = New System.Windows.Forms.Label
+        Me.GroupBox10 = New System.Windows.Forms.GroupBox
+        Me.Panel8 = New System.Windows.Forms.Panel
+        Me.lbl_Status_ATS = New System.Windows.Forms.Label
+        Me.lbl_Status_Gen = New System.Windows.Forms.Label
+        Me.lbl_Status_S2 = New System.Windows.Forms.Label
+        Me.lbl_Status_S1 = New System.Windows.Forms.Label
+        Me.GroupBox8 = New System.Windows.Forms.GroupBox
+        Me.Panel9 = New System.Windows.Forms.Panel
+        Me.ListBox2 = New System.Windows.Forms.ListBox
+        Me.Label10 = New System.Windows.Forms.Label
+        Me.Panel7 = New System.Windows.Forms.Panel
+        Me.ListBox1 = New System.Windows.Forms.ListBox
+        Me.Label57 = New System.Windows.Forms.Label
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.Panel4 = New System.Windows.Forms.Panel
+        Me.PictureBox12 = New System.Windows.Forms.PictureBox
+        Me.PictureBox13 = New System.Windows.Forms.PictureBox
+        Me.PictureBox14 = New System.Windows.Forms.PictureBox
+        Me.PictureBox15 = New System.Windows.Forms.PictureBox
+        Me.PictureBox16 = New System.Windows.Forms.PictureBox
+        Me.PictureBox28 = New System.Windows.Forms.PictureBox
+        Me.Label13 = New System.Windows.Forms.Label
+        Me.Label14 = New System.Windows.Forms.Label
+        Me.Label15 = New System.Windows.Forms.Label
+        Me.Label16 = New System.Windows.Forms.Label
+        Me.Label55 = New System.Windows.Forms.Label
+        Me.Label56 = New System.Windows.Forms.Label
+        Me.GroupBox7 = New System.Windows.Forms.GroupBox
+        Me.Label82 = New System.Windows.Forms.Label
+        Me.Button22 = New System.Windows.Forms.Button
+        Me.Button20 = New System.Windows.Forms.Button
+        Me.Label81 = New System.Windows.Forms.Label
+        Me.Button18 = New System.Windows.Forms.Button
+        Me.Button16 = New System.Windows.Forms.Button
+        Me.Label80 = New System.Windows.Forms.Label
+        Me.Button14 = New System.Windows.Forms.Button
+        Me.Button12 = New System.Windows.Forms.Button
+        Me.Label79 = New System.Windows.Forms.Label
+        Me.Button10 = New System.Windows.Forms.Button
+        Me.Button21 = New System.Windows.Forms.Button
+        Me.Label78 = New System.Windows.Forms.Label
+        Me.Button19 = New System.Windows.Forms.Button
+        Me.Button17 = New System.Windows.Forms.Button
+        Me.Label52 = New System.Windows.Forms.Label
+        Me.Button15 = New System.Windows.Forms.Button
+        Me.Button13 = New System.Windows.Forms.Button
+        Me.Label51 = New System.Windows.Forms.Label
+        Me.Button11 = New System.Windows.Forms.Button
+        Me.Button9 = New System.Windows.Forms.Button
+        Me.Label50 = New System.Windows.Forms.Label
+        Me.Button8 = New System.Windows.Forms.Button
+        Me.Button7 = New System.Windows.Forms.Button
+        Me.Label49 = New System.Windows.Forms.Label
+        Me.Button6 = New System.Windows.Forms.Button
+        Me.Button5 = New System.Windows.Forms.Button
+        Me.Label48 = New System.Windows.Forms.Label
+        Me.Button4 = New System.Windows.Forms.Button
+        Me.Label46 = New System.Windows.Forms.Label
+        Me.Label47 = New System.Windows.Forms.Label
+        Me.Button3 = New System.Windows.Forms.Button
+        Me.Button2 = New System.Windows.Forms.Button
+        Me.Button1 = New System.Windows.Forms.Button
+        Me.Btn_12 = New System.Windows.Forms.Button
+        Me.Btn_11 = New System.Windows.Forms.Button
+        Me.Panel2 = New System.Windows.Forms.Panel
+        Me.PictureBox10 = New System.Windows.Forms.PictureBox
+        Me.PictureBox11 = New System.Windows.Forms.PictureBox
+        Me.PictureBox58 = New System.Windows.Forms.PictureBox
+        Me.PictureBox59 = New System.Windows.Forms.PictureBox
+        Me.PictureBox60 = New System.Windows.Forms.PictureBox
+        Me.PictureBox71 = New System.Windows.Forms.PictureBox
+        Me.PictureBox72 = New System.Windows.Forms.PictureBox
+        Me.PictureBox73 = New System.Windows.Forms.PictureBox
+        Me.PictureBox74 = New System.Windows.Forms.PictureBox
+        Me.PictureBox75 = New System.Windows.Forms.PictureBox
+        Me.PictureBox76 = New System.Windows.Forms.PictureBox
+        Me.PictureBox77 = New System.Windows.Forms.PictureBox
+        Me.PictureBox78 = New System.Windows.Forms.PictureBox
+        Me.PictureBox79 = New System.Windows.Forms.PictureBox
+        Me.Label83 = New System.Windows.Forms.Label
+        Me.Label32 = New System.Windows.Forms.Label
+        Me.Label35 = New System.Windows.Forms.Label
+        Me.Label34 = New System.Windows.Forms.Label
+        Me.Label33 = New System.Windows.Forms.Label
+        Me.Label19 = New System.Windows.Forms.Label
+        Me.Label18 = New System.Windows.Forms.Label
+        Me.Label17 = New System.Windows.Forms.Label
+        Me.Label69 = New System.Windows.Forms.Label
+        Me.Label70 = New System.Windows.Forms.Label
+        Me.Label71 = New System.Windows.Forms.Label
+        Me.Label72 = New System.Windows.Forms.Label
+        Me.Label73 = New System.Windows.Forms.Label
+        Me.Label74 = New System.Windows.Forms.Label
+        Me.GroupBox3 = New System.Windows.Forms.GroupBox
+        Me.Label45 = New System.Windows.Forms.Label
+        Me.Label65 = New System.Windows.Forms.Label
+        Me.Panel5 = New System.Windows.Forms.Panel
+        Me.PictureBox29 = New System.Windows.Forms.PictureBox
+        Me.PictureBox32 = New System.Windows.Forms.PictureBox
+        Me.PictureBox37 = New System.Windows.Forms.PictureBox
+        Me.PictureBox33 = New System.Windows.Forms.PictureBox
+        Me.PictureBox36 = New System.Windows.Forms.PictureBox
+        Me.PictureBox35 = New System.Windows.Forms.PictureBox
+        Me.PictureBox26 = New System.Windows.Forms.PictureBox
+        Me.PictureBox25 = New System.Windows.Forms.PictureBox
+        Me.PictureBox24 = New System.Windows.Forms.PictureBox
+        Me.PictureBox23 = New System.Windows.Forms.PictureBox
+        Me.PictureBox34 = New System.Windows.Forms.PictureBox
+        Me.Label44 = New System.Windows.Forms.Label
+        Me.Label40 = New System.Windows.Forms.Label
+        Me.Label60 = New System.Windows.Forms.Label
+        Me.Label43 = New System.Windows.Forms.Label
+        Me.Label61 = New System.Windows.Forms.Label
+        Me.Label39 = New System.Windows.Forms.Label
+        Me.Label42 = New System.Windows.Forms.Label
+        Me.Label38 = New System.Windows.Forms.Label
+        Me.Label37 = New System.Windows.Forms.Label
+        Me.Label12 = New System.Windows.Forms.Label
+        Me.Label36 = New System.Windows.Forms.Label
+        Me.Label62 = New System.Windows.Forms.Label
+        Me.Label11 = New System.Windows.Forms.Label
+        Me.Label63 = New System.Windows.Forms.Label
+        Me.Label64 = New System.Windows.Forms.Label
+        Me.Label8 = New System.Windows.Forms.Label
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox
+        Me.Panel3 = New System.Windows.Forms.Panel
+        Me.PictureBox6 = New System.Windows.Forms.PictureBox
+        Me.PictureBox5 = New System.Windows.Forms.PictureBox
+        Me.PictureBox4 = New System.Windows.Forms.PictureBox
+        Me.PictureBox3 = New System.Windows.Forms.PictureBox
+        Me.PictureBox2 = New System.Windows.Forms.PictureBox
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.CheckBox1 = New System.Windows.Forms.CheckBox
+        Me.Panel1.SuspendLayout()
+        Me.Panel11.SuspendLayout()
+        CType(Me.PictureBox70, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox67, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox66, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox65, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox64, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox63, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox69, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox68, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox62, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox49, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox27, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox31, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox47, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox55, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox9, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox61, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox38, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox57, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox50, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox51, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox52, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PicL4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PicL2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PicLed2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PicLed1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PicL3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PicL1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox48, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox4.SuspendLayout()
+        Me.GroupBox9.SuspendLayout()
+        Me.Panel10.SuspendLayout()
+        Me.GroupBox10.SuspendLayout()
+        Me.Panel8.SuspendLayout()
+        Me.GroupBox8.SuspendLayout()
+        Me.Panel9.SuspendLayout()
+        Me.Panel7.SuspendLayout()
+        Me.GroupBox1.SuspendLayout()
+        Me.Panel4.SuspendLayout()
+        CType(Me.PictureBox12, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox13, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox14, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox15, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox16, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox28, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox7.SuspendLayout()
+        Me.Panel2.SuspendLayout()
+        CType(Me.PictureBox10, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox11, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox58, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox59, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox60, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox71, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox72, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox73, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox74, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox75, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox76, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox77, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox78, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox79, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox3.SuspendLayout()
+        Me.Panel5.SuspendLayout()
+        CType(Me.PictureBox29, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox32, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox37, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox33, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox36, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox35, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox26, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox25, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox24, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox23, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox34, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox2.SuspendLayout()
+        Me.Panel3.SuspendLayout()
+        CType(Me.PictureBox6, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Timer1
+        '
+        Me.Timer1.Interval = 500
+        '
+        'Panel1
+        '
+        Me.Panel1.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.Panel1.Controls.Add(Me.Panel11)
+        Me.Panel1.Controls.Add(Me.GroupBox4)
+        Me.Panel1.Controls.Add(Me.GroupBox9)
+        Me.Panel1.Controls.Add(Me.GroupBox10)
+        Me.Panel1.Controls.Add(Me.GroupBox8)
+        Me.Panel1.Controls.Add(Me.GroupBox1)
+        Me.Panel1.Controls.Add(Me.GroupBox7)
+        Me.Panel1.Controls.Add(Me.GroupBox3)
+        Me.Panel1.Controls.Add(Me.GroupBox2)
+        Me.Panel1.Location = New System.Drawing.Point(9, 3)
+        Me.Panel1.Name = "Panel1"
+        Me.Panel1.Size = New System.Drawing.Size(851, 695)
+        Me.Panel1.TabIndex = 100
+        '
+        'Panel11
+        '
+        Me.Panel11.BackColor = System.Drawing.Color.Silver
+        Me.Panel11.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Center
+        Me.Panel11.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Panel11.Controls.Add(Me.PictureBox70)
+        Me.Panel11.Controls.Add(Me.PictureBox67)
+        Me.Panel11.Controls.Add(Me.PictureBox66)
+        Me.Panel11.Controls.Add(Me.PictureBox65)
+        Me.Panel11.Controls.Add(Me.PictureBox64)
+        Me.Panel11.Controls.Add(Me.PictureBox63)
+        Me.Panel11.Controls.Add(Me.Label31)
+        Me.Panel11.Controls.Add(Me.Label30)
+        Me.Panel11.Controls.Add(Me.Label29)
+        Me.Panel11.Controls.Add(Me.Label28)
+        Me.Panel11.Controls.Add(Me.Label27)
+        Me.Panel11.Controls.Add(Me.Label24)
+        Me.Panel11.Controls.Add(Me.PictureBox69)
+        Me.Panel11.Controls.Add(Me.PictureBox68)
+        Me.Panel11.Controls.Add(Me.PictureBox62)
+        Me.Panel11.Controls.Add(Me.Label23)
+        Me.Panel11.Controls.Add(Me.Label41)
+        Me.Panel11.Controls.Add(Me.Label89)
+        Me.Panel11.Controls.Add(Me.Label22)
+        Me.Panel11.Controls.Add(Me.PictureBox49)
+        Me.Panel11.Controls.Add(Me.PictureBox27)
+        Me.Panel11.Controls.Add(Me.PictureBox31)
+        Me.Panel11.Controls.Add(Me.PictureBox47)
+        Me.Panel11.Controls.Add(Me.PictureBox55)
+        Me.Panel11.Controls.Add(Me.Label25)
+        Me.Panel11.Controls.Add(Me.Label86)
+        Me.Panel11.Controls.Add(Me.Label85)
+        Me.Panel11.Controls.Add(Me.Label84)
+        Me.Panel11.Controls.Add(Me.Label88)
+        Me.Panel11.Controls.Add(Me.Label87)
+        Me.Panel11.Controls.Add(Me.Label26)
+        Me.Panel11.Controls.Add(Me.PictureBox9)
+        Me.Panel11.Controls.Add(Me.PictureBox61)
+        Me.Panel11.Controls.Add(Me.PictureBox38)
+        Me.Panel11.Controls.Add(Me.PictureBox57)
+        Me.Panel11.Controls.Add(Me.PictureBox50)
+        Me.Panel11.Controls.Add(Me.PictureBox51)
+        Me.Panel11.Controls.Add(Me.PictureBox52)
+        Me.Panel11.Controls.Add(Me.PicL4)
+        Me.Panel11.Controls.Add(Me.PicL2)
+        Me.Panel11.Controls.Add(Me.PicLed2)
+        Me.Panel11.Controls.Add(Me.PicLed1)
+        Me.Panel11.Controls.Add(Me.PicL3)
+        Me.Panel11.Controls.Add(Me.PicL1)
+        Me.Panel11.Controls.Add(Me.PictureBox48)
+        Me.Panel11.Location = New System.Drawing.Point(8, 15)
+        Me.Panel11.Margin = New System.Windows.Forms.Padding(0)
+        Me.Panel11.Name = "Panel11"
+        Me.Panel11.Size = New System.Drawing.Size(374, 271)
+        Me.Panel11.TabIndex = 6
+        '
+        'PictureBox70
+        '
+        Me.PictureBox70.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox70.Image = My.Resources.Resources._reset
+        Me.PictureBox70.Location = New System.Drawing.Point(9, 162)
+        Me.PictureBox70.Name = "PictureBox70"
+        Me.PictureBox70.Size = New System.Drawing.Size(49, 29)
+        Me.PictureBox70.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox70.TabIndex = 4
+        Me.PictureBox70.TabStop = False
+        '
+        'PictureBox67
+        '
+        Me.PictureBox67.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox67.Image = My.Resources.Resources._000
+        Me.PictureBox67.Location = New System.Drawing.Point(314, 223)
+        Me.PictureBox67.Name = "PictureBox67"
+        Me.PictureBox67.Size = New System.Drawing.Size(49, 29)
+        Me.PictureBox67.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox67.TabIndex = 4
+        Me.PictureBox67.TabStop = False
+        '
+        'PictureBox66
+        '
+        Me.PictureBox66.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox66.Image = My.Resources.Resources._001
+        Me.PictureBox66.Location = New System.Drawing.Point(252, 222)
+        Me.PictureBox66.Name = "PictureBox66"
+        Me.PictureBox66.Size = New System.Drawing.Size(49, 29)
+        Me.PictureBox66.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox66.TabIndex = 4
+        Me.PictureBox66.TabStop = False
+        '
+        'PictureBox65
+        '
+        Me.PictureBox65.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox65.Image = My.Resources.Resources._100
+        Me.PictureBox65.Location = New System.Drawing.Point(191, 222)
+        Me.PictureBox65.Name = "PictureBox65"
+        Me.PictureBox65.Size = New System.Drawing.Size(49, 29)
+        Me.PictureBox65.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox65.TabIndex = 4
+        Me.PictureBox65.TabStop = False
+        '
+        'PictureBox64
+        '
+        Me.PictureBox64.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox64.Image = My.Resources.Resources._011
+        Me.PictureBox64.Location = New System.Drawing.Point(130, 222)
+        Me.PictureBox64.Name = "PictureBox64"
+        Me.PictureBox64.Size = New System.Drawing.Size(49, 29)
+        Me.PictureBox64.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox64.TabIndex = 4
+        Me.PictureBox64.TabStop = False
+        '
+        'PictureBox63
+        '
+        Me.PictureBox63.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox63.Image = My.Resources.Resources._110
+        Me.PictureBox63.Location = New System.Drawing.Point(69, 223)
+        Me.PictureBox63.Name = "PictureBox63"
+        Me.PictureBox63.Size = New System.Drawing.Size(49, 29)
+        Me.PictureBox63.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox63.TabIndex = 4
+        Me.PictureBox63.TabStop = False
+        '
+        'Label31
+        '
+        Me.Label31.AutoSize = True
+        Me.Label31.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label31.Location = New System.Drawing.Point(328, 256)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(23, 12)
+        Me.Label31.TabIndex = 1000
+        Me.Label31.Text = "OOO"
+        '
+        'Label30
+        '
+        Me.Label30.AutoSize = True
+        Me.Label30.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label30.Location = New System.Drawing.Point(268, 256)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(23, 12)
+        Me.Label30.TabIndex = 120
+        Me.Label30.Text = "OOI"
+        '
+        'Label29
+        '
+        Me.Label29.AutoSize = True
+        Me.Label29.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label29.Location = New System.Drawing.Point(204, 256)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(23, 12)
+        Me.Label29.TabIndex = 100
+        Me.Label29.Text = "IOO"
+        '
+        'Label28
+        '
+        Me.Label28.AutoSize = True
+        Me.Label28.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label28.Location = New System.Drawing.Point(144, 256)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(23, 12)
+        Me.Label28.TabIndex = 100
+        Me.Label28.Text = "OII"
+        '
+        'Label27
+        '
+        Me.Label27.AutoSize = True
+        Me.Label27.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label27.Location = New System.Drawing.Point(83, 256)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(23, 12)
+        Me.Label27.TabIndex = 100
+        Me.Label27.Text = "IIO"
+        '
+        'Label24
+        '
+        Me.Label24.AutoSize = True
+        Me.Label24.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label24.Location = New System.Drawing.Point(23, 256)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(23, 12)
+        Me.Label24.TabIndex = 100
+        Me.Label24.Text = "IOI"
+        '
+        'PictureBox69
+        '
+        Me.PictureBox69.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox69.Image = My.Resources.Resources._auto
+        Me.PictureBox69.Location = New System.Drawing.Point(9, 98)
+        Me.PictureBox69.Name = "PictureBox69"
+        Me.PictureBox69.Size = New System.Drawing.Size(49, 29)
+        Me.PictureBox69.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox69.TabIndex = 4
+        Me.PictureBox69.TabStop = False
+        '
+        'PictureBox68
+        '
+        Me.PictureBox68.BackgroundImage = My.Resources.Resources._man
+        Me.PictureBox68.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.PictureBox68.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox68.Location = New System.Drawing.Point(9, 32)
+        Me.PictureBox68.Name = "PictureBox68"
+        Me.PictureBox68.Size = New System.Drawing.Size(49, 29)
+        Me.PictureBox68.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox68.TabIndex = 4
+        Me.PictureBox68.TabStop = False
+        '
+        'PictureBox62
+        '
+        Me.PictureBox62.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.PictureBox62.Image = My.Resources.Resources._101
+        Me.PictureBox62.Location = New System.Drawing.Point(9, 223)
+        Me.PictureBox62.Name = "PictureBox62"
+        Me.PictureBox62.Size = New System.Drawing.Size(49, 29)
+        Me.PictureBox62.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.PictureBox62.TabIndex = 4
+        Me.PictureBox62.TabStop = False
+        '
+        'Label23
+        '
+        Me.Label23.BackColor = System.Drawing.Color.Tan
+        Me.Label23.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label23.Location = New System.Drawing.Point(259, 188)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(49, 18)
+        Me.Label23.TabIndex = 3
+        Me.Label23.Text = "LOAD2"
+        Me.Label23.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Label41
+        '
+        Me.Label41.BackColor = System.Drawing.Color.Transparent
+        Me.Label41.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label41.ForeColor = System.Drawing.Color.ForestGreen
+        Me.Label41.Location = New System.Drawing.Point(153, 4)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(101, 18)
+        Me.Label41.TabIndex = 3
+        Me.Label41.Text = "就地模式"
+        Me.Label41.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label41.Visible = False
+        '
+        'Label89
+        '
+        Me.Label89.BackColor = System.Drawing.Color.Transparent
+        Me.Label89.Location = New System.Drawing.Point(153, 187)
+        Me.Label89.Name = "Label89"
+        Me.Label89.Size = New System.Drawing.Size(101, 18)
+        Me.Label89.TabIndex = 3
+        Me.Label89.Text = "自投自复"
+        Me.Label89.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Label89.Visible = False
+        '
+        'Label22
+        '
+        Me.Label22.BackColor = System.Drawing.Color.Tan
+        Me.Label22.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label22.Location = New System.Drawing.Point(99, 187)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(49, 18)
+        Me.Label22.TabIndex = 3
+        Me.Label22.Text = "LOAD1"
+        Me.Label22.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'PictureBox49
+        '
+        Me.PictureBox49.Image = My.Resources.Resources.L1
+        Me.PictureBox49.Location = New System.Drawing.Point(121, 117)
+        Me.PictureBox49.Name = "PictureBox49"
+        Me.PictureBox49.Size = New System.Drawing.Size(5, 73)
+        Me.PictureBox49.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox49.TabIndex = 100
+        Me.PictureBox49.TabStop = False
+        '
+        'PictureBox27
+        '
+        Me.PictureBox27.Image = My.Resources.Resources.L2
+        Me.PictureBox27.Location = New System.Drawing.Point(122, 152)
+        Me.PictureBox27.Name = "PictureBox27"
+        Me.PictureBox27.Size = New System.Drawing.Size(62, 5)
+        Me.PictureBox27.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox27.TabIndex = 100
+        Me.PictureBox27.TabStop = False
+        '
+        'PictureBox31
+        '
+        Me.PictureBox31.Image = My.Resources.Resources.L2
+        Me.PictureBox31.Location = New System.Drawing.Point(219, 152)
+        Me.PictureBox31.Name = "PictureBox31"
+        Me.PictureBox31.Size = New System.Drawing.Size(64, 5)
+        Me.PictureBox31.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox31.TabIndex = 100
+        Me.PictureBox31.TabStop = False
+        '
+        'PictureBox47
+        '
+        Me.PictureBox47.Image = My.Resources.Resources.L1
+        Me.PictureBox47.Location = New System.Drawing.Point(219, 146)
+        Me.PictureBox47.Name = "PictureBox47"
+        Me.PictureBox47.Size = New System.Drawing.Size(6, 11)
+        Me.PictureBox47.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox47.TabIndex = 2
+        Me.PictureBox47.TabStop = False
+        '
+        'PictureBox55
+        '
+        Me.PictureBox55.Image = My.Resources.Resources.Lx6
+        Me.PictureBox55.Location = New System.Drawing.Point(178, 138)
+        Me.PictureBox55.Name = "PictureBox55"
+        Me.PictureBox55.Size = New System.Drawing.Size(59, 19)
+        Me.PictureBox55.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox55.TabIndex = 100
+        Me.PictureBox55.TabStop = False
+        Me.PictureBox55.Visible = False
+        '
+        'Label25
+        '
+        Me.Label25.AutoSize = True
+        Me.Label25.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label25.Location = New System.Drawing.Point(273, 8)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(21, 14)
+        Me.Label25.TabIndex = 1
+        Me.Label25.Text = "S2"
+        '
+        'Label86
+        '
+        Me.Label86.AutoSize = True
+        Me.Label86.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label86.Location = New System.Drawing.Point(188, 95)
+        Me.Label86.Name = "Label86"
+        Me.Label86.Size = New System.Drawing.Size(35, 14)
+        Me.Label86.TabIndex = 1
+        Me.Label86.Text = "QTIE"
+        '
+        'Label85
+        '
+        Me.Label85.AutoSize = True
+        Me.Label85.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label85.Location = New System.Drawing.Point(249, 95)
+        Me.Label85.Name = "Label85"
+        Me.Label85.Size = New System.Drawing.Size(28, 14)
+        Me.Label85.TabIndex = 1
+        Me.Label85.Text = "QS2"
+        '
+        'Label84
+        '
+        Me.Label84.AutoSize = True
+        Me.Label84.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label84.Location = New System.Drawing.Point(133, 95)
+        Me.Label84.Name = "Label84"
+        Me.Label84.Size = New System.Drawing.Size(28, 14)
+        Me.Label84.TabIndex = 1
+        Me.Label84.Text = "QS1"
+        '
+        'Label88
+        '
+        Me.Label88.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label88.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label88.Location = New System.Drawing.Point(210, 37)
+        Me.Label88.Margin = New System.Windows.Forms.Padding(3, 0, 0, 0)
+        Me.Label88.Name = "Label88"
+        Me.Label88.Size = New System.Drawing.Size(56, 14)
+        Me.Label88.TabIndex = 1
+        Me.Label88.Text = "主用"
+        Me.Label88.TextAlign = System.Drawing.ContentAlignment.TopRight
+        Me.Label88.Visible = False
+        '
+        'Label87
+        '
+        Me.Label87.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.Label87.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label87.Location = New System.Drawing.Point(140, 37)
+        Me.Label87.Name = "Label87"
+        Me.Label87.Size = New System.Drawing.Size(55, 14)
+        Me.Label87.TabIndex = 1
+        Me.Label87.Text = "主用"
+        Me.Label87.Visible = False
+        '
+        'Label26
+        '
+        Me.Label26.AutoSize = True
+        Me.Label26.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label26.Location = New System.Drawing.Point(114, 8)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(21, 14)
+        Me.Label26.TabIndex = 1
+        Me.Label26.Text = "S1"
+        '
+        'PictureBox9
+        '
+        Me.PictureBox9.Image = My.Resources.Resources.L1
+        Me.PictureBox9.Location = New System.Drawing.Point(280, 57)
+        Me.PictureBox9.Name = "PictureBox9"
+        Me.PictureBox9.Size = New System.Drawing.Size(6, 25)
+        Me.PictureBox9.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox9.TabIndex = 100
+        Me.PictureBox9.TabStop = False
+        '
+        'PictureBox61
+        '
+        Me.PictureBox61.Image = My.Resources.Resources.Gray_ULight
+        Me.PictureBox61.Location = New System.Drawing.Point(9, 80)
+        Me.PictureBox61.Name = "PictureBox61"
+        Me.PictureBox61.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox61.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox61.TabIndex = 1
+        Me.PictureBox61.TabStop = False
+        '
+        'PictureBox38
+        '
+        Me.PictureBox38.Image = My.Resources.Resources.L1
+        Me.PictureBox38.Location = New System.Drawing.Point(281, 117)
+        Me.PictureBox38.Name = "PictureBox38"
+        Me.PictureBox38.Size = New System.Drawing.Size(5, 73)
+        Me.PictureBox38.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox38.TabIndex = 100
+        Me.PictureBox38.TabStop = False
+        '
+        'PictureBox57
+        '
+        Me.PictureBox57.Image = My.Resources.Resources.Gray_ULight
+        Me.PictureBox57.Location = New System.Drawing.Point(9, 15)
+        Me.PictureBox57.Name = "PictureBox57"
+        Me.PictureBox57.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox57.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox57.TabIndex = 1
+        Me.PictureBox57.TabStop = False
+        '
+        'PictureBox50
+        '
+        Me.PictureBox50.Image = My.Resources.Resources.L2
+        Me.PictureBox50.Location = New System.Drawing.Point(281, 76)
+        Me.PictureBox50.Name = "PictureBox50"
+        Me.PictureBox50.Size = New System.Drawing.Size(12, 7)
+        Me.PictureBox50.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox50.TabIndex = 100
+        Me.PictureBox50.TabStop = False
+        '
+        'PictureBox51
+        '
+        Me.PictureBox51.Image = My.Resources.Resources.L2
+        Me.PictureBox51.Location = New System.Drawing.Point(113, 76)
+        Me.PictureBox51.Name = "PictureBox51"
+        Me.PictureBox51.Size = New System.Drawing.Size(12, 7)
+        Me.PictureBox51.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox51.TabIndex = 100
+        Me.PictureBox51.TabStop = False
+        '
+        'PictureBox52
+        '
+        Me.PictureBox52.Image = My.Resources.Resources.L1
+        Me.PictureBox52.Location = New System.Drawing.Point(120, 57)
+        Me.PictureBox52.Name = "PictureBox52"
+        Me.PictureBox52.Size = New System.Drawing.Size(6, 25)
+        Me.PictureBox52.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox52.TabIndex = 100
+        Me.PictureBox52.TabStop = False
+        '
+        'PicL4
+        '
+        Me.PicL4.Image = My.Resources.Resources.Lx4
+        Me.PicL4.Location = New System.Drawing.Point(280, 63)
+        Me.PicL4.Name = "PicL4"
+        Me.PicL4.Size = New System.Drawing.Size(18, 56)
+        Me.PicL4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PicL4.TabIndex = 100
+        Me.PicL4.TabStop = False
+        Me.PicL4.Visible = False
+        '
+        'PicL2
+        '
+        Me.PicL2.Image = My.Resources.Resources.Lx2
+        Me.PicL2.Location = New System.Drawing.Point(108, 65)
+        Me.PicL2.Name = "PicL2"
+        Me.PicL2.Size = New System.Drawing.Size(18, 56)
+        Me.PicL2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PicL2.TabIndex = 100
+        Me.PicL2.TabStop = False
+        Me.PicL2.Visible = False
+        '
+        'PicLed2
+        '
+        Me.PicLed2.Image = My.Resources.Resources.c1
+        Me.PicLed2.Location = New System.Drawing.Point(268, 29)
+        Me.PicLed2.Name = "PicLed2"
+        Me.PicLed2.Size = New System.Drawing.Size(30, 30)
+        Me.PicLed2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PicLed2.TabIndex = 100
+        Me.PicLed2.TabStop = False
+        '
+        'PicLed1
+        '
+        Me.PicLed1.Image = My.Resources.Resources.c1
+        Me.PicLed1.Location = New System.Drawing.Point(108, 29)
+        Me.PicLed1.Name = "PicLed1"
+        Me.PicLed1.Size = New System.Drawing.Size(30, 30)
+        Me.PicLed1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PicLed1.TabIndex = 100
+        Me.PicLed1.TabStop = False
+        '
+        'PicL3
+        '
+        Me.PicL3.Image = My.Resources.Resources.Lx3
+        Me.PicL3.Location = New System.Drawing.Point(280, 69)
+        Me.PicL3.Name = "PicL3"
+        Me.PicL3.Size = New System.Drawing.Size(42, 50)
+        Me.PicL3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PicL3.TabIndex = 100
+        Me.PicL3.TabStop = False
+        '
+        'PicL1
+        '
+        Me.PicL1.Image = My.Resources.Resources.Lx1
+        Me.PicL1.Location = New System.Drawing.Point(85, 71)
+        Me.PicL1.Name = "PicL1"
+        Me.PicL1.Size = New System.Drawing.Size(42, 50)
+        Me.PicL1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PicL1.TabIndex = 100
+        Me.PicL1.TabStop = False
+        '
+        'PictureBox48
+        '
+        Me.PictureBox48.Image = My.Resources.Resources.Lx5
+        Me.PictureBox48.Location = New System.Drawing.Point(178, 112)
+        Me.PictureBox48.Name = "PictureBox48"
+        Me.PictureBox48.Size = New System.Drawing.Size(52, 45)
+        Me.PictureBox48.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.PictureBox48.TabIndex = 100
+        Me.PictureBox48.TabStop = False
+        '
+        'GroupBox4
+        '
+        Me.GroupBox4.Controls.Add(Me.Label21)
+        Me.GroupBox4.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.GroupBox4.Location = New System.Drawing.Point(395, 405)
+        Me.GroupBox4.Name = "GroupBox4"
+        Me.GroupBox4.Size = New System.Drawing.Size(215, 55)
+        Me.GroupBox4.TabIndex = 5
+        Me.GroupBox4.TabStop = False
+        Me.GroupBox4.Text = "控制器时间"
+        '
+        'Label21
+        '
+        Me.Label21.AutoSize = True
+        Me.Label21.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label21.ForeColor = System.Drawing.Color.Red
+        Me.Label21.Location = New System.Drawing.Point(15, 26)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(26, 12)
+        Me.Label21.TabIndex = 100
+        Me.Label21.Text = "---"
+        '
+        'GroupBox9
+        '
+        Me.GroupBox9.Controls.Add(Me.Panel10)
+        Me.GroupBox9.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.GroupBox9.ForeColor = System.Drawing.Color.Black
+        Me.GroupBox9.Location = New System.Drawing.Point(394, 473)
+        Me.GroupBox9.Name = "GroupBox9"
+        Me.GroupBox9.Size = New System.Drawing.Size(215, 216)
+        Me.GroupBox9.TabIndex = 4
+        Me.GroupBox9.TabStop = False
+        Me.GroupBox9.Text = "版本信息"
+        '
+        'Panel10
+        '
+        Me.Panel10.Controls.Add(Me.Label9)
+        Me.Panel10.Controls.Add(Me.Label20)
+        Me.Panel10.Controls.Add(Me.Label53)
+        Me.Panel10.Controls.Add(Me.Label54)
+        Me.Panel10.Controls.Add(Me.Label58)
+        Me.Panel10.Controls.Add(Me.Label59)
+        Me.Panel10.Controls.Add(Me.Label66)
+        Me.Panel10.Controls.Add(Me.Label75)
+        Me.Panel10.Controls.Add(Me.Label76)
+        Me.Panel10.Controls.Add(Me.Label77)
+        Me.Panel10.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel10.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Panel10.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Panel10.Location = New System.Drawing.Point(3, 19)
+        Me.Panel10.Name = "Panel10"
+        Me.Panel10.Size = New System.Drawing.Size(209, 194)
+        Me.Panel10.TabIndex = 100
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Label9.Location = New System.Drawing.Point(7, 134)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(89, 12)
+        Me.Label9.TabIndex = 100
+        Me.Label9.Text = "硬件发布日期："
+        Me.Label9.Visible = False
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Label20.Location = New System.Drawing.Point(7, 78)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(89, 12)
+        Me.Label20.TabIndex = 100
+        Me.Label20.Text = "软件发布日期："
+        '
+        'Label53
+        '
+        Me.Label53.AutoSize = True
+        Me.Label53.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Label53.Location = New System.Drawing.Point(7, 106)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Size = New System.Drawing.Size(65, 12)
+        Me.Label53.TabIndex = 100
+        Me.Label53.Text = "硬件版本："
+        '
+        'Label54
+        '
+        Me.Label54.AutoSize = True
+        Me.Label54.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label54.ForeColor = System.Drawing.Color.Red
+        Me.Label54.Location = New System.Drawing.Point(130, 134)
+        Me.Label54.Name = "Label54"
+        Me.Label54.Size = New System.Drawing.Size(26, 12)
+        Me.Label54.TabIndex = 100
+        Me.Label54.Text = "---"
+        Me.Label54.Visible = False
+        '
+        'Label58
+        '
+        Me.Label58.AutoSize = True
+        Me.Label58.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label58.ForeColor = System.Drawing.Color.Red
+        Me.Label58.Location = New System.Drawing.Point(130, 106)
+        Me.Label58.Name = "Label58"
+        Me.Label58.Size = New System.Drawing.Size(26, 12)
+        Me.Label58.TabIndex = 100
+        Me.Label58.Text = "---"
+        '
+        'Label59
+        '
+        Me.Label59.AutoSize = True
+        Me.Label59.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label59.ForeColor = System.Drawing.Color.Red
+        Me.Label59.Location = New System.Drawing.Point(130, 78)
+        Me.Label59.Name = "Label59"
+        Me.Label59.Size = New System.Drawing.Size(26, 12)
+        Me.Label59.TabIndex = 100
+        Me.Label59.Text = "---"
+        '
+        'Label66
+        '
+        Me.Label66.AutoSize = True
+        Me.Label66.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label66.ForeColor = System.Drawing.Color.Red
+        Me.Label66.Location = New System.Drawing.Point(130, 50)
+        Me.Label66.Name = "Label66"
+        Me.Label66.Size = New System.Drawing.Size(26, 12)
+        Me.Label66.TabIndex = 100
+        Me.Label66.Text = "---"
+        '
+        'Label75
+        '
+        Me.Label75.AutoSize = True
+        Me.Label75.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label75.ForeColor = System.Drawing.Color.Red
+        Me.Label75.Location = New System.Drawing.Point(130, 22)
+        Me.Label75.Name = "Label75"
+        Me.Label75.Size = New System.Drawing.Size(26, 12)
+        Me.Label75.TabIndex = 100
+        Me.Label75.Text = "---"
+        '
+        'Label76
+        '
+        Me.Label76.AutoSize = True
+        Me.Label76.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Label76.Location = New System.Drawing.Point(7, 22)
+        Me.Label76.Name = "Label76"
+        Me.Label76.Size = New System.Drawing.Size(65, 12)
+        Me.Label76.TabIndex = 100
+        Me.Label76.Text = "产品型号："
+        '
+        'Label77
+        '
+        Me.Label77.AutoSize = True
+        Me.Label77.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Label77.Location = New System.Drawing.Point(7, 50)
+        Me.Label77.Name = "Label77"
+        Me.Label77.Size = New System.Drawing.Size(65, 12)
+        Me.Label77.TabIndex = 100
+        Me.Label77.Text = "软件版本："
+        '
+        'GroupBox10
+        '
+        Me.GroupBox10.Controls.Add(Me.Panel8)
+        Me.GroupBox10.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.GroupBox10.Location = New System.Drawing.Point(394, 295)
+        Me.GroupBox10.Name = "GroupBox10"
+        Me.GroupBox10.Size = New System.Drawing.Size(216, 99)
+        Me.GroupBox10.TabIndex = 3
+        Me.GroupBox10.TabStop = False
+        Me.GroupBox10.Text = "状态"
+        '
+        'Panel8
+        '
+        Me.Panel8.Controls.Add(Me.lbl_Status_ATS)
+        Me.Panel8.Controls.Add(Me.lbl_Status_Gen)
+        Me.Panel8.Controls.Add(Me.lbl_Status_S2)
+        Me.Panel8.Controls.Add(Me.lbl_Status_S1)
+        Me.Panel8.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel8.Location = New System.Drawing.Point(3, 19)
+        Me.Panel8.Name = "Panel8"
+        Me.Panel8.Size = New System.Drawing.Size(210, 77)
+        Me.Panel8.TabIndex = 100
+        '
+        'lbl_Status_ATS
+        '
+        Me.lbl_Status_ATS.AutoSize = True
+        Me.lbl_Status_ATS.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.lbl_Status_ATS.Location = New System.Drawing.Point(8, 56)
+        Me.lbl_Status_ATS.Name = "lbl_Status_ATS"
+        Me.lbl_Status_ATS.Size = New System.Drawing.Size(53, 12)
+        Me.lbl_Status_ATS.TabIndex = 1
+        Me.lbl_Status_ATS.Text = "开关状态"
+        '
+        'lbl_Status_Gen
+        '
+        Me.lbl_Status_Gen.AutoSize = True
+        Me.lbl_Status_Gen.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.lbl_Status_Gen.Location = New System.Drawing.Point(47, 73)
+        Me.lbl_Status_Gen.Name = "lbl_Status_Gen"
+        Me.lbl_Status_Gen.Size = New System.Drawing.Size(77, 12)
+        Me.lbl_Status_Gen.TabIndex = 1
+        Me.lbl_Status_Gen.Text = "发电机组开机"
+        Me.lbl_Status_Gen.Visible = False
+        '
+        'lbl_Status_S2
+        '
+        Me.lbl_Status_S2.AutoSize = True
+        Me.lbl_Status_S2.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.lbl_Status_S2.Location = New System.Drawing.Point(8, 32)
+        Me.lbl_Status_S2.Name = "lbl_Status_S2"
+        Me.lbl_Status_S2.Size = New System.Drawing.Size(65, 12)
+        Me.lbl_Status_S2.TabIndex = 1
+        Me.lbl_Status_S2.Text = "S2电压正常"
+        '
+        'lbl_Status_S1
+        '
+        Me.lbl_Status_S1.AutoSize = True
+        Me.lbl_Status_S1.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.lbl_Status_S1.Location = New System.Drawing.Point(8, 9)
+        Me.lbl_Status_S1.Name = "lbl_Status_S1"
+        Me.lbl_Status_S1.Size = New System.Drawing.Size(65, 12)
+        Me.lbl_Status_S1.TabIndex = 1
+        Me.lbl_Status_S1.Text = "S1电压正常"
+        '
+        'GroupBox8
+        '
+        Me.GroupBox8.Controls.Add(Me.Panel9)
+        Me.GroupBox8.Controls.Add(Me.Panel7)
+        Me.GroupBox8.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.GroupBox8.Location = New System.Drawing.Point(8, 473)
+        Me.GroupBox8.Name = "GroupBox8"
+        Me.GroupBox8.Size = New System.Drawing.Size(373, 216)
+        Me.GroupBox8.TabIndex = 2
+        Me.GroupBox8.TabStop = False
+        Me.GroupBox8.Text = "报警"
+        '
+        'Panel9
+        '
+        Me.Panel9.Controls.Add(Me.ListBox2)
+        Me.Panel9.Controls.Add(Me.Label10)
+        Me.Panel9.Location = New System.Drawing.Point(189, 21)
+        Me.Panel9.Name = "Panel9"
+        Me.Panel9.Size = New System.Drawing.Size(179, 189)
+        Me.Panel9.TabIndex = 100
+        '
+        'ListBox2
+        '
+        Me.ListBox2.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.ListBox2.FormattingEnabled = True
+        Me.ListBox2.HorizontalScrollbar = True
+        Me.ListBox2.ItemHeight = 14
+        Me.ListBox2.Location = New System.Drawing.Point(3, 27)
+        Me.ListBox2.Name = "ListBox2"
+        Me.ListBox2.Size = New System.Drawing.Size(172, 158)
+        Me.ListBox2.TabIndex = 1
+        '
+        'Label10
+        '
+        Me.Label10.BackColor = System.Drawing.Color.Red
+        Me.Label10.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label10.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label10.Location = New System.Drawing.Point(3, 2)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(173, 24)
+        Me.Label10.TabIndex = 100
+        Me.Label10.Text = "故障报警"
+        Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'Panel7
+        '
+        Me.Panel7.Controls.Add(Me.ListBox1)
+        Me.Panel7.Controls.Add(Me.Label57)
+        Me.Panel7.Location = New System.Drawing.Point(7, 21)
+        Me.Panel7.Name = "Panel7"
+        Me.Panel7.Size = New System.Drawing.Size(178, 189)
+        Me.Panel7.TabIndex = 100
+        '
+        'ListBox1
+        '
+        Me.ListBox1.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.ListBox1.FormattingEnabled = True
+        Me.ListBox1.HorizontalScrollbar = True
+        Me.ListBox1.ItemHeight = 14
+        Me.ListBox1.Location = New System.Drawing.Point(3, 27)
+        Me.ListBox1.Name = "ListBox1"
+        Me.ListBox1.Size = New System.Drawing.Size(172, 158)
+        Me.ListBox1.TabIndex = 1
+        '
+        'Label57
+        '
+        Me.Label57.BackColor = System.Drawing.Color.Yellow
+        Me.Label57.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label57.Font = New System.Drawing.Font("宋体", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label57.Location = New System.Drawing.Point(3, 2)
+        Me.Label57.Name = "Label57"
+        Me.Label57.Size = New System.Drawing.Size(173, 24)
+        Me.Label57.TabIndex = 100
+        Me.Label57.Text = "警告报警"
+        Me.Label57.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Panel4)
+        Me.GroupBox1.Controls.Add(Me.Label13)
+        Me.GroupBox1.Controls.Add(Me.Label14)
+        Me.GroupBox1.Controls.Add(Me.Label15)
+        Me.GroupBox1.Controls.Add(Me.Label16)
+        Me.GroupBox1.Controls.Add(Me.Label55)
+        Me.GroupBox1.Controls.Add(Me.Label56)
+        Me.GroupBox1.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.GroupBox1.Location = New System.Drawing.Point(200, 295)
+        Me.GroupBox1.Margin = New System.Windows.Forms.Padding(0)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(181, 175)
+        Me.GroupBox1.TabIndex = 11
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "S2"
+        '
+        'Panel4
+        '
+        Me.Panel4.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel4.Controls.Add(Me.PictureBox12)
+        Me.Panel4.Controls.Add(Me.PictureBox13)
+        Me.Panel4.Controls.Add(Me.PictureBox14)
+        Me.Panel4.Controls.Add(Me.PictureBox15)
+        Me.Panel4.Controls.Add(Me.PictureBox16)
+        Me.Panel4.Controls.Add(Me.PictureBox28)
+        Me.Panel4.Location = New System.Drawing.Point(155, 21)
+        Me.Panel4.Name = "Panel4"
+        Me.Panel4.Size = New System.Drawing.Size(22, 149)
+        Me.Panel4.TabIndex = 2
+        '
+        'PictureBox12
+        '
+        Me.PictureBox12.Image = My.Resources.Resources.LED亮
+        Me.PictureBox12.Location = New System.Drawing.Point(2, 128)
+        Me.PictureBox12.Name = "PictureBox12"
+        Me.PictureBox12.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox12.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox12.TabIndex = 1
+        Me.PictureBox12.TabStop = False
+        Me.PictureBox12.Visible = False
+        '
+        'PictureBox13
+        '
+        Me.PictureBox13.Image = My.Resources.Resources.LED亮
+        Me.PictureBox13.Location = New System.Drawing.Point(2, 103)
+        Me.PictureBox13.Name = "PictureBox13"
+        Me.PictureBox13.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox13.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox13.TabIndex = 1
+        Me.PictureBox13.TabStop = False
+        Me.PictureBox13.Visible = False
+        '
+        'PictureBox14
+        '
+        Me.PictureBox14.Image = My.Resources.Resources.LED亮
+        Me.PictureBox14.Location = New System.Drawing.Point(3, 78)
+        Me.PictureBox14.Name = "PictureBox14"
+        Me.PictureBox14.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox14.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox14.TabIndex = 1
+        Me.PictureBox14.TabStop = False
+        Me.PictureBox14.Visible = False
+        '
+        'PictureBox15
+        '
+        Me.PictureBox15.Image = My.Resources.Resources.LED亮
+        Me.PictureBox15.Location = New System.Drawing.Point(2, 53)
+        Me.PictureBox15.Name = "PictureBox15"
+        Me.PictureBox15.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox15.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox15.TabIndex = 1
+        Me.PictureBox15.TabStop = False
+        Me.PictureBox15.Visible = False
+        '
+        'PictureBox16
+        '
+        Me.PictureBox16.Image = My.Resources.Resources.LED亮
+        Me.PictureBox16.Location = New System.Drawing.Point(2, 28)
+        Me.PictureBox16.Name = "PictureBox16"
+        Me.PictureBox16.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox16.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox16.TabIndex = 1
+        Me.PictureBox16.TabStop = False
+        Me.PictureBox16.Visible = False
+        '
+        'PictureBox28
+        '
+        Me.PictureBox28.Image = My.Resources.Resources.LED亮
+        Me.PictureBox28.Location = New System.Drawing.Point(2, 2)
+        Me.PictureBox28.Name = "PictureBox28"
+        Me.PictureBox28.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox28.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox28.TabIndex = 1
+        Me.PictureBox28.TabStop = False
+        Me.PictureBox28.Visible = False
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label13.Location = New System.Drawing.Point(10, 152)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(29, 12)
+        Me.Label13.TabIndex = 100
+        Me.Label13.Text = "欠频"
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label14.Location = New System.Drawing.Point(10, 127)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(29, 12)
+        Me.Label14.TabIndex = 100
+        Me.Label14.Text = "过频"
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label15.Location = New System.Drawing.Point(10, 102)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(29, 12)
+        Me.Label15.TabIndex = 100
+        Me.Label15.Text = "逆相"
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label16.Location = New System.Drawing.Point(10, 77)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(29, 12)
+        Me.Label16.TabIndex = 100
+        Me.Label16.Text = "缺相"
+        '
+        'Label55
+        '
+        Me.Label55.AutoSize = True
+        Me.Label55.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label55.Location = New System.Drawing.Point(10, 52)
+        Me.Label55.Name = "Label55"
+        Me.Label55.Size = New System.Drawing.Size(53, 12)
+        Me.Label55.TabIndex = 100
+        Me.Label55.Text = "电压欠压"
+        '
+        'Label56
+        '
+        Me.Label56.AutoSize = True
+        Me.Label56.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label56.Location = New System.Drawing.Point(10, 27)
+        Me.Label56.Name = "Label56"
+        Me.Label56.Size = New System.Drawing.Size(53, 12)
+        Me.Label56.TabIndex = 100
+        Me.Label56.Text = "电压过高"
+        '
+        'GroupBox7
+        '
+        Me.GroupBox7.Controls.Add(Me.Label82)
+        Me.GroupBox7.Controls.Add(Me.Button22)
+        Me.GroupBox7.Controls.Add(Me.Button20)
+        Me.GroupBox7.Controls.Add(Me.Label81)
+        Me.GroupBox7.Controls.Add(Me.Button18)
+        Me.GroupBox7.Controls.Add(Me.Button16)
+        Me.GroupBox7.Controls.Add(Me.Label80)
+        Me.GroupBox7.Controls.Add(Me.Button14)
+        Me.GroupBox7.Controls.Add(Me.Button12)
+        Me.GroupBox7.Controls.Add(Me.Label79)
+        Me.GroupBox7.Controls.Add(Me.Button10)
+        Me.GroupBox7.Controls.Add(Me.Button21)
+        Me.GroupBox7.Controls.Add(Me.Label78)
+        Me.GroupBox7.Controls.Add(Me.Button19)
+        Me.GroupBox7.Controls.Add(Me.Button17)
+        Me.GroupBox7.Controls.Add(Me.Label52)
+        Me.GroupBox7.Controls.Add(Me.Button15)
+        Me.GroupBox7.Controls.Add(Me.Button13)
+        Me.GroupBox7.Controls.Add(Me.Label51)
+        Me.GroupBox7.Controls.Add(Me.Button11)
+        Me.GroupBox7.Controls.Add(Me.Button9)
+        Me.GroupBox7.Controls.Add(Me.Label50)
+        Me.GroupBox7.Controls.Add(Me.Button8)
+        Me.GroupBox7.Controls.Add(Me.Button7)
+        Me.GroupBox7.Controls.Add(Me.Label49)
+        Me.GroupBox7.Controls.Add(Me.Button6)
+        Me.GroupBox7.Controls.Add(Me.Button5)
+        Me.GroupBox7.Controls.Add(Me.Label48)
+        Me.GroupBox7.Controls.Add(Me.Button4)
+        Me.GroupBox7.Controls.Add(Me.Label46)
+        Me.GroupBox7.Controls.Add(Me.Label47)
+        Me.GroupBox7.Controls.Add(Me.Button3)
+        Me.GroupBox7.Controls.Add(Me.Button2)
+        Me.GroupBox7.Controls.Add(Me.Button1)
+        Me.GroupBox7.Controls.Add(Me.Btn_12)
+        Me.GroupBox7.Controls.Add(Me.Btn_11)
+        Me.GroupBox7.Controls.Add(Me.Panel2)
+        Me.GroupBox7.Controls.Add(Me.Label83)
+        Me.GroupBox7.Controls.Add(Me.Label32)
+        Me.GroupBox7.Controls.Add(Me.Label35)
+        Me.GroupBox7.Controls.Add(Me.Label34)
+        Me.GroupBox7.Controls.Add(Me.Label33)
+        Me.GroupBox7.Controls.Add(Me.Label19)
+        Me.GroupBox7.Controls.Add(Me.Label18)
+        Me.GroupBox7.Controls.Add(Me.Label17)
+        Me.GroupBox7.Controls.Add(Me.Label69)
+        Me.GroupBox7.Controls.Add(Me.Label70)
+        Me.GroupBox7.Controls.Add(Me.Label71)
+        Me.GroupBox7.Controls.Add(Me.Label72)
+        Me.GroupBox7.Controls.Add(Me.Label73)
+        Me.GroupBox7.Controls.Add(Me.Label74)
+        Me.GroupBox7.Font = New System.Drawing.Font("宋体", 10.5!)
+        Me.GroupBox7.Location = New System.Drawing.Point(618, 7)
+        Me.GroupBox7.Margin = New System.Windows.Forms.Padding(0)
+        Me.GroupBox7.Name = "GroupBox7"
+        Me.GroupBox7.Size = New System.Drawing.Size(225, 335)
+        Me.GroupBox7.TabIndex = 100
+        Me.GroupBox7.TabStop = False
+        Me.GroupBox7.Text = "输出口"
+        '
+        'Label82
+        '
+        Me.Label82.AutoSize = True
+        Me.Label82.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label82.Location = New System.Drawing.Point(200, 264)
+        Me.Label82.Name = "Label82"
+        Me.Label82.Size = New System.Drawing.Size(23, 14)
+        Me.Label82.TabIndex = 6
+        Me.Label82.Text = "12"
+        '
+        'Button22
+        '
+        Me.Button22.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button22.ForeColor = System.Drawing.Color.Black
+        Me.Button22.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button22.Location = New System.Drawing.Point(138, 261)
+        Me.Button22.Name = "Button22"
+        Me.Button22.Size = New System.Drawing.Size(38, 20)
+        Me.Button22.TabIndex = 45
+        Me.Button22.Text = "不输出"
+        Me.Button22.UseVisualStyleBackColor = True
+        Me.Button22.Visible = False
+        '
+        'Button20
+        '
+        Me.Button20.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button20.ForeColor = System.Drawing.Color.Black
+        Me.Button20.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button20.Location = New System.Drawing.Point(138, 239)
+        Me.Button20.Name = "Button20"
+        Me.Button20.Size = New System.Drawing.Size(38, 20)
+        Me.Button20.TabIndex = 45
+        Me.Button20.Text = "不输出"
+        Me.Button20.UseVisualStyleBackColor = True
+        Me.Button20.Visible = False
+        '
+        'Label81
+        '
+        Me.Label81.AutoSize = True
+        Me.Label81.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label81.Location = New System.Drawing.Point(200, 241)
+        Me.Label81.Name = "Label81"
+        Me.Label81.Size = New System.Drawing.Size(23, 14)
+        Me.Label81.TabIndex = 6
+        Me.Label81.Text = "11"
+        '
+        'Button18
+        '
+        Me.Button18.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button18.ForeColor = System.Drawing.Color.Black
+        Me.Button18.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button18.Location = New System.Drawing.Point(138, 217)
+        Me.Button18.Name = "Button18"
+        Me.Button18.Size = New System.Drawing.Size(38, 20)
+        Me.Button18.TabIndex = 45
+        Me.Button18.Text = "不输出"
+        Me.Button18.UseVisualStyleBackColor = True
+        Me.Button18.Visible = False
+        '
+        'Button16
+        '
+        Me.Button16.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button16.ForeColor = System.Drawing.Color.Black
+        Me.Button16.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button16.Location = New System.Drawing.Point(138, 195)
+        Me.Button16.Name = "Button16"
+        Me.Button16.Size = New System.Drawing.Size(38, 20)
+        Me.Button16.TabIndex = 45
+        Me.Button16.Text = "不输出"
+        Me.Button16.UseVisualStyleBackColor = True
+        Me.Button16.Visible = False
+        '
+        'Label80
+        '
+        Me.Label80.AutoSize = True
+        Me.Label80.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label80.Location = New System.Drawing.Point(200, 218)
+        Me.Label80.Name = "Label80"
+        Me.Label80.Size = New System.Drawing.Size(23, 14)
+        Me.Label80.TabIndex = 6
+        Me.Label80.Text = "10"
+        '
+        'Button14
+        '
+        Me.Button14.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button14.ForeColor = System.Drawing.Color.Black
+        Me.Button14.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button14.Location = New System.Drawing.Point(138, 173)
+        Me.Button14.Name = "Button14"
+        Me.Button14.Size = New System.Drawing.Size(38, 20)
+        Me.Button14.TabIndex = 45
+        Me.Button14.Text = "不输出"
+        Me.Button14.UseVisualStyleBackColor = True
+        Me.Button14.Visible = False
+        '
+        'Button12
+        '
+        Me.Button12.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button12.ForeColor = System.Drawing.Color.Black
+        Me.Button12.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button12.Location = New System.Drawing.Point(138, 151)
+        Me.Button12.Name = "Button12"
+        Me.Button12.Size = New System.Drawing.Size(38, 20)
+        Me.Button12.TabIndex = 45
+        Me.Button12.Text = "不输出"
+        Me.Button12.UseVisualStyleBackColor = True
+        Me.Button12.Visible = False
+        '
+        'Label79
+        '
+        Me.Label79.AutoSize = True
+        Me.Label79.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label79.Location = New System.Drawing.Point(201, 196)
+        Me.Label79.Name = "Label79"
+        Me.Label79.Size = New System.Drawing.Size(15, 14)
+        Me.Label79.TabIndex = 6
+        Me.Label79.Text = "9"
+        '
+        'Button10
+        '
+        Me.Button10.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button10.ForeColor = System.Drawing.Color.Black
+        Me.Button10.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button10.Location = New System.Drawing.Point(138, 129)
+        Me.Button10.Name = "Button10"
+        Me.Button10.Size = New System.Drawing.Size(38, 20)
+        Me.Button10.TabIndex = 45
+        Me.Button10.Text = "不输出"
+        Me.Button10.UseVisualStyleBackColor = True
+        Me.Button10.Visible = False
+        '
+        'Button21
+        '
+        Me.Button21.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button21.ForeColor = System.Drawing.Color.Black
+        Me.Button21.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button21.Location = New System.Drawing.Point(101, 261)
+        Me.Button21.Name = "Button21"
+        Me.Button21.Size = New System.Drawing.Size(38, 20)
+        Me.Button21.TabIndex = 44
+        Me.Button21.Text = "输出"
+        Me.Button21.UseVisualStyleBackColor = True
+        Me.Button21.Visible = False
+        '
+        'Label78
+        '
+        Me.Label78.AutoSize = True
+        Me.Label78.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label78.Location = New System.Drawing.Point(201, 175)
+        Me.Label78.Name = "Label78"
+        Me.Label78.Size = New System.Drawing.Size(15, 14)
+        Me.Label78.TabIndex = 6
+        Me.Label78.Text = "8"
+        '
+        'Button19
+        '
+        Me.Button19.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button19.ForeColor = System.Drawing.Color.Black
+        Me.Button19.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button19.Location = New System.Drawing.Point(101, 239)
+        Me.Button19.Name = "Button19"
+        Me.Button19.Size = New System.Drawing.Size(38, 20)
+        Me.Button19.TabIndex = 44
+        Me.Button19.Text = "输出"
+        Me.Button19.UseVisualStyleBackColor = True
+        Me.Button19.Visible = False
+        '
+        'Button17
+        '
+        Me.Button17.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button17.ForeColor = System.Drawing.Color.Black
+        Me.Button17.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button17.Location = New System.Drawing.Point(101, 217)
+        Me.Button17.Name = "Button17"
+        Me.Button17.Size = New System.Drawing.Size(38, 20)
+        Me.Button17.TabIndex = 44
+        Me.Button17.Text = "输出"
+        Me.Button17.UseVisualStyleBackColor = True
+        Me.Button17.Visible = False
+        '
+        'Label52
+        '
+        Me.Label52.AutoSize = True
+        Me.Label52.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label52.Location = New System.Drawing.Point(201, 152)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Size = New System.Drawing.Size(15, 14)
+        Me.Label52.TabIndex = 6
+        Me.Label52.Text = "7"
+        '
+        'Button15
+        '
+        Me.Button15.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button15.ForeColor = System.Drawing.Color.Black
+        Me.Button15.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button15.Location = New System.Drawing.Point(101, 195)
+        Me.Button15.Name = "Button15"
+        Me.Button15.Size = New System.Drawing.Size(38, 20)
+        Me.Button15.TabIndex = 44
+        Me.Button15.Text = "输出"
+        Me.Button15.UseVisualStyleBackColor = True
+        Me.Button15.Visible = False
+        '
+        'Button13
+        '
+        Me.Button13.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button13.ForeColor = System.Drawing.Color.Black
+        Me.Button13.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button13.Location = New System.Drawing.Point(101, 173)
+        Me.Button13.Name = "Button13"
+        Me.Button13.Size = New System.Drawing.Size(38, 20)
+        Me.Button13.TabIndex = 44
+        Me.Button13.Text = "输出"
+        Me.Button13.UseVisualStyleBackColor = True
+        Me.Button13.Visible = False
+        '
+        'Label51
+        '
+        Me.Label51.AutoSize = True
+        Me.Label51.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label51.Location = New System.Drawing.Point(201, 130)
+        Me.Label51.Name = "Label51"
+        Me.Label51.Size = New System.Drawing.Size(15, 14)
+        Me.Label51.TabIndex = 6
+        Me.Label51.Text = "6"
+        '
+        'Button11
+        '
+        Me.Button11.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button11.ForeColor = System.Drawing.Color.Black
+        Me.Button11.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button11.Location = New System.Drawing.Point(101, 151)
+        Me.Button11.Name = "Button11"
+        Me.Button11.Size = New System.Drawing.Size(38, 20)
+        Me.Button11.TabIndex = 44
+        Me.Button11.Text = "输出"
+        Me.Button11.UseVisualStyleBackColor = True
+        Me.Button11.Visible = False
+        '
+        'Button9
+        '
+        Me.Button9.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button9.ForeColor = System.Drawing.Color.Black
+        Me.Button9.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button9.Location = New System.Drawing.Point(101, 129)
+        Me.Button9.Name = "Button9"
+        Me.Button9.Size = New System.Drawing.Size(38, 20)
+        Me.Button9.TabIndex = 44
+        Me.Button9.Text = "输出"
+        Me.Button9.UseVisualStyleBackColor = True
+        Me.Button9.Visible = False
+        '
+        'Label50
+        '
+        Me.Label50.AutoSize = True
+        Me.Label50.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label50.Location = New System.Drawing.Point(201, 108)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Size = New System.Drawing.Size(15, 14)
+        Me.Label50.TabIndex = 6
+        Me.Label50.Text = "5"
+        '
+        'Button8
+        '
+        Me.Button8.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button8.ForeColor = System.Drawing.Color.Black
+        Me.Button8.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button8.Location = New System.Drawing.Point(138, 107)
+        Me.Button8.Name = "Button8"
+        Me.Button8.Size = New System.Drawing.Size(38, 20)
+        Me.Button8.TabIndex = 45
+        Me.Button8.Text = "不输出"
+        Me.Button8.UseVisualStyleBackColor = True
+        Me.Button8.Visible = False
+        '
+        'Button7
+        '
+        Me.Button7.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button7.ForeColor = System.Drawing.Color.Black
+        Me.Button7.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button7.Location = New System.Drawing.Point(101, 107)
+        Me.Button7.Name = "Button7"
+        Me.Button7.Size = New System.Drawing.Size(38, 20)
+        Me.Button7.TabIndex = 44
+        Me.Button7.Text = "输出"
+        Me.Button7.UseVisualStyleBackColor = True
+        Me.Button7.Visible = False
+        '
+        'Label49
+        '
+        Me.Label49.AutoSize = True
+        Me.Label49.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label49.Location = New System.Drawing.Point(201, 86)
+        Me.Label49.Name = "Label49"
+        Me.Label49.Size = New System.Drawing.Size(15, 14)
+        Me.Label49.TabIndex = 5
+        Me.Label49.Text = "4"
+        '
+        'Button6
+        '
+        Me.Button6.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button6.ForeColor = System.Drawing.Color.Black
+        Me.Button6.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button6.Location = New System.Drawing.Point(138, 85)
+        Me.Button6.Name = "Button6"
+        Me.Button6.Size = New System.Drawing.Size(38, 20)
+        Me.Button6.TabIndex = 45
+        Me.Button6.Text = "不输出"
+        Me.Button6.UseVisualStyleBackColor = True
+        Me.Button6.Visible = False
+        '
+        'Button5
+        '
+        Me.Button5.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button5.ForeColor = System.Drawing.Color.Black
+        Me.Button5.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button5.Location = New System.Drawing.Point(101, 85)
+        Me.Button5.Name = "Button5"
+        Me.Button5.Size = New System.Drawing.Size(38, 20)
+        Me.Button5.TabIndex = 44
+        Me.Button5.Text = "输出"
+        Me.Button5.UseVisualStyleBackColor = True
+        Me.Button5.Visible = False
+        '
+        'Label48
+        '
+        Me.Label48.AutoSize = True
+        Me.Label48.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label48.Location = New System.Drawing.Point(201, 64)
+        Me.Label48.Name = "Label48"
+        Me.Label48.Size = New System.Drawing.Size(15, 14)
+        Me.Label48.TabIndex = 4
+        Me.Label48.Text = "3"
+        '
+        'Button4
+        '
+        Me.Button4.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button4.ForeColor = System.Drawing.Color.Black
+        Me.Button4.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button4.Location = New System.Drawing.Point(138, 63)
+        Me.Button4.Name = "Button4"
+        Me.Button4.Size = New System.Drawing.Size(38, 20)
+        Me.Button4.TabIndex = 45
+        Me.Button4.Text = "不输出"
+        Me.Button4.UseVisualStyleBackColor = True
+        Me.Button4.Visible = False
+        '
+        'Label46
+        '
+        Me.Label46.AutoSize = True
+        Me.Label46.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label46.Location = New System.Drawing.Point(201, 20)
+        Me.Label46.Name = "Label46"
+        Me.Label46.Size = New System.Drawing.Size(15, 14)
+        Me.Label46.TabIndex = 2
+        Me.Label46.Text = "1"
+        '
+        'Label47
+        '
+        Me.Label47.AutoSize = True
+        Me.Label47.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label47.Location = New System.Drawing.Point(201, 41)
+        Me.Label47.Name = "Label47"
+        Me.Label47.Size = New System.Drawing.Size(15, 14)
+        Me.Label47.TabIndex = 3
+        Me.Label47.Text = "2"
+        '
+        'Button3
+        '
+        Me.Button3.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button3.ForeColor = System.Drawing.Color.Black
+        Me.Button3.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button3.Location = New System.Drawing.Point(101, 63)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(38, 20)
+        Me.Button3.TabIndex = 44
+        Me.Button3.Text = "输出"
+        Me.Button3.UseVisualStyleBackColor = True
+        Me.Button3.Visible = False
+        '
+        'Button2
+        '
+        Me.Button2.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button2.ForeColor = System.Drawing.Color.Black
+        Me.Button2.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button2.Location = New System.Drawing.Point(138, 41)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(38, 20)
+        Me.Button2.TabIndex = 45
+        Me.Button2.Text = "不输出"
+        Me.Button2.UseVisualStyleBackColor = True
+        Me.Button2.Visible = False
+        '
+        'Button1
+        '
+        Me.Button1.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Button1.ForeColor = System.Drawing.Color.Black
+        Me.Button1.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Button1.Location = New System.Drawing.Point(101, 41)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(38, 20)
+        Me.Button1.TabIndex = 44
+        Me.Button1.Text = "输出"
+        Me.Button1.UseVisualStyleBackColor = True
+        Me.Button1.Visible = False
+        '
+        'Btn_12
+        '
+        Me.Btn_12.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Btn_12.ForeColor = System.Drawing.Color.Black
+        Me.Btn_12.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Btn_12.Location = New System.Drawing.Point(138, 19)
+        Me.Btn_12.Name = "Btn_12"
+        Me.Btn_12.Size = New System.Drawing.Size(38, 20)
+        Me.Btn_12.TabIndex = 45
+        Me.Btn_12.Text = "不输出"
+        Me.Btn_12.UseVisualStyleBackColor = True
+        Me.Btn_12.Visible = False
+        '
+        'Btn_11
+        '
+        Me.Btn_11.Font = New System.Drawing.Font("宋体", 9.0!)
+        Me.Btn_11.ForeColor = System.Drawing.Color.Black
+        Me.Btn_11.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Btn_11.Location = New System.Drawing.Point(101, 19)
+        Me.Btn_11.Name = "Btn_11"
+        Me.Btn_11.Size = New System.Drawing.Size(38, 20)
+        Me.Btn_11.TabIndex = 44
+        Me.Btn_11.Text = "输出"
+        Me.Btn_11.UseVisualStyleBackColor = True
+        Me.Btn_11.Visible = False
+        '
+        'Panel2
+        '
+        Me.Panel2.Controls.Add(Me.PictureBox10)
+        Me.Panel2.Controls.Add(Me.PictureBox11)
+        Me.Panel2.Controls.Add(Me.PictureBox58)
+        Me.Panel2.Controls.Add(Me.PictureBox59)
+        Me.Panel2.Controls.Add(Me.PictureBox60)
+        Me.Panel2.Controls.Add(Me.PictureBox71)
+        Me.Panel2.Controls.Add(Me.PictureBox72)
+        Me.Panel2.Controls.Add(Me.PictureBox73)
+        Me.Panel2.Controls.Add(Me.PictureBox74)
+        Me.Panel2.Controls.Add(Me.PictureBox75)
+        Me.Panel2.Controls.Add(Me.PictureBox76)
+        Me.Panel2.Controls.Add(Me.PictureBox77)
+        Me.Panel2.Controls.Add(Me.PictureBox78)
+        Me.Panel2.Controls.Add(Me.PictureBox79)
+        Me.Panel2.Location = New System.Drawing.Point(176, 18)
+        Me.Panel2.Name = "Panel2"
+        Me.Panel2.Size = New System.Drawing.Size(23, 310)
+        Me.Panel2.TabIndex = 2
+        '
+        'PictureBox10
+        '
+        Me.PictureBox10.Image = CType(resources.GetObject("PictureBox10.Image"), System.Drawing.Image)
+        Me.PictureBox10.Location = New System.Drawing.Point(3, 289)
+        Me.PictureBox10.Name = "PictureBox10"
+        Me.PictureBox10.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox10.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox10.TabIndex = 1
+        Me.PictureBox10.TabStop = False
+        '
+        'PictureBox11
+        '
+        Me.PictureBox11.Image = CType(resources.GetObject("PictureBox11.Image"), System.Drawing.Image)
+        Me.PictureBox11.Location = New System.Drawing.Point(3, 268)
+        Me.PictureBox11.Name = "PictureBox11"
+        Me.PictureBox11.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox11.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox11.TabIndex = 1
+        Me.PictureBox11.TabStop = False
+        '
+        'PictureBox58
+        '
+        Me.PictureBox58.Image = CType(resources.GetObject("PictureBox58.Image"), System.Drawing.Image)
+        Me.PictureBox58.Location = New System.Drawing.Point(3, 246)
+        Me.PictureBox58.Name = "PictureBox58"
+        Me.PictureBox58.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox58.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox58.TabIndex = 1
+        Me.PictureBox58.TabStop = False
+        '
+        'PictureBox59
+        '
+        Me.PictureBox59.Image = CType(resources.GetObject("PictureBox59.Image"), System.Drawing.Image)
+        Me.PictureBox59.Location = New System.Drawing.Point(3, 224)
+        Me.PictureBox59.Name = "PictureBox59"
+        Me.PictureBox59.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox59.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox59.TabIndex = 1
+        Me.PictureBox59.TabStop = False
+        '
+        'PictureBox60
+        '
+        Me.PictureBox60.Image = CType(resources.GetObject("PictureBox60.Image"), System.Drawing.Image)
+        Me.PictureBox60.Location = New System.Drawing.Point(3, 201)
+        Me.PictureBox60.Name = "PictureBox60"
+        Me.PictureBox60.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox60.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox60.TabIndex = 1
+        Me.PictureBox60.TabStop = False
+        '
+        'PictureBox71
+        '
+        Me.PictureBox71.Image = CType(resources.GetObject("PictureBox71.Image"), System.Drawing.Image)
+        Me.PictureBox71.Location = New System.Drawing.Point(3, 179)
+        Me.PictureBox71.Name = "PictureBox71"
+        Me.PictureBox71.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox71.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox71.TabIndex = 1
+        Me.PictureBox71.TabStop = False
+        '
+        'PictureBox72
+        '
+        Me.PictureBox72.Image = CType(resources.GetObject("PictureBox72.Image"), System.Drawing.Image)
+        Me.PictureBox72.Location = New System.Drawing.Point(3, 158)
+        Me.PictureBox72.Name = "PictureBox72"
+        Me.PictureBox72.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox72.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox72.TabIndex = 1
+        Me.PictureBox72.TabStop = False
+        '
+        'PictureBox73
+        '
+        Me.PictureBox73.Image = CType(resources.GetObject("PictureBox73.Image"), System.Drawing.Image)
+        Me.PictureBox73.Location = New System.Drawing.Point(3, 135)
+        Me.PictureBox73.Name = "PictureBox73"
+        Me.PictureBox73.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox73.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox73.TabIndex = 1
+        Me.PictureBox73.TabStop = False
+        '
+        'PictureBox74
+        '
+        Me.PictureBox74.Image = CType(resources.GetObject("PictureBox74.Image"), System.Drawing.Image)
+        Me.PictureBox74.Location = New System.Drawing.Point(3, 113)
+        Me.PictureBox74.Name = "PictureBox74"
+        Me.PictureBox74.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox74.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox74.TabIndex = 1
+        Me.PictureBox74.TabStop = False
+        '
+        'PictureBox75
+        '
+        Me.PictureBox75.Image = CType(resources.GetObject("PictureBox75.Image"), System.Drawing.Image)
+        Me.PictureBox75.Location = New System.Drawing.Point(3, 91)
+        Me.PictureBox75.Name = "PictureBox75"
+        Me.PictureBox75.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox75.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox75.TabIndex = 1
+        Me.PictureBox75.TabStop = False
+        '
+        'PictureBox76
+        '
+        Me.PictureBox76.Image = CType(resources.GetObject("PictureBox76.Image"), System.Drawing.Image)
+        Me.PictureBox76.Location = New System.Drawing.Point(3, 69)
+        Me.PictureBox76.Name = "PictureBox76"
+        Me.PictureBox76.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox76.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox76.TabIndex = 1
+        Me.PictureBox76.TabStop = False
+        '
+        'PictureBox77
+        '
+        Me.PictureBox77.Image = CType(resources.GetObject("PictureBox77.Image"), System.Drawing.Image)
+        Me.PictureBox77.Location = New System.Drawing.Point(3, 47)
+        Me.PictureBox77.Name = "PictureBox77"
+        Me.PictureBox77.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox77.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox77.TabIndex = 1
+        Me.PictureBox77.TabStop = False
+        '
+        'PictureBox78
+        '
+        Me.PictureBox78.Image = CType(resources.GetObject("PictureBox78.Image"), System.Drawing.Image)
+        Me.PictureBox78.Location = New System.Drawing.Point(3, 25)
+        Me.PictureBox78.Name = "PictureBox78"
+        Me.PictureBox78.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox78.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox78.TabIndex = 1
+        Me.PictureBox78.TabStop = False
+        '
+        'PictureBox79
+        '
+        Me.PictureBox79.Image = CType(resources.GetObject("PictureBox79.Image"), System.Drawing.Image)
+        Me.PictureBox79.Location = New System.Drawing.Point(3, 3)
+        Me.PictureBox79.Name = "PictureBox79"
+        Me.PictureBox79.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox79.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox79.TabIndex = 1
+        Me.PictureBox79.TabStop = False
+        '
+        'Label83
+        '
+        Me.Label83.AutoSize = True
+        Me.Label83.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label83.Location = New System.Drawing.Point(9, 309)
+        Me.Label83.Name = "Label83"
+        Me.Label83.Size = New System.Drawing.Size(59, 12)
+        Me.Label83.TabIndex = 100
+        Me.Label83.Text = "N供电输出"
+        '
+        'Label32
+        '
+        Me.Label32.AutoSize = True
+        Me.Label32.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label32.Location = New System.Drawing.Point(8, 287)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(71, 12)
+        Me.Label32.TabIndex = 100
+        Me.Label32.Text = "L供电输出口"
+        '
+        'Label35
+        '
+        Me.Label35.AutoSize = True
+        Me.Label35.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label35.Location = New System.Drawing.Point(8, 265)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(89, 12)
+        Me.Label35.TabIndex = 100
+        Me.Label35.Text = "可编程输出口12"
+        '
+        'Label34
+        '
+        Me.Label34.AutoSize = True
+        Me.Label34.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label34.Location = New System.Drawing.Point(8, 243)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(89, 12)
+        Me.Label34.TabIndex = 100
+        Me.Label34.Text = "可编程输出口11"
+        '
+        'Label33
+        '
+        Me.Label33.AutoSize = True
+        Me.Label33.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label33.Location = New System.Drawing.Point(8, 221)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(89, 12)
+        Me.Label33.TabIndex = 100
+        Me.Label33.Text = "可编程输出口10"
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label19.Location = New System.Drawing.Point(8, 199)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(83, 12)
+        Me.Label19.TabIndex = 100
+        Me.Label19.Text = "可编程输出口9"
+        '
+        'Label18
+        '
+        Me.Label18.AutoSize = True
+        Me.Label18.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label18.Location = New System.Drawing.Point(8, 177)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(83, 12)
+        Me.Label18.TabIndex = 100
+        Me.Label18.Text = "可编程输出口8"
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label17.Location = New System.Drawing.Point(8, 155)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(83, 12)
+        Me.Label17.TabIndex = 100
+        Me.Label17.Text = "可编程输出口7"
+        '
+        'Label69
+        '
+        Me.Label69.AutoSize = True
+        Me.Label69.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label69.Location = New System.Drawing.Point(7, 133)
+        Me.Label69.Name = "Label69"
+        Me.Label69.Size = New System.Drawing.Size(83, 12)
+        Me.Label69.TabIndex = 100
+        Me.Label69.Text = "可编程输出口6"
+        '
+        'Label70
+        '
+        Me.Label70.AutoSize = True
+        Me.Label70.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label70.Location = New System.Drawing.Point(7, 111)
+        Me.Label70.Name = "Label70"
+        Me.Label70.Size = New System.Drawing.Size(83, 12)
+        Me.Label70.TabIndex = 100
+        Me.Label70.Text = "可编程输出口5"
+        '
+        'Label71
+        '
+        Me.Label71.AutoSize = True
+        Me.Label71.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label71.Location = New System.Drawing.Point(7, 89)
+        Me.Label71.Name = "Label71"
+        Me.Label71.Size = New System.Drawing.Size(83, 12)
+        Me.Label71.TabIndex = 100
+        Me.Label71.Text = "可编程输出口4"
+        '
+        'Label72
+        '
+        Me.Label72.AutoSize = True
+        Me.Label72.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label72.Location = New System.Drawing.Point(7, 67)
+        Me.Label72.Name = "Label72"
+        Me.Label72.Size = New System.Drawing.Size(83, 12)
+        Me.Label72.TabIndex = 100
+        Me.Label72.Text = "可编程输出口3"
+        '
+        'Label73
+        '
+        Me.Label73.AutoSize = True
+        Me.Label73.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label73.Location = New System.Drawing.Point(7, 45)
+        Me.Label73.Name = "Label73"
+        Me.Label73.Size = New System.Drawing.Size(83, 12)
+        Me.Label73.TabIndex = 100
+        Me.Label73.Text = "可编程输出口2"
+        '
+        'Label74
+        '
+        Me.Label74.AutoSize = True
+        Me.Label74.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label74.Location = New System.Drawing.Point(6, 23)
+        Me.Label74.Name = "Label74"
+        Me.Label74.Size = New System.Drawing.Size(83, 12)
+        Me.Label74.TabIndex = 100
+        Me.Label74.Text = "可编程输出口1"
+        '
+        'GroupBox3
+        '
+        Me.GroupBox3.Controls.Add(Me.Label45)
+        Me.GroupBox3.Controls.Add(Me.Label65)
+        Me.GroupBox3.Controls.Add(Me.Panel5)
+        Me.GroupBox3.Controls.Add(Me.Label44)
+        Me.GroupBox3.Controls.Add(Me.Label40)
+        Me.GroupBox3.Controls.Add(Me.Label60)
+        Me.GroupBox3.Controls.Add(Me.Label43)
+        Me.GroupBox3.Controls.Add(Me.Label61)
+        Me.GroupBox3.Controls.Add(Me.Label39)
+        Me.GroupBox3.Controls.Add(Me.Label42)
+        Me.GroupBox3.Controls.Add(Me.Label38)
+        Me.GroupBox3.Controls.Add(Me.Label37)
+        Me.GroupBox3.Controls.Add(Me.Label12)
+        Me.GroupBox3.Controls.Add(Me.Label36)
+        Me.GroupBox3.Controls.Add(Me.Label62)
+        Me.GroupBox3.Controls.Add(Me.Label11)
+        Me.GroupBox3.Controls.Add(Me.Label63)
+        Me.GroupBox3.Controls.Add(Me.Label64)
+        Me.GroupBox3.Controls.Add(Me.Label8)
+        Me.GroupBox3.Controls.Add(Me.Label7)
+        Me.GroupBox3.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.GroupBox3.Location = New System.Drawing.Point(394, 7)
+        Me.GroupBox3.Margin = New System.Windows.Forms.Padding(0)
+        Me.GroupBox3.Name = "GroupBox3"
+        Me.GroupBox3.Size = New System.Drawing.Size(215, 281)
+        Me.GroupBox3.TabIndex = 100
+        Me.GroupBox3.TabStop = False
+        Me.GroupBox3.Text = "输入口"
+        '
+        'Label45
+        '
+        Me.Label45.AutoSize = True
+        Me.Label45.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label45.Location = New System.Drawing.Point(189, 184)
+        Me.Label45.Name = "Label45"
+        Me.Label45.Size = New System.Drawing.Size(15, 14)
+        Me.Label45.TabIndex = 2
+        Me.Label45.Text = "8"
+        '
+        'Label65
+        '
+        Me.Label65.AutoSize = True
+        Me.Label65.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label65.Location = New System.Drawing.Point(6, 23)
+        Me.Label65.Name = "Label65"
+        Me.Label65.Size = New System.Drawing.Size(83, 12)
+        Me.Label65.TabIndex = 100
+        Me.Label65.Text = "可编程输入口1"
+        '
+        'Panel5
+        '
+        Me.Panel5.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.Panel5.Controls.Add(Me.PictureBox29)
+        Me.Panel5.Controls.Add(Me.PictureBox32)
+        Me.Panel5.Controls.Add(Me.PictureBox37)
+        Me.Panel5.Controls.Add(Me.PictureBox33)
+        Me.Panel5.Controls.Add(Me.PictureBox36)
+        Me.Panel5.Controls.Add(Me.PictureBox35)
+        Me.Panel5.Controls.Add(Me.PictureBox26)
+        Me.Panel5.Controls.Add(Me.PictureBox25)
+        Me.Panel5.Controls.Add(Me.PictureBox24)
+        Me.Panel5.Controls.Add(Me.PictureBox23)
+        Me.Panel5.Controls.Add(Me.PictureBox34)
+        Me.Panel5.Location = New System.Drawing.Point(144, 17)
+        Me.Panel5.Name = "Panel5"
+        Me.Panel5.Size = New System.Drawing.Size(39, 258)
+        Me.Panel5.TabIndex = 2
+        '
+        'PictureBox29
+        '
+        Me.PictureBox29.Image = My.Resources.Resources.开关_断
+        Me.PictureBox29.Location = New System.Drawing.Point(3, 237)
+        Me.PictureBox29.Name = "PictureBox29"
+        Me.PictureBox29.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox29.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox29.TabIndex = 1
+        Me.PictureBox29.TabStop = False
+        '
+        'PictureBox32
+        '
+        Me.PictureBox32.Image = My.Resources.Resources.开关_断
+        Me.PictureBox32.Location = New System.Drawing.Point(3, 213)
+        Me.PictureBox32.Name = "PictureBox32"
+        Me.PictureBox32.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox32.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox32.TabIndex = 1
+        Me.PictureBox32.TabStop = False
+        '
+        'PictureBox37
+        '
+        Me.PictureBox37.Image = My.Resources.Resources.开关_断
+        Me.PictureBox37.Location = New System.Drawing.Point(3, 3)
+        Me.PictureBox37.Name = "PictureBox37"
+        Me.PictureBox37.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox37.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox37.TabIndex = 1
+        Me.PictureBox37.TabStop = False
+        '
+        'PictureBox33
+        '
+        Me.PictureBox33.Image = My.Resources.Resources.开关_断
+        Me.PictureBox33.Location = New System.Drawing.Point(3, 189)
+        Me.PictureBox33.Name = "PictureBox33"
+        Me.PictureBox33.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox33.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox33.TabIndex = 1
+        Me.PictureBox33.TabStop = False
+        '
+        'PictureBox36
+        '
+        Me.PictureBox36.Image = My.Resources.Resources.开关_断
+        Me.PictureBox36.Location = New System.Drawing.Point(3, 27)
+        Me.PictureBox36.Name = "PictureBox36"
+        Me.PictureBox36.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox36.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox36.TabIndex = 1
+        Me.PictureBox36.TabStop = False
+        '
+        'PictureBox35
+        '
+        Me.PictureBox35.Image = My.Resources.Resources.开关_断
+        Me.PictureBox35.Location = New System.Drawing.Point(3, 51)
+        Me.PictureBox35.Name = "PictureBox35"
+        Me.PictureBox35.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox35.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox35.TabIndex = 1
+        Me.PictureBox35.TabStop = False
+        '
+        'PictureBox26
+        '
+        Me.PictureBox26.Image = My.Resources.Resources.开关_断
+        Me.PictureBox26.Location = New System.Drawing.Point(3, 165)
+        Me.PictureBox26.Name = "PictureBox26"
+        Me.PictureBox26.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox26.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox26.TabIndex = 1
+        Me.PictureBox26.TabStop = False
+        '
+        'PictureBox25
+        '
+        Me.PictureBox25.Image = My.Resources.Resources.开关_断
+        Me.PictureBox25.Location = New System.Drawing.Point(3, 143)
+        Me.PictureBox25.Name = "PictureBox25"
+        Me.PictureBox25.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox25.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox25.TabIndex = 1
+        Me.PictureBox25.TabStop = False
+        '
+        'PictureBox24
+        '
+        Me.PictureBox24.Image = My.Resources.Resources.开关_断
+        Me.PictureBox24.Location = New System.Drawing.Point(3, 121)
+        Me.PictureBox24.Name = "PictureBox24"
+        Me.PictureBox24.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox24.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox24.TabIndex = 1
+        Me.PictureBox24.TabStop = False
+        '
+        'PictureBox23
+        '
+        Me.PictureBox23.Image = My.Resources.Resources.开关_断
+        Me.PictureBox23.Location = New System.Drawing.Point(3, 99)
+        Me.PictureBox23.Name = "PictureBox23"
+        Me.PictureBox23.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox23.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox23.TabIndex = 1
+        Me.PictureBox23.TabStop = False
+        '
+        'PictureBox34
+        '
+        Me.PictureBox34.Image = My.Resources.Resources.开关_断
+        Me.PictureBox34.Location = New System.Drawing.Point(3, 75)
+        Me.PictureBox34.Name = "PictureBox34"
+        Me.PictureBox34.Size = New System.Drawing.Size(32, 16)
+        Me.PictureBox34.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox34.TabIndex = 1
+        Me.PictureBox34.TabStop = False
+        '
+        'Label44
+        '
+        Me.Label44.AutoSize = True
+        Me.Label44.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label44.Location = New System.Drawing.Point(189, 164)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(15, 14)
+        Me.Label44.TabIndex = 2
+        Me.Label44.Text = "7"
+        '
+        'Label40
+        '
+        Me.Label40.AutoSize = True
+        Me.Label40.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label40.Location = New System.Drawing.Point(7, 255)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(101, 12)
+        Me.Label40.TabIndex = 100
+        Me.Label40.Text = "QTIE开关合闸状态"
+        '
+        'Label60
+        '
+        Me.Label60.AutoSize = True
+        Me.Label60.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label60.Location = New System.Drawing.Point(6, 230)
+        Me.Label60.Name = "Label60"
+        Me.Label60.Size = New System.Drawing.Size(89, 12)
+        Me.Label60.TabIndex = 100
+        Me.Label60.Text = "S2开关合闸状态"
+        '
+        'Label43
+        '
+        Me.Label43.AutoSize = True
+        Me.Label43.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label43.Location = New System.Drawing.Point(189, 141)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(15, 14)
+        Me.Label43.TabIndex = 2
+        Me.Label43.Text = "6"
+        '
+        'Label61
+        '
+        Me.Label61.AutoSize = True
+        Me.Label61.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label61.Location = New System.Drawing.Point(7, 206)
+        Me.Label61.Name = "Label61"
+        Me.Label61.Size = New System.Drawing.Size(89, 12)
+        Me.Label61.TabIndex = 100
+        Me.Label61.Text = "S1开关合闸状态"
+        '
+        'Label39
+        '
+        Me.Label39.AutoSize = True
+        Me.Label39.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label39.Location = New System.Drawing.Point(6, 182)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(83, 12)
+        Me.Label39.TabIndex = 100
+        Me.Label39.Text = "可编程输入口8"
+        '
+        'Label42
+        '
+        Me.Label42.AutoSize = True
+        Me.Label42.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label42.Location = New System.Drawing.Point(189, 119)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(15, 14)
+        Me.Label42.TabIndex = 2
+        Me.Label42.Text = "5"
+        '
+        'Label38
+        '
+        Me.Label38.AutoSize = True
+        Me.Label38.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label38.Location = New System.Drawing.Point(6, 160)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(83, 12)
+        Me.Label38.TabIndex = 100
+        Me.Label38.Text = "可编程输入口7"
+        '
+        'Label37
+        '
+        Me.Label37.AutoSize = True
+        Me.Label37.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label37.Location = New System.Drawing.Point(7, 138)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(83, 12)
+        Me.Label37.TabIndex = 100
+        Me.Label37.Text = "可编程输入口6"
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label12.Location = New System.Drawing.Point(189, 95)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(15, 14)
+        Me.Label12.TabIndex = 2
+        Me.Label12.Text = "4"
+        '
+        'Label36
+        '
+        Me.Label36.AutoSize = True
+        Me.Label36.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label36.Location = New System.Drawing.Point(7, 116)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(83, 12)
+        Me.Label36.TabIndex = 100
+        Me.Label36.Text = "可编程输入口5"
+        '
+        'Label62
+        '
+        Me.Label62.AutoSize = True
+        Me.Label62.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label62.Location = New System.Drawing.Point(7, 95)
+        Me.Label62.Name = "Label62"
+        Me.Label62.Size = New System.Drawing.Size(83, 12)
+        Me.Label62.TabIndex = 100
+        Me.Label62.Text = "可编程输入口4"
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label11.Location = New System.Drawing.Point(189, 71)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(15, 14)
+        Me.Label11.TabIndex = 2
+        Me.Label11.Text = "3"
+        '
+        'Label63
+        '
+        Me.Label63.AutoSize = True
+        Me.Label63.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label63.Location = New System.Drawing.Point(7, 71)
+        Me.Label63.Name = "Label63"
+        Me.Label63.Size = New System.Drawing.Size(83, 12)
+        Me.Label63.TabIndex = 100
+        Me.Label63.Text = "可编程输入口3"
+        '
+        'Label64
+        '
+        Me.Label64.AutoSize = True
+        Me.Label64.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label64.Location = New System.Drawing.Point(7, 47)
+        Me.Label64.Name = "Label64"
+        Me.Label64.Size = New System.Drawing.Size(83, 12)
+        Me.Label64.TabIndex = 100
+        Me.Label64.Text = "可编程输入口2"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label8.Location = New System.Drawing.Point(189, 46)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(15, 14)
+        Me.Label8.TabIndex = 2
+        Me.Label8.Text = "2"
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Bold)
+        Me.Label7.Location = New System.Drawing.Point(189, 22)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(15, 14)
+        Me.Label7.TabIndex = 2
+        Me.Label7.Text = "1"
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.Panel3)
+        Me.GroupBox2.Controls.Add(Me.Label6)
+        Me.GroupBox2.Controls.Add(Me.Label5)
+        Me.GroupBox2.Controls.Add(Me.Label4)
+        Me.GroupBox2.Controls.Add(Me.Label3)
+        Me.GroupBox2.Controls.Add(Me.Label2)
+        Me.GroupBox2.Controls.Add(Me.Label1)
+        Me.GroupBox2.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.GroupBox2.Location = New System.Drawing.Point(8, 294)
+        Me.GroupBox2.Margin = New System.Windows.Forms.Padding(0)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(181, 175)
+        Me.GroupBox2.TabIndex = 100
+        Me.GroupBox2.TabStop = False
+        Me.GroupBox2.Text = "S1"
+        '
+        'Panel3
+        '
+        Me.Panel3.Controls.Add(Me.PictureBox6)
+        Me.Panel3.Controls.Add(Me.PictureBox5)
+        Me.Panel3.Controls.Add(Me.PictureBox4)
+        Me.Panel3.Controls.Add(Me.PictureBox3)
+        Me.Panel3.Controls.Add(Me.PictureBox2)
+        Me.Panel3.Controls.Add(Me.PictureBox1)
+        Me.Panel3.Location = New System.Drawing.Point(153, 18)
+        Me.Panel3.Name = "Panel3"
+        Me.Panel3.Size = New System.Drawing.Size(22, 148)
+        Me.Panel3.TabIndex = 2
+        '
+        'PictureBox6
+        '
+        Me.PictureBox6.Image = My.Resources.Resources.LED亮
+        Me.PictureBox6.Location = New System.Drawing.Point(3, 127)
+        Me.PictureBox6.Name = "PictureBox6"
+        Me.PictureBox6.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox6.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox6.TabIndex = 1
+        Me.PictureBox6.TabStop = False
+        Me.PictureBox6.Visible = False
+        '
+        'PictureBox5
+        '
+        Me.PictureBox5.Image = My.Resources.Resources.LED亮
+        Me.PictureBox5.Location = New System.Drawing.Point(3, 102)
+        Me.PictureBox5.Name = "PictureBox5"
+        Me.PictureBox5.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox5.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox5.TabIndex = 1
+        Me.PictureBox5.TabStop = False
+        Me.PictureBox5.Visible = False
+        '
+        'PictureBox4
+        '
+        Me.PictureBox4.Image = My.Resources.Resources.LED亮
+        Me.PictureBox4.Location = New System.Drawing.Point(3, 77)
+        Me.PictureBox4.Name = "PictureBox4"
+        Me.PictureBox4.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox4.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox4.TabIndex = 1
+        Me.PictureBox4.TabStop = False
+        Me.PictureBox4.Visible = False
+        '
+        'PictureBox3
+        '
+        Me.PictureBox3.Image = My.Resources.Resources.LED亮
+        Me.PictureBox3.Location = New System.Drawing.Point(3, 52)
+        Me.PictureBox3.Name = "PictureBox3"
+        Me.PictureBox3.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox3.TabIndex = 1
+        Me.PictureBox3.TabStop = False
+        Me.PictureBox3.Visible = False
+        '
+        'PictureBox2
+        '
+        Me.PictureBox2.Image = My.Resources.Resources.LED亮
+        Me.PictureBox2.Location = New System.Drawing.Point(3, 27)
+        Me.PictureBox2.Name = "PictureBox2"
+        Me.PictureBox2.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox2.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox2.TabIndex = 1
+        Me.PictureBox2.TabStop = False
+        Me.PictureBox2.Visible = False
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = My.Resources.Resources.LED亮
+        Me.PictureBox1.Location = New System.Drawing.Point(3, 2)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(16, 16)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox1.TabIndex = 1
+        Me.PictureBox1.TabStop = False
+        Me.PictureBox1.Visible = False
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label6.Location = New System.Drawing.Point(10, 151)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(29, 12)
+        Me.Label6.TabIndex = 100
+        Me.Label6.Text = "欠频"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label5.Location = New System.Drawing.Point(10, 126)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(29, 12)
+        Me.Label5.TabIndex = 100
+        Me.Label5.Text = "过频"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label4.Location = New System.Drawing.Point(10, 101)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(29, 12)
+        Me.Label4.TabIndex = 100
+        Me.Label4.Text = "逆相"
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label3.Location = New System.Drawing.Point(10, 76)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(29, 12)
+        Me.Label3.TabIndex = 100
+        Me.Label3.Text = "缺相"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label2.Location = New System.Drawing.Point(10, 51)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(53, 12)
+        Me.Label2.TabIndex = 100
+        Me.Label2.Text = "电压欠压"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label1.Location = New System.Drawing.Point(10, 26)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(53, 12)
+        Me.Label1.TabIndex = 100
+        Me.Label1.Text = "电压过高"
+        '
+        'CheckBox1
+        '
+        Me.CheckBox1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+                    Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.CheckBox1.AutoSize = True
+        Me.CheckBox1.Location = New System.Drawing.Point(369, -15)
+        Me.CheckBox1.Name = "CheckBox1"
+        Me.CheckBox1.Size = New System.Drawing.Size(78, 16)
+        Me.CheckBox1.TabIndex = 0
+        Me.CheckBox1.Text = "CheckBox1"
+        Me.CheckBox1.UseVisualStyleBackColor = True
+        '
+        'frmWatch_821
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(870, 698)
+        Me.Controls.Add(Me.Panel1)
+        Me.Controls.Add(Me.CheckBox1)
+        Me.Name = "frmWatch_821"
+        Me.Text = "frmWatch"
+        Me.Panel1.ResumeLayout(False)
+        Me.Panel11.ResumeLayout(False)
+        Me.Panel11.PerformLayout()
+        CType(Me.PictureBox70, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox67, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox66, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox65, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox64, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox63, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox69, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox68, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox62, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox49, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox27, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox31, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox47, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox55, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox9, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox61, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox38, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox57, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox50, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox51, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox52, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PicL4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PicL2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PicLed2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PicLed1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PicL3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PicL1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox48, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox4.ResumeLayout(False)
+        Me.GroupBox4.PerformLayout()
+        Me.GroupBox9.ResumeLayout(False)
+        Me.Panel10.ResumeLayout(False)
+        Me.Panel10.PerformLayout()
+        Me.GroupBox10.ResumeLayout(False)
+        Me.Panel8.ResumeLayout(False)
+        Me.Panel8.PerformLayout()
+        Me.GroupBox8.ResumeLayout(False)
+        Me.Panel9.ResumeLayout(False)
+        Me.Panel7.ResumeLayout(False)
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.Panel4.ResumeLayout(False)
+        Me.Panel4.PerformLayout()
+        CType(Me.PictureBox12, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox13, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox14, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox15, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox16, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox28, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox7.ResumeLayout(False)
+        Me.GroupBox7.PerformLayout()
+        Me.Panel2.ResumeLayout(False)
+        Me.Panel2.PerformLayout()
+        CType(Me.PictureBox10, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox11, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox58, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox59, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox60, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox71, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox72, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox73, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox74, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox75, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox76, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox77, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox78, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox79, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox3.ResumeLayout(False)
+        Me.GroupBox3.PerformLayout()
+        Me.Panel5.ResumeLayout(False)
+        Me.Panel5.PerformLayout()
+        CType(Me.PictureBox29, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox32, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox37, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox33, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox36, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox35, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox26, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox25, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox24, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox23, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox34, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox2.ResumeLayout(False)
+        Me.GroupBox2.PerformLayout()
+        Me.Panel3.ResumeLayout(False)
+        Me.Panel3.PerformLayout()
+        CType(Me.PictureBox6, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox4, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+End Class

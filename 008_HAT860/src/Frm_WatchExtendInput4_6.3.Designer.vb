@@ -1,0 +1,4 @@
+Partial Class Frm_WatchExtendInput4_6
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,153 @@
+Imports NorleNix.Common
+Partial Public Class Frm_WatchExtendOutput
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Refreshes all 48 outputs, three banks of 16 (A, B, C). Each output uses two neighbouring
+    ''' ConfigList entries: the even one holds the function shown in the label and is passed first
+    ''' to SetLedOutPut, and the odd one just below it is passed second. For example, output A1 uses
+    ''' entries 4 and 3, and A16 uses 34 and 33.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+
+        ' Or does not short-circuit, so all three conditions are evaluated every tick. Any one of
+        ' them greys every indicator. A name mismatch means the configuration does not describe
+        ' the connected controller, so its states would be lit against the wrong functions.
+        If ComData_Err Or Com_Err Or ContrMonitorName <> ContrConfigName Then
+
+            ' Each panel must contain only PictureBox controls. A For Each with a typed variable
+            ' casts every child, so any other control added to these panels throws
+            ' InvalidCastException here.
+            For Each P As PictureBox In Panel1.Controls
+                P.Image = My.Resources.LED_Gray
+            Next
+            For Each P As PictureBox In Panel2.Controls
+                P.Image = My.Resources.LED_Gray
+            Next
+            For Each P As PictureBox In Panel3.Controls
+                P.Image = My.Resources.LED_Gray
+            Next
+
+            ' Returning here updates only the indicators, so the labels keep whatever text they
+            ' last had. The first tick without an error rewrites both.
+            Exit Sub
+
+        End If
+
+        ' Bank A reads entry 4 + 2 × (n − 1) for output n, so A1 reads 4 and A16 reads 34. The
+        ' labels and the SetLedOutPut calls below must use the same even index for the same
+        ' output.
+        LabelOutA1.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(4).ModValue)
+        LabelOutA2.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(6).ModValue)
+        LabelOutA3.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(8).ModValue)
+        LabelOutA4.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(10).ModValue)
+        LabelOutA5.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(12).ModValue)
+        LabelOutA6.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(14).ModValue)
+        LabelOutA7.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(16).ModValue)
+        LabelOutA8.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(18).ModValue)
+        LabelOutA9.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(20).ModValue)
+        LabelOutA10.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(22).ModValue)
+        LabelOutA11.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(24).ModValue)
+        LabelOutA12.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(26).ModValue)
+        LabelOutA13.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(28).ModValue)
+        LabelOutA14.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(30).ModValue)
+        LabelOutA15.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(32).ModValue)
+        LabelOutA16.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(34).ModValue)
+
+        ' Bank B starts 40 entries after bank A: B1 reads 44 and B16 reads 74. Entries 35 to 42
+        ' are not read by this form.
+        LabelOutB1.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(44).ModValue)
+        LabelOutB2.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(46).ModValue)
+        LabelOutB3.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(48).ModValue)
+        LabelOutB4.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(50).ModValue)
+        LabelOutB5.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(52).ModValue)
+        LabelOutB6.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(54).ModValue)
+        LabelOutB7.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(56).ModValue)
+        LabelOutB8.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(58).ModValue)
+        LabelOutB9.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(60).ModValue)
+        LabelOutB10.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(62).ModValue)
+        LabelOutB11.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(64).ModValue)
+        LabelOutB12.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(66).ModValue)
+        LabelOutB13.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(68).ModValue)
+        LabelOutB14.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(70).ModValue)
+        LabelOutB15.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(72).ModValue)
+        LabelOutB16.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(74).ModValue)
+
+        ' Bank C starts another 40 entries on: C1 reads 84 and C16 reads 114. Entries 75 to 82 are
+        ' not read by this form.
+        LabelOutC1.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(84).ModValue)
+        LabelOutC2.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(86).ModValue)
+        LabelOutC3.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(88).ModValue)
+        LabelOutC4.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(90).ModValue)
+        LabelOutC5.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(92).ModValue)
+        LabelOutC6.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(94).ModValue)
+        LabelOutC7.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(96).ModValue)
+        LabelOutC8.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(98).ModValue)
+        LabelOutC9.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(100).ModValue)
+        LabelOutC10.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(102).ModValue)
+        LabelOutC11.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(104).ModValue)
+        LabelOutC12.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(106).ModValue)
+        LabelOutC13.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(108).ModValue)
+        LabelOutC14.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(110).ModValue)
+        LabelOutC15.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(112).ModValue)
+        LabelOutC16.Text = GetDisplayStr(Output_C, Output_TW, Output_E, BigConfig_4800.ConfigList(114).ModValue)
+
+        ' The third argument is fixed per bank: 17 for A, 18 for B and 19 for C. The fourth is the
+        ' output's position within the bank, 0 to 15, which is one less than the control's number
+        ' suffix. Moving an output to another index means changing both ConfigList indices, the
+        ' position and the PictureBox together.
+        SetLedOutPut(BigConfig_4800.ConfigList(4).ModValue, BigConfig_4800.ConfigList(3).ModValue, 17, 0, PictureBoxOutA1, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(6).ModValue, BigConfig_4800.ConfigList(5).ModValue, 17, 1, PictureBoxOutA2, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(8).ModValue, BigConfig_4800.ConfigList(7).ModValue, 17, 2, PictureBoxOutA3, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(10).ModValue, BigConfig_4800.ConfigList(9).ModValue, 17, 3, PictureBoxOutA4, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(12).ModValue, BigConfig_4800.ConfigList(11).ModValue, 17, 4, PictureBoxOutA5, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(14).ModValue, BigConfig_4800.ConfigList(13).ModValue, 17, 5, PictureBoxOutA6, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(16).ModValue, BigConfig_4800.ConfigList(15).ModValue, 17, 6, PictureBoxOutA7, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(18).ModValue, BigConfig_4800.ConfigList(17).ModValue, 17, 7, PictureBoxOutA8, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(20).ModValue, BigConfig_4800.ConfigList(19).ModValue, 17, 8, PictureBoxOutA9, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(22).ModValue, BigConfig_4800.ConfigList(21).ModValue, 17, 9, PictureBoxOutA10, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(24).ModValue, BigConfig_4800.ConfigList(23).ModValue, 17, 10, PictureBoxOutA11, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(26).ModValue, BigConfig_4800.ConfigList(25).ModValue, 17, 11, PictureBoxOutA12, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(28).ModValue, BigConfig_4800.ConfigList(27).ModValue, 17, 12, PictureBoxOutA13, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(30).ModValue, BigConfig_4800.ConfigList(29).ModValue, 17, 13, PictureBoxOutA14, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(32).ModValue, BigConfig_4800.ConfigList(31).ModValue, 17, 14, PictureBoxOutA15, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(34).ModValue, BigConfig_4800.ConfigList(33).ModValue, 17, 15, PictureBoxOutA16, True)
+
+        ' Same pattern with bank value 18, reading entries 43 to 74 in pairs.
+        SetLedOutPut(BigConfig_4800.ConfigList(44).ModValue, BigConfig_4800.ConfigList(43).ModValue, 18, 0, PictureBoxOutB1, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(46).ModValue, BigConfig_4800.ConfigList(45).ModValue, 18, 1, PictureBoxOutB2, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(48).ModValue, BigConfig_4800.ConfigList(47).ModValue, 18, 2, PictureBoxOutB3, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(50).ModValue, BigConfig_4800.ConfigList(49).ModValue, 18, 3, PictureBoxOutB4, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(52).ModValue, BigConfig_4800.ConfigList(51).ModValue, 18, 4, PictureBoxOutB5, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(54).ModValue, BigConfig_4800.ConfigList(53).ModValue, 18, 5, PictureBoxOutB6, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(56).ModValue, BigConfig_4800.ConfigList(55).ModValue, 18, 6, PictureBoxOutB7, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(58).ModValue, BigConfig_4800.ConfigList(57).ModValue, 18, 7, PictureBoxOutB8, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(60).ModValue, BigConfig_4800.ConfigList(59).ModValue, 18, 8, PictureBoxOutB9, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(62).ModValue, BigConfig_4800.ConfigList(61).ModValue, 18, 9, PictureBoxOutB10, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(64).ModValue, BigConfig_4800.ConfigList(63).ModValue, 18, 10, PictureBoxOutB11, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(66).ModValue, BigConfig_4800.ConfigList(65).ModValue, 18, 11, PictureBoxOutB12, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(68).ModValue, BigConfig_4800.ConfigList(67).ModValue, 18, 12, PictureBoxOutB13, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(70).ModValue, BigConfig_4800.ConfigList(69).ModValue, 18, 13, PictureBoxOutB14, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(72).ModValue, BigConfig_4800.ConfigList(71).ModValue, 18, 14, PictureBoxOutB15, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(74).ModValue, BigConfig_4800.ConfigList(73).ModValue, 18, 15, PictureBoxOutB16, True)
+
+        ' Same pattern with bank value 19, reading entries 83 to 114 in pairs.
+        SetLedOutPut(BigConfig_4800.ConfigList(84).ModValue, BigConfig_4800.ConfigList(83).ModValue, 19, 0, PictureBoxOutC1, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(86).ModValue, BigConfig_4800.ConfigList(85).ModValue, 19, 1, PictureBoxOutC2, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(88).ModValue, BigConfig_4800.ConfigList(87).ModValue, 19, 2, PictureBoxOutC3, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(90).ModValue, BigConfig_4800.ConfigList(89).ModValue, 19, 3, PictureBoxOutC4, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(92).ModValue, BigConfig_4800.ConfigList(91).ModValue, 19, 4, PictureBoxOutC5, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(94).ModValue, BigConfig_4800.ConfigList(93).ModValue, 19, 5, PictureBoxOutC6, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(96).ModValue, BigConfig_4800.ConfigList(95).ModValue, 19, 6, PictureBoxOutC7, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(98).ModValue, BigConfig_4800.ConfigList(97).ModValue, 19, 7, PictureBoxOutC8, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(100).ModValue, BigConfig_4800.ConfigList(99).ModValue, 19, 8, PictureBoxOutC9, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(102).ModValue, BigConfig_4800.ConfigList(101).ModValue, 19, 9, PictureBoxOutC10, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(104).ModValue, BigConfig_4800.ConfigList(103).ModValue, 19, 10, PictureBoxOutC11, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(106).ModValue, BigConfig_4800.ConfigList(105).ModValue, 19, 11, PictureBoxOutC12, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(108).ModValue, BigConfig_4800.ConfigList(107).ModValue, 19, 12, PictureBoxOutC13, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(110).ModValue, BigConfig_4800.ConfigList(109).ModValue, 19, 13, PictureBoxOutC14, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(112).ModValue, BigConfig_4800.ConfigList(111).ModValue, 19, 14, PictureBoxOutC15, True)
+        SetLedOutPut(BigConfig_4800.ConfigList(114).ModValue, BigConfig_4800.ConfigList(113).ModValue, 19, 15, PictureBoxOutC16, True)
+
+    End Sub
+End Class

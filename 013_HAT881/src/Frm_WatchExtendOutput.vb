@@ -1,0 +1,25 @@
+Imports NorleNix.Common.ComCmd
+
+Partial Public Class Frm_WatchExtendOutput
+    Inherits System.Windows.Forms.Form
+
+    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Switches off the configuration monitoring that Load switched on, so it does not stay on
+        ' after the window is gone.
+        RMonitorConfig = False
+        Me.Timer1.Enabled = False
+    End Sub
+
+    Private Sub Frm_ModuleInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Monitoring is switched on before the timer is enabled and before the first refresh runs.
+        RMonitorConfig = True
+        OnCommunicationSet = False
+        Me.Timer1.Enabled = True
+
+        ' Runs one refresh straight away so the indicators show current states on opening instead
+        ' of staying blank until the first timer interval elapses.
+        Timer1_Tick(sender, e)
+
+        Call Linguister()
+    End Sub
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmWatch880
+   Inherits System.Windows.Forms.Form
+
+   Friend WithEvents PictureBox30 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox29 As System.Windows.Forms.PictureBox
+   Friend WithEvents PicLed3 As System.Windows.Forms.PictureBox
+   Friend WithEvents PicLed1 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox21 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox20 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox19 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox25 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox26 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox56 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox24 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox23 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox22 As System.Windows.Forms.PictureBox
+   Friend WithEvents PM1 As System.Windows.Forms.PictureBox
+   Friend WithEvents PM2 As System.Windows.Forms.PictureBox
+   Friend WithEvents PB2 As System.Windows.Forms.PictureBox
+   Friend WithEvents PB1 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox69 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBox68 As System.Windows.Forms.PictureBox
+   Friend WithEvents Led1 As System.Windows.Forms.PictureBox
+   Friend WithEvents LedB2 As System.Windows.Forms.PictureBox
+   Friend WithEvents LedB1 As System.Windows.Forms.PictureBox
+   Friend WithEvents Led2 As System.Windows.Forms.PictureBox
+   Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+   Friend WithEvents ButtonG2Stop As System.Windows.Forms.Button
+   Friend WithEvents ButtonG2Start As System.Windows.Forms.Button
+   Friend WithEvents LabelOut12 As System.Windows.Forms.Label
+   Friend WithEvents LabelOut11 As System.Windows.Forms.Label
+   Friend WithEvents BtnB_12 As System.Windows.Forms.Button
+   Friend WithEvents BtnB_11 As System.Windows.Forms.Button
+   Friend WithEvents BtnA_12 As System.Windows.Forms.Button
+   Friend WithEvents BtnA_11 As System.Windows.Forms.Button
+   Friend WithEvents PictureBoxOut12 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBoxOut11 As System.Windows.Forms.PictureBox
+   Friend WithEvents GroupBoxBypass As System.Windows.Forms.GroupBox
+   Friend WithEvents GroupBoxMain As System.Windows.Forms.GroupBox
+   Friend WithEvents ButtonM1 As System.Windows.Forms.Button
+   Friend WithEvents ButtonM2 As System.Windows.Forms.Button
+   Friend WithEvents ButtonMO As System.Windows.Forms.Button
+   Friend WithEvents ButtonMB As System.Windows.Forms.Button
+   Friend WithEvents PictureBoxIn12 As System.Windows.Forms.PictureBox
+   Friend WithEvents PictureBoxIn11 As System.Windows.Forms.PictureBox
+   Friend WithEvents LabelIn12 As System.Windows.Forms.Label
+   Friend WithEvents LabelIn11 As System.Windows.Forms.Label
+   Friend WithEvents LabelIn10 As System.Windows.Forms.Label
+   Friend WithEvents LabelIn9 As System.Windows.Forms.Label
+   Friend WithEvents BtnB_13 As System.Windows.Forms.Button
+   Friend WithEvents BtnA_13 As System.Windows.Forms.Button
+   Friend WithEvents LabelOut13 As System.Windows.Forms.Label
+   Friend WithEvents PictureBoxOut13 As System.Windows.Forms.PictureBox
+   Friend WithEvents Label95 As System.Windows.Forms.Label
+End Class
