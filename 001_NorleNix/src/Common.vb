@@ -604,7 +604,7 @@ Public Class LanguageHelper
     End Function
 
 
-    Private Shared Sub ApplyResouce(ByVal control As Control, ByVal res As ComponentModel.ComponentResourceManager)
+    Private Shared Sub ApplyResouce(ByVal control As Control, ByVal res As System.ComponentModel.ComponentResourceManager)
         ' Recurses through nested containers. ToolStrip items are not in Controls, so they get a
         ' separate pass below.
         For Each ctl As Control In control.Controls
@@ -618,7 +618,7 @@ Public Class LanguageHelper
         Next
     End Sub
 
-    Private Shared Sub ApplyResouce(ByVal toolstrip As ToolStrip, ByVal resources As ComponentModel.ComponentResourceManager)
+    Private Shared Sub ApplyResouce(ByVal toolstrip As ToolStrip, ByVal resources As System.ComponentModel.ComponentResourceManager)
         If toolstrip.Items.Count > 0 Then
             For Each item As ToolStripItem In toolstrip.Items
                 ApplyResouce(item, resources)
@@ -628,7 +628,7 @@ Public Class LanguageHelper
     ''' <summary>
     ''' 递归处理toolstrip项的语言，包括各层子项
     ''' </summary>
-    Private Shared Sub ApplyResouce(ByVal item As ToolStripItem, ByVal resources As ComponentModel.ComponentResourceManager)
+    Private Shared Sub ApplyResouce(ByVal item As ToolStripItem, ByVal resources As System.ComponentModel.ComponentResourceManager)
         resources.ApplyResources(item, item.Name)
 
         ' Recurses into drop-down items to any depth, so nested submenu entries are translated
