@@ -87,7 +87,7 @@ Public Class Common
     Public Shared Com_Refresh As Boolean = False
     Public Shared ComData_Err As Boolean = True
 
-    Public Shared COM As IO.Ports.SerialPort
+    Public Shared COM As New IO.Ports.SerialPort
 
     Public Shared ReadContrName As Boolean = False
     Public Shared ContrConfigName As String

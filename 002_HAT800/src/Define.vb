@@ -24,15 +24,11 @@ Module Define
     End Structure
     Public BitData(11) As UShort
     Public GetName() As String
-    Public COM As New System.IO.Ports.SerialPort
     Public InData() As UShort
-    Public CancelFlag As Byte = 1
     Public JZCSData() As UShort '校准参数
     Public JZSJData() As UShort '校准时间
     Public JZDataBuf() As UShort '校准控制器数据使用
     Public JZFFFFEnable As Boolean = False
-    Public ModuleData(18) As UShort
-    Public WriteModaddr As Byte = 0
 
 #Region "---------------------运行信息枚举---------------------"
     ''' <summary>

@@ -762,6 +762,31 @@ Module Enums
         自定义组合6与输出有效类型
         自定义组合6与输出内容
         总数
+        'ModConfig 中第 n 个输出口设置的下标（监控画面按此显示遥控输出按钮）
+        可编程输出1 = PY_Output + 输出口1设置
+        可编程输出2 = PY_Output + 输出口2设置
+        可编程输出3 = PY_Output + 输出口3设置
+        可编程输出4 = PY_Output + 输出口4设置
+        可编程输出5 = PY_Output + 输出口5设置
+        可编程输出6 = PY_Output + 输出口6设置
+        可编程输出7 = PY_Output + 输出口7设置
+        可编程输出8 = PY_Output + 输出口8设置
+        可编程输出9 = PY_Output + 输出口9设置
+        可编程输出10 = PY_Output + 输出口10设置
+        可编程输出11 = PY_Output + 输出口11设置
+        可编程输出12 = PY_Output + 输出口12设置
+        PARAM833_OUT_ID28_S1_MainSwitch_OnOff_Output = 可编程输出1
+        PARAM833_OUT_ID29_S2_MainSwitch_OnOff_Output = 可编程输出2
+        PARAM833_OUT_ID30_S3_MainSwitch_OnOff_Output = 可编程输出3
+        PARAM833_OUT_ID31_S1_GenCtrStart_Output = 可编程输出4
+        PARAM833_OUT_ID32_S1_GenCtrStop_Output = 可编程输出5
+        PARAM833_OUT_ID33_S2_GenCtrStart_Output = 可编程输出6
+        PARAM833_OUT_ID35_S3_GenCtrStart_S3_GenCtrStop_Output = 可编程输出7
+        PARAM833_OUT_ID36_Alarm_Mute_Output = 可编程输出8
+        PARAM833_OUT_ID37_Alarm_Reset_Output = 可编程输出9
+        PARAM833_OUT_ID38_Lamp_Test_Output = 可编程输出10
+        PARAM833_OUT_ID39_Button_Lock_Output = 可编程输出11
+        PARAM833_OUT_ID40_Button_Enable_Output = 可编程输出12
     End Enum
     ''' <summary>
     ''' 30 members equal PY_Total − PY_Module, so this block closes the 256-word buffer.

@@ -24,7 +24,7 @@ Partial Public Class FrmMain
     ''' serial-read state. Choosing Cancel changes nothing.
     ''' </summary>
     Private Sub HAT880ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT880ToolStripMenuItem.Click, HAT880ToolStripMenuItem1.Click
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
             ' The open Common.fr is closed before CurrentContr is replaced.
@@ -57,7 +57,7 @@ Partial Public Class FrmMain
         End If
     End Sub
     Private Sub HAT820ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT820ToolStripMenuItem.Click, HAT820ToolStripMenuItem1.Click
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
             If Not Common.fr Is Nothing Then
@@ -82,7 +82,7 @@ Partial Public Class FrmMain
 
 
     Private Sub HAT820SToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT820SToolStripMenuItem.Click, HAT820sToolStripMenuItem1.Click
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
 
@@ -108,7 +108,7 @@ Partial Public Class FrmMain
 
 
     Private Sub HAT880SToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT880SToolStripMenuItem.Click, HAT880SToolStripMenuItem1.Click
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
 
@@ -134,7 +134,7 @@ Partial Public Class FrmMain
 
 
     Private Sub HAT828ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT828ToolStripMenuItem.Click, HAT828ToolStripMenuItem1.Click
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
 
@@ -158,7 +158,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub HAT860S01ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT860S01ToolStripMenuItem.Click, HAT860S01ToolStripMenuItem1.Click
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
 
@@ -183,7 +183,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub HAT860ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT860ToolStripMenuItem.Click, HAT860ToolStripMenuItem1.Click
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
             If Not Common.fr Is Nothing Then
@@ -203,8 +203,8 @@ Partial Public Class FrmMain
             WorkNum = 0
         End If
     End Sub
-    Private Sub HAT860SToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+    Private Sub HAT860SToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT860SToolStripMenuItem.Click
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
             打印PToolStripMenuItem.Visible = False
             If Not Common.fr Is Nothing Then
                 Common.fr.Close()
@@ -223,8 +223,8 @@ Partial Public Class FrmMain
             WorkNum = 0
         End If
     End Sub
-    Private Sub HAT881ToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+    Private Sub HAT881ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT881ToolStripMenuItem.Click, HAT881ToolStripMenuItem1.Click
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
             If Not Common.fr Is Nothing Then
@@ -283,7 +283,7 @@ Partial Public Class FrmMain
 
 
     Private Sub HAT835ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT835ToolStripMenuItem.Click, HAT835ToolStripMenuItem1.Click
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
             打印PToolStripMenuItem.Visible = False
             If Not Common.fr Is Nothing Then
                 Common.fr.Close()
@@ -302,8 +302,8 @@ Partial Public Class FrmMain
             WorkNum = 0
         End If
     End Sub
-    Private Sub HAT835SToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+    Private Sub HAT835SToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT835SToolStripMenuItem.Click
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
             打印PToolStripMenuItem.Visible = False
             If Not Common.fr Is Nothing Then
                 Common.fr.Close()
@@ -323,9 +323,9 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub HAT861ToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HAT861ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT861ToolStripMenuItem.Click, HAT861ToolStripMenuItem1.Click
         'HMAT821
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
             If Not Common.fr Is Nothing Then
@@ -363,7 +363,7 @@ Partial Public Class FrmMain
         debugPrint("@@@@@@@@@@@@切换Parity为" & _Parity, False)
     End Sub
 
-    Private Sub ToolStripComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ToolStripComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ToolStripComboBox3.SelectedIndexChanged
         ' The list index is offset by one, so the first entry gives 1 stop bit. With no selection,
         ' SelectedIndex is -1 and this stores 0.
         _StopBits = ToolStripComboBox3.SelectedIndex + 1
@@ -427,10 +427,10 @@ Partial Public Class FrmMain
 
     End Sub
 
-    Private Sub HAT861SToolStripMenuItem_Click(sender As Object, e As EventArgs)
+    Private Sub HAT861SToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT861SToolStripMenuItem.Click
         'HMAT821
 
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
             If Not Common.fr Is Nothing Then
@@ -455,8 +455,8 @@ Partial Public Class FrmMain
         End If
     End Sub
 
-    Private Sub HAT820SIToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        If MsgBox(Common.Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Common.Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
+    Private Sub HAT820SIToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles HAT820SIToolStripMenuItem.Click
+        If MsgBox(Info(Parameter.info_Text.新建), MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.Critical, Info(Parameter.info_Text.警告)) = MsgBoxResult.Ok Then
 
             打印PToolStripMenuItem.Visible = False
 

@@ -24,12 +24,12 @@ Partial Class Frm_Delay
   Private Sub InitializeComponent()
     Me.GroupBox1 = New System.Windows.Forms.GroupBox()
     Me.FlowLayoutPanel1 = New System.Windows.Forms.FlowLayoutPanel()
-    Me.EditConfig_1 = New HAT800.EditConfig_()
-    Me.EditConfig_2 = New HAT800.EditConfig_()
-    Me.EditConfig_3 = New HAT800.EditConfig_()
-    Me.EditConfig_4 = New HAT800.EditConfig_()
-    Me.EditConfig_5 = New HAT800.EditConfig_()
-    Me.EditConfig_6 = New HAT800.EditConfig_()
+    Me.EditConfig_1 = New UserControl.EditConfig_()
+    Me.EditConfig_2 = New UserControl.EditConfig_()
+    Me.EditConfig_3 = New UserControl.EditConfig_()
+    Me.EditConfig_4 = New UserControl.EditConfig_()
+    Me.EditConfig_5 = New UserControl.EditConfig_()
+    Me.EditConfig_6 = New UserControl.EditConfig_()
     Me.GroupBox1.SuspendLayout()
     Me.FlowLayoutPanel1.SuspendLayout()
     Me.SuspendLayout()
@@ -76,7 +76,7 @@ Partial Class Frm_Delay
     Me.EditConfig_1.CUnit = "s"
     Me.EditConfig_1.CValue = 100
     Me.EditConfig_1.CView = "CView"
-    Me.EditConfig_1.CViewStyle = HAT800.EditConfig_.CVType.显示时间
+    Me.EditConfig_1.CViewStyle = UserControl.EditConfig_.CVType.显示时间
     Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
     Me.EditConfig_1.Location = New System.Drawing.Point(5, 0)
     Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(0)
@@ -98,7 +98,7 @@ Partial Class Frm_Delay
     Me.EditConfig_2.CUnit = "s"
     Me.EditConfig_2.CValue = 30
     Me.EditConfig_2.CView = "CView"
-    Me.EditConfig_2.CViewStyle = HAT800.EditConfig_.CVType.显示时间
+    Me.EditConfig_2.CViewStyle = UserControl.EditConfig_.CVType.显示时间
     Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
     Me.EditConfig_2.Location = New System.Drawing.Point(5, 29)
     Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(0)
@@ -120,7 +120,7 @@ Partial Class Frm_Delay
     Me.EditConfig_3.CUnit = "s"
     Me.EditConfig_3.CValue = 30
     Me.EditConfig_3.CView = "CView"
-    Me.EditConfig_3.CViewStyle = HAT800.EditConfig_.CVType.显示时间
+    Me.EditConfig_3.CViewStyle = UserControl.EditConfig_.CVType.显示时间
     Me.EditConfig_3.Font = New System.Drawing.Font("宋体", 9.0!)
     Me.EditConfig_3.Location = New System.Drawing.Point(5, 58)
     Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(0)
@@ -142,7 +142,7 @@ Partial Class Frm_Delay
     Me.EditConfig_4.CUnit = "s"
     Me.EditConfig_4.CValue = 30
     Me.EditConfig_4.CView = "CView"
-    Me.EditConfig_4.CViewStyle = HAT800.EditConfig_.CVType.显示时间
+    Me.EditConfig_4.CViewStyle = UserControl.EditConfig_.CVType.显示时间
     Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 9.0!)
     Me.EditConfig_4.Location = New System.Drawing.Point(5, 87)
     Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(0)
@@ -164,7 +164,7 @@ Partial Class Frm_Delay
     Me.EditConfig_5.CUnit = "s"
     Me.EditConfig_5.CValue = 30
     Me.EditConfig_5.CView = "CView"
-    Me.EditConfig_5.CViewStyle = HAT800.EditConfig_.CVType.显示时间
+    Me.EditConfig_5.CViewStyle = UserControl.EditConfig_.CVType.显示时间
     Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
     Me.EditConfig_5.Location = New System.Drawing.Point(5, 116)
     Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(0)
@@ -186,7 +186,7 @@ Partial Class Frm_Delay
     Me.EditConfig_6.CUnit = "s"
     Me.EditConfig_6.CValue = 30
     Me.EditConfig_6.CView = "CView"
-    Me.EditConfig_6.CViewStyle = HAT800.EditConfig_.CVType.显示时间
+    Me.EditConfig_6.CViewStyle = UserControl.EditConfig_.CVType.显示时间
     Me.EditConfig_6.Font = New System.Drawing.Font("宋体", 9.0!)
     Me.EditConfig_6.Location = New System.Drawing.Point(5, 145)
     Me.EditConfig_6.Margin = New System.Windows.Forms.Padding(0)
@@ -208,11 +208,11 @@ Partial Class Frm_Delay
 
   End Sub
   Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-  Friend WithEvents EditConfig_1 As HAT800.EditConfig_
-  Friend WithEvents EditConfig_2 As HAT800.EditConfig_
-  Friend WithEvents EditConfig_3 As HAT800.EditConfig_
-  Friend WithEvents EditConfig_4 As HAT800.EditConfig_
-  Friend WithEvents EditConfig_6 As HAT800.EditConfig_
-  Friend WithEvents EditConfig_5 As HAT800.EditConfig_
+  Friend WithEvents EditConfig_1 As UserControl.EditConfig_
+  Friend WithEvents EditConfig_2 As UserControl.EditConfig_
+  Friend WithEvents EditConfig_3 As UserControl.EditConfig_
+  Friend WithEvents EditConfig_4 As UserControl.EditConfig_
+  Friend WithEvents EditConfig_6 As UserControl.EditConfig_
+  Friend WithEvents EditConfig_5 As UserControl.EditConfig_
   Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
 End Class

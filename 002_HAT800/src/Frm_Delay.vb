@@ -68,7 +68,7 @@ Public Class Frm_Delay
   End Sub
 
   Private Sub Linguister()
-    If NorleNix.Common.Language = Common._Language.Chinese_Simpified Then
+    If NorleNix.Common.Language = Common._Language.简体中文 Then
 
 
       GroupBox1.Text = "交流电延时"
@@ -80,7 +80,7 @@ Public Class Frm_Delay
       EditConfig_5.CName = "S3电压正常延时"
       EditConfig_6.CName = "S3电压异常延时"
 
-    ElseIf NorleNix.Common.Language = Common._Language.Chinese_Traditional Then
+    ElseIf NorleNix.Common.Language = Common._Language.繁体中文 Then
 
 
       GroupBox1.Text = "交流電延時"

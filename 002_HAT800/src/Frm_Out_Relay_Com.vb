@@ -79,7 +79,7 @@ Public Class Frm_Out_Relay_Com
             ComboBox10.Items.AddRange(OutputAndAV_C)
             ComboBox12.Items.AddRange(OutputAndAV_C)
 
-        ElseIf Language = _Language.繁體中文 Then
+        ElseIf Language = _Language.繁体中文 Then
             Me.GroupBox3.Text = "自定義組合輸出配置內容"
             ComboBox1.Items.AddRange(output_XXX_TW)
             ComboBox3.Items.AddRange(output_XXX_TW)

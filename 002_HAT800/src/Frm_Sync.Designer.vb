@@ -43,11 +43,11 @@ Partial Class Frm_Sync
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.Panel8 = New System.Windows.Forms.Panel()
         Me.CheckBox5 = New System.Windows.Forms.CheckBox()
-        Me.EditConfig_1 = New HAT800.EditConfig_()
-        Me.EditConfig_5 = New HAT800.EditConfig_()
-        Me.EditConfig_4 = New HAT800.EditConfig_()
-        Me.EditConfig_3 = New HAT800.EditConfig_()
-        Me.EditConfig_2 = New HAT800.EditConfig_()
+        Me.EditConfig_1 = New UserControl.EditConfig_()
+        Me.EditConfig_5 = New UserControl.EditConfig_()
+        Me.EditConfig_4 = New UserControl.EditConfig_()
+        Me.EditConfig_3 = New UserControl.EditConfig_()
+        Me.EditConfig_2 = New UserControl.EditConfig_()
         Me.GroupBox2.SuspendLayout()
         Me.Panel3.SuspendLayout()
         Me.FlowLayoutPanel1.SuspendLayout()
@@ -297,7 +297,7 @@ Partial Class Frm_Sync
         Me.EditConfig_1.CUnit = "V"
         Me.EditConfig_1.CValue = CType(1, Long)
         Me.EditConfig_1.CView = "CView"
-        Me.EditConfig_1.CViewStyle = HAT800.EditConfig_.CVType.正常显示
+        Me.EditConfig_1.CViewStyle = UserControl.EditConfig_.CVType.正常显示
         Me.EditConfig_1.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_1.Location = New System.Drawing.Point(10, 210)
         Me.EditConfig_1.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -321,7 +321,7 @@ Partial Class Frm_Sync
         Me.EditConfig_5.CUnit = "s"
         Me.EditConfig_5.CValue = CType(1, Long)
         Me.EditConfig_5.CView = "CView"
-        Me.EditConfig_5.CViewStyle = HAT800.EditConfig_.CVType.正常显示
+        Me.EditConfig_5.CViewStyle = UserControl.EditConfig_.CVType.正常显示
         Me.EditConfig_5.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_5.Location = New System.Drawing.Point(10, 239)
         Me.EditConfig_5.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -345,7 +345,7 @@ Partial Class Frm_Sync
         Me.EditConfig_4.CUnit = "s"
         Me.EditConfig_4.CValue = CType(1, Long)
         Me.EditConfig_4.CView = "CView"
-        Me.EditConfig_4.CViewStyle = HAT800.EditConfig_.CVType.显示时间
+        Me.EditConfig_4.CViewStyle = UserControl.EditConfig_.CVType.显示时间
         Me.EditConfig_4.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_4.Location = New System.Drawing.Point(10, 268)
         Me.EditConfig_4.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -369,7 +369,7 @@ Partial Class Frm_Sync
         Me.EditConfig_3.CUnit = "°"
         Me.EditConfig_3.CValue = CType(1, Long)
         Me.EditConfig_3.CView = "CView"
-        Me.EditConfig_3.CViewStyle = HAT800.EditConfig_.CVType.正常显示
+        Me.EditConfig_3.CViewStyle = UserControl.EditConfig_.CVType.正常显示
         Me.EditConfig_3.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_3.Location = New System.Drawing.Point(10, 297)
         Me.EditConfig_3.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -393,7 +393,7 @@ Partial Class Frm_Sync
         Me.EditConfig_2.CUnit = "Hz"
         Me.EditConfig_2.CValue = CType(50, Long)
         Me.EditConfig_2.CView = "CView"
-        Me.EditConfig_2.CViewStyle = HAT800.EditConfig_.CVType.正常显示
+        Me.EditConfig_2.CViewStyle = UserControl.EditConfig_.CVType.正常显示
         Me.EditConfig_2.Font = New System.Drawing.Font("宋体", 9.0!)
         Me.EditConfig_2.Location = New System.Drawing.Point(10, 326)
         Me.EditConfig_2.Margin = New System.Windows.Forms.Padding(10, 0, 0, 0)
@@ -436,11 +436,11 @@ Partial Class Frm_Sync
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
-    Friend WithEvents EditConfig_1 As HAT800.EditConfig_
-    Friend WithEvents EditConfig_2 As HAT800.EditConfig_
-    Friend WithEvents EditConfig_3 As HAT800.EditConfig_
-    Friend WithEvents EditConfig_4 As HAT800.EditConfig_
-    Friend WithEvents EditConfig_5 As HAT800.EditConfig_
+    Friend WithEvents EditConfig_1 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_2 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_3 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_4 As UserControl.EditConfig_
+    Friend WithEvents EditConfig_5 As UserControl.EditConfig_
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents CheckBox4 As System.Windows.Forms.CheckBox

@@ -16,9 +16,9 @@ Public Class Frm_Sync
         Linguister()
         ' The lists must be filled before ReadValue sets SelectedIndex, which is why this comes
         ' before ReadValue in Load.
-        If Common.Language = Common._Language.CHN Then
+        If Common.Language = Common._Language.简体中文 Then
             ComboBox1.Items.AddRange(Parameter.BreakAction_C)
-        ElseIf Common.Language = Common._Language.CHT Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             ComboBox1.Items.AddRange(Parameter.BreakAction_TW)
         Else
             ComboBox1.Items.AddRange(Parameter.BreakAction_E)
@@ -164,7 +164,7 @@ Public Class Frm_Sync
 
     Private Sub Linguister()
 
-        If Common.Language = Common._Language.CHN Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox2.Text = "同步设置"
             Me.Label1.Text = "并联模式"
             Me.Label3.Text = "同步失败报警动作"
@@ -183,7 +183,7 @@ Public Class Frm_Sync
             Me.EditConfig_4.CName = "同步失败延时"
             Me.EditConfig_5.CName = "同步合分闸检测时间"
             Me.CheckBox5.Text = "同相位切换使能"
-        ElseIf Common.Language = Common._Language.CHT Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox2.Text = "同步設置"
             Me.Label1.Text = "并联模式"
             Me.Label3.Text = "同步失敗報警動作"

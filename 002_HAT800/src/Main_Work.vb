@@ -241,8 +241,8 @@ Module Main_Work
                         Exit Select
                     End If
 
-                    ' WriteConfig keeps writing only while CancelFlag stays 1.
-                    CancelFlag = 1
+                    ' WriteConfig keeps writing only while CancelFlag stays False.
+                    CancelFlag = False
                     If OperatePower = 0 Or OperatePower = 3 Then
                         inPw.TopMost = True
                         inPw.ShowDialog(FrmMain)
@@ -809,7 +809,7 @@ Module Main_Work
 
     ''' <summary>
     ''' Writes each index where IndataConfig differs from ModConfig. Returns False at once when
-    ''' Com_Hold is set. Returns True after the last index, even if CancelFlag dropped to 0 and the
+    ''' Com_Hold is set. Returns True after the last index, even if CancelFlag was set and the
     ''' remaining items were skipped.
     ''' </summary>
     Public Function WriteConfig() As Boolean
@@ -857,7 +857,7 @@ Module Main_Work
                 ' Decremented before each attempt, so a word gets three tries before the retry
                 ' dialog.
                 iReWrite = 3
-                While ModConfig(iData) <> IndataConfig(iData) And CancelFlag = 1
+                While ModConfig(iData) <> IndataConfig(iData) And CancelFlag = False
                     iReWrite = iReWrite - 1
 
                     ' Values above 1 at index 44 are not sent to HAT833S firmware below 20. The
@@ -914,9 +914,9 @@ Module Main_Work
                             Exit Function
                         End If
                     Else
-                        ' CancelFlag can drop to 0 while a write is in progress. The UI is reset
+                        ' CancelFlag can be set while a write is in progress. The UI is reset
                         ' here, and the While test then skips every remaining item.
-                        If CancelFlag = 0 Then
+                        If CancelFlag = True Then
                             RaiseEvent Ev_ProgressBarShow(-1)
                             ExitButtonShow(False)
                             FrmMain.BtnCancel.Visible = False

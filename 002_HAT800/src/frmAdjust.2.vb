@@ -9,7 +9,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         ' Any nonzero WriteJZData counts as a pending request. The click is ignored so that
         ' JZDataBuf and the target address are not replaced while it waits.
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -30,7 +30,7 @@ Partial Public Class frmAdjust
             ' control.
             Err.SetError(NumericUpDown9, "")
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -40,7 +40,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
         ' This S3 channel is slot 1 of the block that starts at &H234E - 1 = &H234D. It is checked
         ' against the same 700 to 1300 band as S2.
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -51,7 +51,7 @@ Partial Public Class frmAdjust
             ComCmd.WriteJZData = &H234E
             Err.SetError(NumericUpDown21, "")
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -61,7 +61,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(22) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
@@ -70,7 +70,7 @@ Partial Public Class frmAdjust
             ComCmd.WriteJZData = &H232E
             Err.SetError(NumericUpDown8, "")
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -80,7 +80,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(12) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
@@ -89,13 +89,13 @@ Partial Public Class frmAdjust
             ComCmd.WriteJZData = &H234F
             Err.SetError(NumericUpDown20, "")
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
     ''' <summary>
     ''' Set All for S2 computes every channel and sends them together in one request to &amp;H232C.
     ''' </summary>
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If JZCSFlag = False Then Exit Sub
         ' ReDim without Preserve drops the old contents, so all nine slots must be assigned again
@@ -110,7 +110,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(6) >= 700 And JZDataBuf(6) <= 1300 Then
                 Err.SetError(NumericUpDown7, "")
             Else
-                Err.SetError(NumericUpDown7, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown7, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown7, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(6) = 65535
             End If
@@ -122,7 +122,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(7) >= 700 And JZDataBuf(7) <= 1300 Then
                 Err.SetError(NumericUpDown12, "")
             Else
-                Err.SetError(NumericUpDown12, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown12, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown12, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(7) = 65535
             End If
@@ -134,7 +134,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(8) >= 700 And JZDataBuf(8) <= 1300 Then
                 Err.SetError(NumericUpDown11, "")
             Else
-                Err.SetError(NumericUpDown11, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown11, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown11, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(8) = 65535
             End If
@@ -151,7 +151,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown10, "")
             Else
-                Err.SetError(NumericUpDown10, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown10, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown10, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(0) = 65535
             End If
@@ -163,7 +163,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown9, "")
             Else
-                Err.SetError(NumericUpDown9, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown9, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown9, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(1) = 65535
             End If
@@ -175,7 +175,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown8, "")
             Else
-                Err.SetError(NumericUpDown8, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown8, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown8, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(2) = 65535
             End If
@@ -188,7 +188,7 @@ Partial Public Class frmAdjust
     End Sub
     Private Sub Linguister()
         ' zh_CN and zh_TW get Chinese captions. Any other language falls back to English.
-        If Language = _Language.zh_CN Then
+        If Language = _Language.简体中文 Then
             GroupBox1.Text = "数据校准"
             GroupBox2.Text = "S1"
             Button1.Text = "设置"
@@ -237,7 +237,7 @@ Partial Public Class frmAdjust
             Button25.Text = "设置"
             Button26.Text = "设置"
             Button50.Text = "恢复默认校准值"
-        ElseIf Language = _Language.zh_TW Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox1.Text = "數據校準"
             GroupBox2.Text = "S1"
             Button1.Text = "設置"
@@ -346,7 +346,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If JZCSFlag = False Then Exit Sub
         ' The restore writes 1000 to the six computed S2 slots. Slots 3 to 5 keep 65535, as in Set
@@ -374,7 +374,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If JZCSFlag = False Then Exit Sub
         ' Six slots from &H234D. The single S3 buttons for &H234E and &H234F write slots 1 and 2
@@ -396,7 +396,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(40) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
@@ -410,7 +410,7 @@ Partial Public Class frmAdjust
             ComCmd.WriteJZData = &H2335
             Err.SetError(NumericUpDown13, "")
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -420,7 +420,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(41) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
@@ -429,7 +429,7 @@ Partial Public Class frmAdjust
             ComCmd.WriteJZData = &H2336
             Err.SetError(NumericUpDown18, "")
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -439,7 +439,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(42) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
@@ -448,7 +448,7 @@ Partial Public Class frmAdjust
             ComCmd.WriteJZData = &H2337
             Err.SetError(NumericUpDown17, "")
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -458,7 +458,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(43) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
@@ -467,7 +467,7 @@ Partial Public Class frmAdjust
             ComCmd.WriteJZData = &H2338
             Err.SetError(NumericUpDown16, "")
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -477,7 +477,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(2)
@@ -494,7 +494,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         ' Four slots from &H2335, with the same per-channel rules as the S2 Set All: a bad or zero
         ' reading gives 65535 and an error mark, and the others are still sent.
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -507,7 +507,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown13, "")
             Else
-                Err.SetError(NumericUpDown13, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown13, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown13, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(0) = 65535
             End If
@@ -520,7 +520,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown18, "")
             Else
-                Err.SetError(NumericUpDown18, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown18, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown18, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(1) = 65535
             End If
@@ -533,7 +533,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown17, "")
             Else
-                Err.SetError(NumericUpDown17, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown17, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown17, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(2) = 65535
             End If
@@ -546,7 +546,7 @@ Partial Public Class frmAdjust
             If JZDataBuf(3) >= 700 And JZDataBuf(3) <= 1300 Then
                 Err.SetError(NumericUpDown16, "")
             Else
-                Err.SetError(NumericUpDown16, NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown16, Info(Parameter.info_Text.误差太大_不能写入))
                 Err.SetIconAlignment(NumericUpDown16, ErrorIconAlignment.MiddleLeft)
                 JZDataBuf(3) = 65535
             End If
@@ -560,7 +560,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(80) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
@@ -571,7 +571,7 @@ Partial Public Class frmAdjust
             ComCmd.WriteJZData = &H2339
             Err.SetError(NumericUpDown14, "")
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -581,7 +581,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If JZCSFlag = False Then Exit Sub
         ' Only one slot: the battery factor alone goes back to 1000 at &H2339.
@@ -596,7 +596,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(80) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
@@ -606,7 +606,7 @@ Partial Public Class frmAdjust
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = &H2339
         Else
-            MsgBox(NorleNix.Common.Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, NorleNix.Common.Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -616,7 +616,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         ReDim JZDataBuf(0)
         ' The version carries one decimal place, so 2.1 becomes 21. There is no JZCSFlag check
@@ -632,7 +632,7 @@ Partial Public Class frmAdjust
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     ''' <remarks></remarks>
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         ReDim JZDataBuf(2)
         ' Year, month and day go to three slots from &H26B8. CUShort always fits, because DateTime

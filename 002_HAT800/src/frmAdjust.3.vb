@@ -148,7 +148,7 @@ Partial Public Class frmAdjust
     ''' <summary>
     ''' The order matters: LoadXSValue reads the fields that InitXSValue has just written.
     ''' </summary>
-    Private Sub Button50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         InitXSValue()
         LoadXSValue()
     End Sub
@@ -173,7 +173,7 @@ Partial Public Class frmAdjust
         End If
     End Sub
 
-    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         ' A nonzero request means an earlier write is still pending, so returning here keeps that
         ' write's buffer from being replaced.
         If Common.ComCmd.WriteJZData <> 0 Then Return
@@ -198,7 +198,7 @@ Partial Public Class frmAdjust
             Else
                 ' This flags only this control. The remaining slots are still computed and
                 ' checked.
-                Err.SetError(NumericUpDown19, Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown19, Info(Parameter.info_Text.误差太大_不能写入))
                 Me.Err.SetIconAlignment(NumericUpDown19, ErrorIconAlignment.MiddleLeft)
                 Define.JZDataBuf(3) = 65535
             End If
@@ -210,7 +210,7 @@ Partial Public Class frmAdjust
             If Define.JZDataBuf(4) >= 700 And Define.JZDataBuf(4) <= 1300 Then
                 Err.SetError(NumericUpDown24, "")
             Else
-                Err.SetError(NumericUpDown24, Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown24, Info(Parameter.info_Text.误差太大_不能写入))
                 Me.Err.SetIconAlignment(NumericUpDown24, ErrorIconAlignment.MiddleLeft)
                 Define.JZDataBuf(4) = 65535
             End If
@@ -222,7 +222,7 @@ Partial Public Class frmAdjust
             If Define.JZDataBuf(5) >= 700 And Define.JZDataBuf(5) <= 1300 Then
                 Err.SetError(NumericUpDown23, "")
             Else
-                Err.SetError(NumericUpDown23, Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown23, Info(Parameter.info_Text.误差太大_不能写入))
                 Me.Err.SetIconAlignment(NumericUpDown23, ErrorIconAlignment.MiddleLeft)
                 Define.JZDataBuf(5) = 65535
             End If
@@ -236,7 +236,7 @@ Partial Public Class frmAdjust
             If Define.JZDataBuf(0) >= 700 And Define.JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown22, "")
             Else
-                Err.SetError(NumericUpDown22, Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown22, Info(Parameter.info_Text.误差太大_不能写入))
                 Me.Err.SetIconAlignment(NumericUpDown22, ErrorIconAlignment.MiddleLeft)
                 Define.JZDataBuf(0) = 65535
             End If
@@ -248,7 +248,7 @@ Partial Public Class frmAdjust
             If Define.JZDataBuf(1) >= 700 And Define.JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown21, "")
             Else
-                Err.SetError(NumericUpDown21, Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown21, Info(Parameter.info_Text.误差太大_不能写入))
                 Me.Err.SetIconAlignment(NumericUpDown21, ErrorIconAlignment.MiddleLeft)
                 Define.JZDataBuf(1) = 65535
             End If
@@ -260,7 +260,7 @@ Partial Public Class frmAdjust
             If Define.JZDataBuf(2) >= 700 And Define.JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown20, "")
             Else
-                Err.SetError(NumericUpDown20, Common.Info(Parameter.info_Text.误差太大_不能写入))
+                Err.SetError(NumericUpDown20, Info(Parameter.info_Text.误差太大_不能写入))
                 Me.Err.SetIconAlignment(NumericUpDown20, ErrorIconAlignment.MiddleLeft)
                 Define.JZDataBuf(2) = 65535
             End If

@@ -235,7 +235,7 @@ Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.Event
         ' Clears a mark a batch write may have left on this field after refusing it.
         Err.SetError(NumericUpDown1, "")
     Else
-        MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+        MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
     End If
 
 End Sub
@@ -258,7 +258,7 @@ Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.Event
         ComCmd.WriteJZData = 9008
         Err.SetError(NumericUpDown2, "")
     Else
-        MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+        MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
 
     End If
 End Sub
@@ -274,11 +274,11 @@ Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.Event
         ComCmd.WriteJZData = 9009
         Err.SetError(NumericUpDown3, "")
     Else
-        MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+        MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
     End If
 End Sub
 
-Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
     If ComCmd.WriteJZData Then Exit Sub
     If JZCSFlag = False Then
         Exit Sub
@@ -302,7 +302,7 @@ Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.Event
 
 End Sub
 
-Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
     If ComCmd.WriteJZData Then Exit Sub
     If JZCSFlag = False Then
         Exit Sub
@@ -321,7 +321,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
         Else
             ' Out-of-range entries are marked on their own field instead of raising a message box,
             ' so several refused fields can show at once and the rest of the batch continues.
-            Err.SetError(NumericUpDown1, Common.Info(Parameter.info_Text.误差太大_不能写入))
+            Err.SetError(NumericUpDown1, Info(Parameter.info_Text.误差太大_不能写入))
             Err.SetIconAlignment(NumericUpDown1, ErrorIconAlignment.MiddleLeft)
             JZDataBuf(6) = 65535
         End If
@@ -333,7 +333,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
         If JZDataBuf(7) >= 700 And JZDataBuf(7) <= 1300 Then
             Err.SetError(NumericUpDown2, "")
         Else
-            Err.SetError(NumericUpDown2, Common.Info(Parameter.info_Text.误差太大_不能写入))
+            Err.SetError(NumericUpDown2, Info(Parameter.info_Text.误差太大_不能写入))
             Err.SetIconAlignment(NumericUpDown2, ErrorIconAlignment.MiddleLeft)
             JZDataBuf(7) = 65535
         End If
@@ -345,7 +345,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
         If JZDataBuf(8) >= 700 And JZDataBuf(8) <= 1300 Then
             Err.SetError(NumericUpDown3, "")
         Else
-            Err.SetError(NumericUpDown3, Common.Info(Parameter.info_Text.误差太大_不能写入))
+            Err.SetError(NumericUpDown3, Info(Parameter.info_Text.误差太大_不能写入))
             Err.SetIconAlignment(NumericUpDown3, ErrorIconAlignment.MiddleLeft)
             JZDataBuf(8) = 65535
         End If
@@ -361,7 +361,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             Err.SetError(NumericUpDown4, "")
         Else
-            Err.SetError(NumericUpDown4, Common.Info(Parameter.info_Text.误差太大_不能写入))
+            Err.SetError(NumericUpDown4, Info(Parameter.info_Text.误差太大_不能写入))
             Err.SetIconAlignment(NumericUpDown4, ErrorIconAlignment.MiddleLeft)
             JZDataBuf(0) = 65535
         End If
@@ -373,7 +373,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
         If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
             Err.SetError(NumericUpDown5, "")
         Else
-            Err.SetError(NumericUpDown5, Common.Info(Parameter.info_Text.误差太大_不能写入))
+            Err.SetError(NumericUpDown5, Info(Parameter.info_Text.误差太大_不能写入))
             Err.SetIconAlignment(NumericUpDown5, ErrorIconAlignment.MiddleLeft)
             JZDataBuf(1) = 65535
         End If
@@ -385,7 +385,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
         If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
             Err.SetError(NumericUpDown6, "")
         Else
-            Err.SetError(NumericUpDown6, Common.Info(Parameter.info_Text.误差太大_不能写入))
+            Err.SetError(NumericUpDown6, Info(Parameter.info_Text.误差太大_不能写入))
             Err.SetIconAlignment(NumericUpDown6, ErrorIconAlignment.MiddleLeft)
             JZDataBuf(2) = 65535
         End If
@@ -404,7 +404,7 @@ Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.Event
         ComCmd.WriteJZData = 9001
         Err.SetError(NumericUpDown4, "")
     Else
-        MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+        MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
     End If
 
 End Sub
@@ -420,7 +420,7 @@ Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.Eve
         ComCmd.WriteJZData = 9002
         Err.SetError(NumericUpDown5, "")
     Else
-        MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+        MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
     End If
 End Sub
 
@@ -435,7 +435,7 @@ Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.Eve
         ComCmd.WriteJZData = 9003
         Err.SetError(NumericUpDown6, "")
     Else
-        MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+        MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
     End If
 End Sub
 
@@ -450,7 +450,7 @@ End Sub
             ComCmd.WriteJZData = 9010
             Err.SetError(NumericUpDown7, "")
         Else
-            MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -465,7 +465,7 @@ End Sub
             ComCmd.WriteJZData = 9040
             Err.SetError(NumericUpDown19, "")
         Else
-            MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -480,7 +480,7 @@ End Sub
             ComCmd.WriteJZData = 9011
             Err.SetError(NumericUpDown12, "")
         Else
-            MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -495,7 +495,7 @@ End Sub
             ComCmd.WriteJZData = 9041
             Err.SetError(NumericUpDown24, "")
         Else
-            MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -510,7 +510,7 @@ End Sub
             ComCmd.WriteJZData = 9012
             Err.SetError(NumericUpDown11, "")
         Else
-            MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
     Private Sub Button34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button34.Click
@@ -524,7 +524,7 @@ End Sub
             ComCmd.WriteJZData = 9042
             Err.SetError(NumericUpDown23, "")
         Else
-            MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 
@@ -538,7 +538,7 @@ Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.Even
         ComCmd.WriteJZData = 9004
         Err.SetError(NumericUpDown10, "")
     Else
-        MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+        MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
     End If
 End Sub
 
@@ -553,7 +553,7 @@ End Sub
             ComCmd.WriteJZData = 9037
             Err.SetError(NumericUpDown22, "")
         Else
-            MsgBox(Common.Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Common.Info(Parameter.info_Text.提示))
+            MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If
     End Sub
 

@@ -155,11 +155,11 @@ Partial Public Class frmWatch_821
 
             ' Chinese and traditional Chinese share "主用" and differ only in the standby text. Any
             ' other language falls through to English.
-            If Language = _Language.CH Then
+            If Language = _Language.简体中文 Then
 
                 Label87.Text = CStr(IIf(Label87.Tag, "主用", "备用"))
 
-            ElseIf Language = _Language.Tw Then
+            ElseIf Language = _Language.繁体中文 Then
 
                 Label87.Text = CStr(IIf(Label87.Tag, "主用", "備用"))
 
@@ -177,12 +177,12 @@ Partial Public Class frmWatch_821
                 Label88.Tag = False
             End If
 
-            If Language = _Language.CH Then
+            If Language = _Language.简体中文 Then
 
                 Label88.Text = CStr(IIf(Label88.Tag, "主用", "备用"))
 
 
-            ElseIf Language = _Language.Tw Then
+            ElseIf Language = _Language.繁体中文 Then
 
                 Label88.Text = CStr(IIf(Label88.Tag, "主用", "備用"))
 

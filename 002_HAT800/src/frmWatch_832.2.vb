@@ -1,5 +1,5 @@
 Imports HAT800.Define
-Imports HAT800.Common
+Imports HAT800.Common_800
 
 Partial Public Class frmWatch_832
     Inherits System.Windows.Forms.Form
@@ -273,24 +273,24 @@ Partial Public Class frmWatch_832
             Panel14.Visible = True
 
             'ATS indicator
-            Common.SetLed(1, 9, PictureBox1, False)
-            Common.SetLed(1, 10, PictureBox2, False)
-            Common.SetLed(1, 13, PictureBox3, False)
-            Common.SetLed(1, 14, PictureBox4, False)
-            Common.SetLed(1, 11, PictureBox5, False)
-            Common.SetLed(1, 12, PictureBox6, False)
-            Common.SetLed(2, 9, PictureBox28, False)
-            Common.SetLed(2, 10, PictureBox16, False)
-            Common.SetLed(2, 13, PictureBox15, False)
-            Common.SetLed(2, 14, PictureBox14, False)
-            Common.SetLed(2, 11, PictureBox13, False)
-            Common.SetLed(2, 12, PictureBox12, False)
-            Common.SetLed(11, 9, PictureBox71, False)
-            Common.SetLed(11, 10, PictureBox65, False)
-            Common.SetLed(11, 13, PictureBox64, False)
-            Common.SetLed(11, 14, PictureBox63, False)
-            Common.SetLed(11, 11, PictureBox60, False)
-            Common.SetLed(11, 12, PictureBox59, False)
+            Common_800.SetLed(1, 9, PictureBox1, False)
+            Common_800.SetLed(1, 10, PictureBox2, False)
+            Common_800.SetLed(1, 13, PictureBox3, False)
+            Common_800.SetLed(1, 14, PictureBox4, False)
+            Common_800.SetLed(1, 11, PictureBox5, False)
+            Common_800.SetLed(1, 12, PictureBox6, False)
+            Common_800.SetLed(2, 9, PictureBox28, False)
+            Common_800.SetLed(2, 10, PictureBox16, False)
+            Common_800.SetLed(2, 13, PictureBox15, False)
+            Common_800.SetLed(2, 14, PictureBox14, False)
+            Common_800.SetLed(2, 11, PictureBox13, False)
+            Common_800.SetLed(2, 12, PictureBox12, False)
+            Common_800.SetLed(11, 9, PictureBox71, False)
+            Common_800.SetLed(11, 10, PictureBox65, False)
+            Common_800.SetLed(11, 13, PictureBox64, False)
+            Common_800.SetLed(11, 14, PictureBox63, False)
+            Common_800.SetLed(11, 11, PictureBox60, False)
+            Common_800.SetLed(11, 12, PictureBox59, False)
 
             Dim strList As List(Of String) = New List(Of String)
             If BitState(BitData(4), 0) = True Then strList.Add(GetStr(UseStr.S1负载过流警告))
@@ -400,18 +400,18 @@ Partial Public Class frmWatch_832
 
             ' Inputs 1 to 8 are bits 0 to 7 of word 5. The last four pictures reuse the breaker
             ' bits from words 7 and 10 that drive the PicL pairs.
-            Common.SetInput(5, 0, PictureBox37)
-            Common.SetInput(5, 1, PictureBox36)
-            Common.SetInput(5, 2, PictureBox35)
-            Common.SetInput(5, 3, PictureBox34)
-            Common.SetInput(5, 4, PictureBox23)
-            Common.SetInput(5, 5, PictureBox24)
-            Common.SetInput(5, 6, PictureBox25)
-            Common.SetInput(5, 7, PictureBox26)
-            Common.SetInput(7, 4, PictureBox33)
-            Common.SetInput(10, 8, PictureBox73)
-            Common.SetInput(7, 5, PictureBox32)
-            Common.SetInput(10, 6, PictureBox29)
+            Common_800.SetInput(5, 0, PictureBox37)
+            Common_800.SetInput(5, 1, PictureBox36)
+            Common_800.SetInput(5, 2, PictureBox35)
+            Common_800.SetInput(5, 3, PictureBox34)
+            Common_800.SetInput(5, 4, PictureBox23)
+            Common_800.SetInput(5, 5, PictureBox24)
+            Common_800.SetInput(5, 6, PictureBox25)
+            Common_800.SetInput(5, 7, PictureBox26)
+            Common_800.SetInput(7, 4, PictureBox33)
+            Common_800.SetInput(10, 8, PictureBox73)
+            Common_800.SetInput(7, 5, PictureBox32)
+            Common_800.SetInput(10, 6, PictureBox29)
 
             Label74.Text = GetDisplayStr(Output_832_C, Output_832_TW, Output_832_E, ModConfig(Config.Output_1))
             Label73.Text = GetDisplayStr(Output_832_C, Output_832_TW, Output_832_E, ModConfig(Config.Output_2))
@@ -431,23 +431,23 @@ Partial Public Class frmWatch_832
 
             ' Each output LED gets its configured function and the ModConfig entry just before it,
             ' plus bit n of word 6.
-            Common.SetLedOutPut(ModConfig(Config.Output_1), ModConfig(Config.Output_1 - 1), 6, 0, PictureBox46, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_2), ModConfig(Config.Output_2 - 1), 6, 1, PictureBox45, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_3), ModConfig(Config.Output_3 - 1), 6, 2, PictureBox44, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_4), ModConfig(Config.Output_4 - 1), 6, 3, PictureBox43, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_5), ModConfig(Config.Output_5 - 1), 6, 4, PictureBox42, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_6), ModConfig(Config.Output_6 - 1), 6, 5, PictureBox41, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_1), ModConfig(Config.Output_1 - 1), 6, 0, PictureBox46, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_2), ModConfig(Config.Output_2 - 1), 6, 1, PictureBox45, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_3), ModConfig(Config.Output_3 - 1), 6, 2, PictureBox44, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_4), ModConfig(Config.Output_4 - 1), 6, 3, PictureBox43, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_5), ModConfig(Config.Output_5 - 1), 6, 4, PictureBox42, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_6), ModConfig(Config.Output_6 - 1), 6, 5, PictureBox41, True)
 
-            Common.SetLedOutPut(ModConfig(Config.Output_7), ModConfig(Config.Output_7 - 1), 6, 6, PictureBox17, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_8), ModConfig(Config.Output_8 - 1), 6, 7, PictureBox18, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_9), ModConfig(Config.Output_9 - 1), 6, 8, PictureBox19, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_10), ModConfig(Config.Output_10 - 1), 6, 9, PictureBox20, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_11), ModConfig(Config.Output_11 - 1), 6, 10, PictureBox21, True)
-            Common.SetLedOutPut(ModConfig(Config.Output_12), ModConfig(Config.Output_12 - 1), 6, 11, PictureBox22, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_7), ModConfig(Config.Output_7 - 1), 6, 6, PictureBox17, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_8), ModConfig(Config.Output_8 - 1), 6, 7, PictureBox18, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_9), ModConfig(Config.Output_9 - 1), 6, 8, PictureBox19, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_10), ModConfig(Config.Output_10 - 1), 6, 9, PictureBox20, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_11), ModConfig(Config.Output_11 - 1), 6, 10, PictureBox21, True)
+            Common_800.SetLedOutPut(ModConfig(Config.Output_12), ModConfig(Config.Output_12 - 1), 6, 11, PictureBox22, True)
             ' Bits 12 and 13 of word 6 drive the L and N supply outputs directly, with no
             ' configured function.
-            Common.SetLed(6, 12, PictureBox56, True)
-            Common.SetLed(6, 13, PictureBox58, True)
+            Common_800.SetLed(6, 12, PictureBox56, True)
+            Common_800.SetLed(6, 13, PictureBox58, True)
 
             ' Each output's remote button pair is updated from its configuration entry.
             RemoteOutput(Config.Output_1, Btn_11, Btn_12)

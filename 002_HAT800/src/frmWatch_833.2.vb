@@ -1,6 +1,6 @@
 #Region " Imports "
 
-Imports HAT800.Common
+Imports HAT800.Common_800
 Imports NorleNix.Common
 Imports Enums
 Imports System.Runtime.InteropServices
