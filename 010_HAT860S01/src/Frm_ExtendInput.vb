@@ -60,11 +60,11 @@ Public Class Frm_ExtendInput
                        ComboBox12, ComboBox14, ComboBox16, ComboBox18, ComboBox20, _
                         ComboBox22, ComboBox24, ComboBox26, ComboBox28, ComboBox30, ComboBox32}
 
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Me.CheckBox1.Text = "输入口扩展模块 " & (index + 1)
             Me.Label17.Text = "通信模块地址"
             Me.Label0.Text = "通信失败动作"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TraditionalCh Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
 
             Me.CheckBox1.Text = "輸入口扩展模块 " & (index + 1)
             Me.Label17.Text = "通信模塊地址"

@@ -55,14 +55,14 @@ Public Class Frm_PTWireBroken
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             CheckBox1.Text = "PT断线通信检测使能"
             EditConfig_1.CName = "综保1模块地址"
             EditConfig_2.CName = "综保2模块地址"
             EditConfig_3.CName = "PT断线延时"
 
 
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.Taiwan Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             CheckBox1.Text = "PT斷線通信檢測使能"
             EditConfig_1.CName = "綜保1模組地址"
             EditConfig_2.CName = "綜保2模組地址"

@@ -100,7 +100,7 @@ Public Class Frm_SBSOption
         SharedFun.AddComboItem(ComboBox2, ParaSet_860S01.Action_C, ParaSet_860S01.Action_TW, ParaSet_860S01.Action_E)
 
 
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             GroupBox0.Text = "逐级投切"
             Label1.Text = "控制方式"
             Label2.Text = "负载开关投切失败"
@@ -121,7 +121,7 @@ Public Class Frm_SBSOption
             EditConfig_3.CName = "开关分闸时间"
             EditConfig_4.CName = "开关转换间隔时间"
 
-        ElseIf Common.Language = Common._Language.ChineseTW Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             GroupBox0.Text = "逐級投切"
             Label1.Text = "控制方式"
             Label2.Text = "負載開關投切失敗"

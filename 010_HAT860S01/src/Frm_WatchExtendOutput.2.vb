@@ -122,7 +122,7 @@ Partial Public Class Frm_WatchExtendOutput
     Private Sub Linguister()
         ' Only SimpChinese and TradChinese get their own text. Every other language value falls
         ' through to the English branch.
-        If Language = _Language.SimpChinese Then
+        If Language = _Language.简体中文 Then
             GroupBox0.Text = "扩展输出模块"
 
             LabelOutA1.Text = "可编程输出口1"
@@ -175,7 +175,7 @@ Partial Public Class Frm_WatchExtendOutput
             LabelOutC14.Text = "可编程输出口14"
             LabelOutC15.Text = "可编程输出口15"
             LabelOutC16.Text = "可编程输出口16"
-        ElseIf Language = _Language.TradChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox0.Text = "擴展輸出模組"
 
             LabelOutA1.Text = "可編程輸出口1"

@@ -10,15 +10,15 @@ Partial Public Class Frm_WatchExtendOutput
     ''' off together, so no further ticks run once the window is closed.
     ''' </summary>
     Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        RMonitorConfig = False
+        ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
     End Sub
 
     Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        RMonitorConfig = True            '运行监控模式下才有效
+        ComCmd.RMonitorConfig = True            '运行监控模式下才有效
         ' Communication setup is cleared when monitoring starts, and FormClosed does not set it
         ' back, so it stays False after this window closes.
-        OnCommunicationSet = False
+        ComCmd.OnCommunicationSet = False
         Timer1.Enabled = True
         ' Runs one refresh immediately, because a Windows Forms timer raises its first Tick only
         ' after a full interval. Without this call the channels would keep their designer state

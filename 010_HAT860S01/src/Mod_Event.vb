@@ -89,9 +89,8 @@ Module Mod_Event
         Dim PCur As Int16
         Dim EventCount As Int16
 
-        ' Stride is 19 registers, so only offsets 0 to 18 are decoded; offsets 19 to 23 would land
-        ' in the next record.
-        EventOffset = 19
+        ' Each record is 24 registers (offsets 0 to 23 of Event_Index, S3 included).
+        EventOffset = 24
 
         If Not ReadWriteData(ModAddr, 3, EventAddr, 2, 0, -1, 100) Then Return False
         ' Both header values must be copied out here, because the next read overwrites InData.
@@ -107,7 +106,7 @@ Module Mod_Event
 
         ReDim EventRecord(0 To EventCount - 1)
 
-        ' For example, 199 records need 199 * 19 = 3781 registers in a single request.
+        ' For example, 199 records need 199 * 24 = 4776 registers in a single request.
         ReadLen = EventCount * EventOffset
 
         ' If this read fails, EventRecord has already been resized to EventCount empty records.
@@ -116,7 +115,7 @@ Module Mod_Event
         mIndex = 0
         StartCur = 0
 
-        ' PCur is the first register of each record (0, 19, 38, ...); mIndex is the matching array
+        ' PCur is the first register of each record (0, 24, 48, ...); mIndex is the matching array
         ' slot.
         For PCur = StartCur To (EventCount * EventOffset - 1) Step EventOffset
             ' The high byte of the event word selects the type (0 to 3), and the low byte selects
@@ -173,6 +172,12 @@ Module Mod_Event
                 ' index.
                 .VoltStatus1 = GetDisplayStr(Volt_status1_C, Volt_status1_TW, Volt_status1_E, InData(PCur + Event_Index.S1S2电压情况) And &HFF)
                 .VoltStatus2 = GetDisplayStr(Volt_status2_C, Volt_status2_TW, Volt_status2_E, InData(PCur + Event_Index.S1S2电压情况) >> 8)
+
+                .VA3 = InData(PCur + Event_Index.VA3)
+                .VB3 = InData(PCur + Event_Index.VB3)
+                .VC3 = InData(PCur + Event_Index.VC3)
+                .Frequency3 = Format(InData(PCur + Event_Index.频率3) / 100, "0.00")
+                .VoltStatus3 = GetDisplayStr(Volt_status3_C, Volt_status3_TW, Volt_status3_E, InData(PCur + Event_Index.S3电压情况) And &HFF)
             End With
 
             mIndex += 1

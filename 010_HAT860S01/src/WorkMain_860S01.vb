@@ -2,7 +2,7 @@ Imports NorleNix.Common
 Imports NorleNix.SharedFun
 Imports HAT860S01.Define_860S01
 
-Module WorkMain_860S01
+Public Module WorkMain_860S01
     ''' <summary>
     ''' This is the number of polling passes between full monitor-config reads in step 2.
     ''' </summary>

@@ -90,13 +90,13 @@ Public Class frm_Sensor
 #Region "控制界面字符串"
    Private Sub Linguister()
       SharedFun.AddComboItem(Me.ComboBox1, ParaSet_860S01.Temperature_C, ParaSet_860S01.Temperature_TW, ParaSet_860S01.Temperature_E)
-      If Language = _Language.Chinese Then
+      If Language = _Language.简体中文 Then
          Label1.Text = "曲线类型"
          CheckBox1.Text = "风机控制"
          EditConfig_0.CName = "设置值"
          EditConfig_1.CName = "返回值"
          EditConfig_2.CName = "延时值"
-      ElseIf Language = _Language.Taiwan Then
+      ElseIf Language = _Language.繁体中文 Then
          Label1.Text = "曲線類型"
          CheckBox1.Text = "風機控制"
          EditConfig_0.CName = "設置值"
