@@ -207,6 +207,8 @@ Partial Public Class FrmMain
     Private Sub TreeView1_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles TreeView1.AfterSelect
         If CurrentContr Is Nothing Then Exit Sub
         CurrentContr.TreeViewEvents(e)
+        ' Under Mono a maximized MDI child that sizes itself loops in layout
+        If fr IsNot Nothing AndAlso Not fr.IsDisposed Then fr.AutoSize = False
     End Sub
 #End Region
 

@@ -132,6 +132,8 @@ Module Main_Work
                     End If
 
                     InData.CopyTo(ModuleData, 0)
+                    ' Word 5 is the firmware number that gates the firmware-dependent paths.
+                    ContrMonitorSofVersionInt = ModuleData(5) : SofVersion = ModuleData(5) : ContrMonitorSofVersionNum = ModuleData(5)
 
                     ' For example, code 120 (0x78) means HAT833 and 131 means HAT835S. Any unknown
                     ' code falls back to HAT821.

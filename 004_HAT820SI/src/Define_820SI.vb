@@ -85,37 +85,7 @@ Module Define_820SI
     ''' </summary>
     Public JZSJData(34) As UInt16, JZFFFFEnable As Boolean = False, JZDataBuf(34) As Int64
     Public JZCSData(34) As UInt16
-    Public Const EventAddr As UInt32 = 10000
     Public Const EventCount As UInt16 = 398
-    Structure _EventRecord
-        ''' <summary>
-        ''' String fields start as Nothing, not empty strings, until filled.
-        ''' </summary>
-        Public EventType, EventItem, EventDate, EventTime As String
-        Public 市电UAB As String                                                            '市电AB相电压 
-        Public 市电UBC As String                                                            '市电BC相电压 
-        Public 市电UCA As String                                                            '市电CA相电压 
-        Public 市电频率 As String                                                            '市电频率 
-        Public 发电UAB As String                                                            '发电机UAB相电压 
-        Public 发电UBC As String                                                            '发电机UBC相电压 
-        Public 发电UCA As String                                                            '发电机UCA相电压 
-        Public 发电频率 As String                                                            '发电机频率 
-        Public A相电流 As String
-        Public B相电流 As String
-        Public C相电流 As String
-        Public 水温温度值 As String
-        Public 油压值 As String
-        Public 液位值 As String
-        Public 转速 As String
-        Public 电池电压 As String
-        Public 有功功率 As String
-
-    End Structure
-    ''' <summary>
-    ''' This is Nothing until resized, so indexing it before a ReDim throws a
-    ''' NullReferenceException.
-    ''' </summary>
-    Public EventRecord() As _EventRecord
     Structure _Config_string
         Public 控制器描述1 As String
         Public 控制器描述2 As String

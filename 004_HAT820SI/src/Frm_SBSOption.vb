@@ -85,7 +85,7 @@ Public Class Frm_SBSOption
         NorleNix.SharedFun.AddComboItem(ComboBox2, ParaSet_821SI.Action_Alarm_C, ParaSet_821SI.Action_Alarm_TW, ParaSet_821SI.Action_Alarm_E)
         NorleNix.SharedFun.AddComboItem(ComboBox3, ParaSet_821SI.Transfer_C, ParaSet_821SI.Transfer_TW, ParaSet_821SI.Transfer_E)
 
-        If NorleNix.Common.Language = NorleNix.Common._Language.CHINESE Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             GroupBox0.Text = "逐级投切"
             Label1.Text = "控制方式"
             Label2.Text = "逐级投切失败动作"
@@ -102,7 +102,7 @@ Public Class Frm_SBSOption
             EditConfig_2.CName = "开关合闸时间"
             EditConfig_3.CName = "开关分闸时间"
             EditConfig_4.CName = "开关转换间隔时间"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TW Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             GroupBox0.Text = "逐級投切"
             Label1.Text = "控制方式"
             Label2.Text = "逐級投切失敗動作"

@@ -34,7 +34,7 @@ Partial Public Class Frm_WatchExtendOutput
 
         ' Only GB and TW have their own texts. Every other Language value falls through to the
         ' English branch.
-        If Language = _Language.GB Then
+        If Language = _Language.简体中文 Then
             Me.GroupBox0.Text = "扩展输出模块"
             ' Numbering restarts at 1 in each of the four label sets. The letter in the label
             ' name, not the caption, tells which set a label belongs to.
@@ -110,7 +110,7 @@ Partial Public Class Frm_WatchExtendOutput
             LabelOutD15.Text = "可编程输出口15"
             LabelOutD16.Text = "可编程输出口16"
 
-        ElseIf (Language = _Language.TW) Then
+        ElseIf (Language = _Language.繁体中文) Then
             Me.GroupBox0.Text = "擴展輸出模組"
             LabelOutA1.Text = "可編程輸出口1"
             LabelOutA2.Text = "可編程輸出口2"

@@ -1,4 +1,3 @@
-Imports NorleNix.Common.ComCmd
 
 Partial Public Class Frm_WatchExtendOutput
     Inherits System.Windows.Forms.Form
@@ -10,8 +9,8 @@ Partial Public Class Frm_WatchExtendOutput
     Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both flags are set before the timer starts and before the direct tick below, so that
         ' first tick already sees them.
-        RMonitorConfigOnce = True
-        OnCommunicationSet = False
+        ComCmd.RMonitorConfigOnce = True
+        ComCmd.OnCommunicationSet = False
 
         ' Enabling the timer only schedules the first tick one interval away. The direct call
         ' fills the lamps at once instead of leaving them stale until then.
@@ -28,7 +27,7 @@ Partial Public Class Frm_WatchExtendOutput
     ''' Also tied to its event by the Handles clause rather than by its name.
     ''' </summary>
     Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        RMonitorConfig = False
+        ComCmd.RMonitorConfig = False
         ' Disabling the timer stops further ticks from running against a form that has already
         ' closed.
         Timer1.Enabled = False

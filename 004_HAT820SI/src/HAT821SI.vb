@@ -35,7 +35,7 @@ Public Class HAT821SI
     Public Overrides Sub LoadTree(ByRef TV As TreeView)
         TV.Nodes.Clear()
         Select Case Language
-            Case Common._Language.Chinese
+            Case Common._Language.简体中文
                 TV.Nodes.Add("模块配置", "模块配置")
                 ' Children are looked up by key through Nodes(key), so each key must be added
                 ' before it is used as a parent below.
@@ -110,7 +110,7 @@ Public Class HAT821SI
                     .Add("通信设置", "通信设置")
                 End With
 
-            Case Common._Language.Taiwan
+            Case Common._Language.繁体中文
                 TV.Nodes.Add("模块配置", "模塊配置")
 
                 With TV.Nodes("模块配置").Nodes
@@ -714,6 +714,7 @@ Public Class HAT821SI
             xmlDoc.Load(FileName)
 
             Dim node As XmlNode = xmlDoc.SelectSingleNode("//IFWriteContrPassword")
+            If node IsNot Nothing Then IFWriteContrPassword = (Val(node.InnerText) = 1)
 
             ' Each block is looked up by its own Name, so blocks may appear in any order in the
             ' file.

@@ -676,7 +676,7 @@ Start1:     ReadWriteZiKu_Result = False
         End If
         debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & vbTab & SharedFun.ByteArray2HexString(TempData))
         If USB_Com Then
-            If USB_HID_820SI.WriteReport(TempData) = 0 Then
+            If USB_HID.WriteReport(TempData) = 0 Then
                 debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKuUSB" & "发送数据失败")
                 GoTo ErrorHandler
             End If
@@ -700,7 +700,7 @@ Start1:     ReadWriteZiKu_Result = False
         dt = System.DateTime.Now
         num = dt.Ticks
         If USB_Com Then
-            While Not USB_HID_820SI.ReadReport(TempData)
+            While Not USB_HID.ReadReport(TempData)
                 dt = System.DateTime.Now
                 ' A tick is 100 ns, so 2000 * 10000 ticks is a 2 second wait. DoEvents keeps the
                 ' form responsive meanwhile.

@@ -1,7 +1,7 @@
 Imports System.Threading
 Imports NorleNix.SharedFun
 Imports NorleNix.Common
-Module WorkMain_821SI
+Public Module WorkMain_821SI
     Public Event ReadMoreOverEvent_Small()
     ''' <summary>
     ''' Number of extra polling passes between full monitor configuration reads (see the times

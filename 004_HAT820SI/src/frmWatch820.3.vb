@@ -746,7 +746,7 @@ Partial Public Class frmWatch820
                 ' languages get just the tag.
                 If Define_820SI.RealTimeData(94) = 26 Or Define_820SI.RealTimeData(94) = 27 Or _
                Define_820SI.RealTimeData(94) = 28 Or Define_820SI.RealTimeData(94) = 29 Then
-                    If Language = _Language.English Then
+                    If Language = _Language.英文 Then
                         If Define_820SI.RealTimeData(94) = 26 Then
                             If Define_820SI.RealTimeData(96) = 255 Then
                                 lbl_Status_ATS.Text = "Closing L1" & lbl_Status_ATS.Text
@@ -794,7 +794,7 @@ Partial Public Class frmWatch820
                                                      Define_820SI.RealTimeData(94))
                 If Define_820SI.RealTimeData(94) = 26 Or Define_820SI.RealTimeData(94) = 27 Or _
               Define_820SI.RealTimeData(94) = 28 Or Define_820SI.RealTimeData(94) = 29 Then
-                    If Language <> _Language.English Then
+                    If Language <> _Language.英文 Then
                         If Define_820SI.RealTimeData(94) = 26 Or Define_820SI.RealTimeData(94) = 27 Then
                             lbl_Status_ATS.Text = "L1-" & Define_820SI.RealTimeData(96) & lbl_Status_ATS.Text
                         Else
@@ -821,7 +821,7 @@ Partial Public Class frmWatch820
                                                       Define_820SI.RealTimeData(94))
                 If Define_820SI.RealTimeData(94) = 26 Or Define_820SI.RealTimeData(94) = 27 Or _
              Define_820SI.RealTimeData(94) = 28 Or Define_820SI.RealTimeData(94) = 29 Then
-                    If Language <> _Language.English Then
+                    If Language <> _Language.英文 Then
                         If Define_820SI.RealTimeData(94) = 26 Or Define_820SI.RealTimeData(94) = 27 Then
                             lbl_Status_ATS.Text = "L1-" & Define_820SI.RealTimeData(96) & lbl_Status_ATS.Text
                         Else
@@ -1276,36 +1276,36 @@ Partial Public Class frmWatch820
             If ContrMonitorName = "HAT821SI" Then
                 If (Define_820SI.RealTimeData(107)) = 0 Then
                     Label24.Visible = True
-                    If Language = _Language.Chinese Then
+                    If Language = _Language.简体中文 Then
                         Label24.Text = "非并联"
-                    ElseIf Language = _Language.TChinese Then
+                    ElseIf Language = _Language.繁体中文 Then
                         Label24.Text = "非並聯"
                     Else
                         Label24.Text = "Non-Parallel"
                     End If
                 ElseIf (Define_820SI.RealTimeData(107)) = 1 Then
                     Label24.Visible = True
-                    If Language = _Language.Chinese Then
+                    If Language = _Language.简体中文 Then
                         Label24.Text = "手动自动并联"
-                    ElseIf Language = _Language.TChinese Then
+                    ElseIf Language = _Language.繁体中文 Then
                         Label24.Text = "手動自動並聯"
                     Else
                         Label24.Text = "Manu/Auto Parallel"
                     End If
                 ElseIf (Define_820SI.RealTimeData(107)) = 2 Then
                     Label24.Visible = True
-                    If Language = _Language.Chinese Then
+                    If Language = _Language.简体中文 Then
                         Label24.Text = "自动并联"
-                    ElseIf Language = _Language.TChinese Then
+                    ElseIf Language = _Language.繁体中文 Then
                         Label24.Text = "自動並聯"
                     Else
                         Label24.Text = "Auto Parallel"
                     End If
                 ElseIf (Define_820SI.RealTimeData(107)) = 3 Then
                     Label24.Visible = True
-                    If Language = _Language.Chinese Then
+                    If Language = _Language.简体中文 Then
                         Label24.Text = "手动并联"
-                    ElseIf Language = _Language.TChinese Then
+                    ElseIf Language = _Language.繁体中文 Then
                         Label24.Text = "手動並聯"
                     Else
                         Label24.Text = "Manu Parallel"

@@ -1,6 +1,5 @@
 Imports NorleNix
 Imports NorleNix.Resources
-Imports NorleNix.Common.ComCmd
 
 Partial Public Class frmWatch820
     Inherits System.Windows.Forms.Form
@@ -41,7 +40,7 @@ Partial Public Class frmWatch820
     ''' form closes.
     ''' </summary>
     Private Sub frmWatch_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        RMonitorConfig = False
+        ComCmd.RMonitorConfig = False
     End Sub
 
     Private Sub frmWatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -75,9 +74,9 @@ Partial Public Class frmWatch820
         ' Timer ticks are raised on the UI thread, so no tick can run before Load returns. The
         ' order of these assignments relative to the timer has no effect.
         Timer1.Enabled = True
-        RMonitorConfig = True
-        OnCommunicationSet = False
-        times = 0
+        ComCmd.RMonitorConfig = True
+        ComCmd.OnCommunicationSet = False
+        ComCmd.times = 0
         ' Linguister never writes Label75, Label66, Label59, Label58 or Label54. The controller
         ' name and version values set below are therefore not overwritten by captions.
         Linguister()

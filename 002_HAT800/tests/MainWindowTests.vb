@@ -1,0 +1,146 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports HAT800
+Imports NorleNix
+Imports Xunit
+
+''' <summary>
+''' The main window's jobs, run as the program runs them: its work timer drives the model's work
+''' loop against a device peer on the USB link.
+''' </summary>
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private ReadOnly Peer As New LinkPeer
+    Private ReadOnly Main As FrmMain
+
+    Public Sub New()
+        Common.OperatePower = 1
+        Peer.Registers(9900 + 16) = 120 'HAT833
+        Peer.Registers(20000) = 1
+        Peer.Registers(20001) = 1
+        Peer.Registers(20004) = &H4E2D
+        Main = StartMain("HAT833")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Common.closeWithNoAlert = True
+        Main.Close()
+        Common.closeWithNoAlert = False
+        Peer.Dispose()
+    End Sub
+
+    Private Function Node(ByVal key As String) As TreeNode
+        Return Main.TreeView1.Nodes.Find(key, True).FirstOrDefault()
+    End Function
+
+    <Fact>
+    Public Sub PickedModel_LoadsItsTree_AndANodeOpensItsScreen()
+        Assert.IsType(Of HAT833.HAT833)(CurrentContr)
+        Assert.Equal("HAT833", Common.ContrConfigName)
+        Main.TreeView1.SelectedNode = Node("模块设置")
+        Dim screen = Assert.IsType(Of Frm_Config800)(Common.fr)
+        Dim row = screen.Controls.OfType(Of FlowLayoutPanel).Single().Controls.OfType(Of UserControl.EditConfig_)().ElementAt(1)
+        row.CValue = 7
+        Main.TreeView1.SelectedNode = Node("模块监控")
+        Assert.IsType(Of frmWatch_833)(Common.fr)
+        Assert.Equal(7US, IndataConfig(PY_Module + Config_Module.模块地址))
+    End Sub
+
+    <Fact>
+    Public Sub Read_BringsTheDeviceConfig_AndWrite_SendsAnEditBack()
+        Peer.Registers(2000) = 17
+        Using d As New Dialogs(DialogResult.OK)
+            Main.ReadToolStripButton.PerformClick()
+            Assert.True(RunUntil(Function() IndataConfig(0) = 17 And Not ComCmd.RConfig))
+        End Using
+        Main.TreeView1.SelectedNode = Node("市电电源选项")
+        Dim screen = Assert.IsType(Of Frm_Delay)(Common.fr)
+        screen.EditConfig_3.CValue = 33
+        Using d As New Dialogs(DialogResult.OK)
+            Main.WriteToolStripButton.PerformClick()
+            Assert.True(RunUntil(Function() Peer.Registers.ContainsKey(2002) AndAlso Peer.Registers(2002) = 33))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Write_WithoutPermission_IsRefused()
+        Common.OperatePower = 0
+        Using d As New Dialogs(DialogResult.OK, Nothing)
+            Main.WriteToolStripButton.PerformClick()
+            Assert.True(RunUntil(Function() d.Messages.Contains(Info(Parameter.info_Text.密码错误或无权操作))))
+        End Using
+        Assert.False(Peer.Requests.Any(Function(r) r(1) = 6 AndAlso r(2) * 256 + r(3) >= 2000))
+    End Sub
+
+    <Fact>
+    Public Sub MonitorButton_SendsItsRemoteCommand()
+        Main.TreeView1.SelectedNode = Node("模块监控")
+        Dim watch = Assert.IsType(Of frmWatch_833)(Common.fr)
+        watch.S1Start.PerformClick()
+        ' Fun_05.遥控S1发电机组开机 is coil 15008
+        Assert.True(RunUntil(Function() Peer.Requests.ToList().Any(Function(r) r(1) = 5 AndAlso r(2) * 256 + r(3) = 15008 AndAlso r(4) = &HFF)))
+    End Sub
+
+    <Fact>
+    Public Sub SaveThenOpen_GivesTheConfigBack_AndAnotherModelsFileIsRefused()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".hgm")
+        IndataConfig(PY_Timer + 3) = 1234
+        Using New Dialogs(DialogResult.OK)
+            Assert.True(Main.SaveConfigFile(file))
+        End Using
+        IndataConfig(PY_Timer + 3) = 0
+        Assert.True(Main.OpenConfigFile(file))
+        Assert.Equal(1234US, IndataConfig(PY_Timer + 3))
+
+        IO.File.WriteAllText(file, IO.File.ReadAllText(file).Replace("<ConName>HAT833<", "<ConName>HAT860<"))
+        Using d As New Dialogs(DialogResult.OK)
+            Assert.False(Main.OpenConfigFile(file))
+            Assert.Contains(Info(Parameter.info_Text.请选择正确的控制器型号), d.Messages)
+        End Using
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub LanguageSwitch_ReloadsTheTreeInThatLanguage()
+        Main.英文EnglishToolStripMenuItem.PerformClick()
+        Assert.Equal("Module", Node("模块配置").Text)
+        Main.繁体中文ToolStripMenuItem.PerformClick()
+        Assert.Equal("模塊配置", Node("模块配置").Text)
+        Main.简体中文CHSToolStripMenuItem.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub Permission_UnlocksCalibrationOnlyForTheLevelThatAllowsIt()
+        Common.OperatePW(0, 0) = "config"
+        Common.OperatePW(0, 1) = "adjust"
+        Using New Dialogs(DialogResult.OK, "config")
+            Main.PermissionToolStripMenuItem.PerformClick()
+        End Using
+        Assert.Null(Node("数据校准"))
+        Using New Dialogs(DialogResult.OK, "adjust")
+            Main.PermissionToolStripMenuItem.PerformClick()
+        End Using
+        Main.TreeView1.SelectedNode = Node("数据校准")
+        Assert.IsType(Of frmAdjust)(Common.fr)
+    End Sub
+
+    <Fact>
+    Public Sub Connect_DetectsAnotherModel_AndSwitchesToIt()
+        Pick(Main, "HAT821")
+        Assert.Equal("HAT821", Common.ContrConfigName)
+        Common.FirstConnect = False
+        Using New Dialogs(DialogResult.OK)
+            Assert.True(RunUntil(Function() Common.FirstConnect))
+        End Using
+        Assert.Equal("HAT833", Common.ContrConfigName)
+        Assert.Equal("HAT833", Main.Label2.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LinkError_ShowsNotConnected()
+        Assert.True(RunUntil(Function() Main.TXTConnToolStripStatusLabel.Text.StartsWith(Info(Parameter.info_Text.已连接))))
+        Peer.Silent = True
+        Assert.True(RunUntil(Function() Main.TXTConnToolStripStatusLabel.Text = Info(Parameter.info_Text.未连接), 30))
+    End Sub
+End Class
