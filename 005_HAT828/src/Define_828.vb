@@ -38,8 +38,7 @@ Module Define_828
     Public JZCSData(31) As UShort
 
 
-    '历史记录
-    Public Const EventAddr As UInteger = 10000  ' 10000开始
+    '历史记录（EventAddr 见 Mod_Event）
     Public Const EventCount As UShort = 398
 
     Public ContrPassword As UShort = 318 '控制器密码
@@ -50,7 +49,6 @@ Module Define_828
     ''' Declared without a size, so it stays Nothing until it is sized elsewhere and cannot be
     ''' indexed before that.
     ''' </summary>
-    Public EventRecord() As _EventRecord
 
 
     Public DisCurve As Curve
@@ -93,28 +91,5 @@ Module Define_828
     End Structure
 
 
-    Public Structure _EventRecord
-        Dim EventType As String
-        Dim EventItem As String
-        Dim EventDate As String
-        Dim EventTime As String
-        Dim 市电UAB As String
-        Dim 市电UBC As String
-        Dim 市电UCA As String
-        Dim 市电频率 As String
-        Dim 发电UAB As String
-        Dim 发电UBC As String
-        Dim 发电UCA As String
-        Dim 发电频率 As String
-        Dim A相电流 As String
-        Dim B相电流 As String
-        Dim C相电流 As String
-        Dim 水温温度值 As String
-        Dim 油压值 As String
-        Dim 液位值 As String
-        Dim 转速 As String
-        Dim 电池电压 As String
-        Dim 有功功率 As String
-    End Structure
 
 End Module

@@ -133,7 +133,7 @@ Public Class Frm_ACVolt
 
     Private Sub Linguister()
         ' Any language other than CHN or CHT gets the English labels.
-        If Common.Language = Common._Language.CHN Then
+        If Common.Language = Common._Language.简体中文 Then
             GroupBox1.Text = "交流电压"
             EditConfig_10.CName = "额定电压"
             CheckBox4.Text = "电压互感器"
@@ -147,7 +147,7 @@ Public Class Frm_ACVolt
             EditConfig_5.CName = "返回值"
             CheckBox3.Text = "瞬时欠压检测"
             EditConfig_3.CName = "设置值"
-        ElseIf Common.Language = Common._Language.CHT Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             GroupBox1.Text = "交流電壓"
             EditConfig_10.CName = "額定電壓"
             CheckBox4.Text = "電壓互感器"

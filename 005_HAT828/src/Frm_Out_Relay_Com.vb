@@ -64,9 +64,9 @@ Public Class Frm_Out_Relay_Com
         SharedFun.AddComboItem(ComboBox12, ParaSet_828.OutputAv_C, ParaSet_828.OutputAv_TW, ParaSet_828.OutputAv_E)
 
         ' Any language other than the two Chinese ones gets the English caption.
-        If Language = _Language.SimpChinese Then
+        If Language = _Language.简体中文 Then
             GroupBox3.Text = "自定义组合输出配置内容"
-        ElseIf Language = _Language.TradChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox3.Text = "自定義組合輸出配置內容"
         Else
             GroupBox3.Text = "Custom Combined Outputs"

@@ -22,9 +22,9 @@ Public Class Frm_ReadLog
         DisplayData = CType(Me.Tag, Double(,))
         Add_Item(ListView1)
 
-        If Common.Language = Common._Language.ZH_CN Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.Text = "曲线分析"
-        ElseIf Common.Language = Common._Language.ZH_TW Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.Text = "曲線分析"
         Else
             Me.Text = "Curve Anlysis"
@@ -106,9 +106,9 @@ Public Class Frm_ReadLog
         If ListView1.CheckedItems.Count >= 4 Then
             e.Item.Checked = False
 
-            If Common.Language = Common._Language.ZH_CN Then
+            If Common.Language = Common._Language.简体中文 Then
                 MsgBox("最多选择3项", vbInformation, "提示")
-            ElseIf Common.Language = Common._Language.ZH_TW Then
+            ElseIf Common.Language = Common._Language.繁体中文 Then
                 MsgBox("最多選擇3項", vbInformation, "提示")
             Else
                 MsgBox("Choose no more than 3 options", vbInformation, "Information")

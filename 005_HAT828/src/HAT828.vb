@@ -272,7 +272,9 @@ Public Class HAT828
         If fr Is Nothing Then Exit Sub
         fr.Text = e.Node.Text
         fr.AutoScroll = True
-        fr.AutoSize = True
+        ' The maximized child fills the main window; sizing it to its content as well never settles
+        ' under Mono (the layout repeats without end), so it does not size itself.
+        fr.AutoSize = False
         fr.AutoSizeMode = AutoSizeMode.GrowAndShrink
         ' The form is embedded as a maximized MDI child without a control box, filling the
         ' main window.
@@ -419,7 +421,7 @@ Public Class HAT828
             ' Each entry becomes exactly 6 hex digits, for example 255 -> "FF" -> "0000FF".
             ' Right keeps only the low 6 digits of larger values. All entries are joined into
             ' one attribute, which LoadFile slices back in 6-character steps.
-            For Each cItemStr As String In ListPicDataStr
+            For Each cItemStr As String In PicDefine.ListPicDataStr
                 cItemStr = Hex(Val(cItemStr))
                 cItemStr = "000000" & cItemStr
                 cItemStr = Right(cItemStr, 6)
@@ -474,7 +476,7 @@ Public Class HAT828
 
             ' The list is cleared even when the file has no picture, so stale picture data
             ' never survives a load.
-            ListPicDataStr.Clear()
+            PicDefine.ListPicDataStr.Clear()
             Dim pNode As XmlNode = doc.SelectSingleNode("//PicData")
             Dim pItem As String = ""
             If pNode IsNot Nothing Then
@@ -486,7 +488,7 @@ Public Class HAT828
             ' those lengths makes Substring throw, so the whole load returns False.
             If pItem.Length > 5000 Then
                 For j As Double = 0 To 3839
-                    ListPicDataStr.Add(CUInt("&H" & pItem.Substring(CInt((j * 6)), 6)))
+                    PicDefine.ListPicDataStr.Add(CUInt("&H" & pItem.Substring(CInt((j * 6)), 6)))
                 Next
                 '以上为将文本转为十六进制数，共为 6*3840个
                 '240*128/8
@@ -499,7 +501,7 @@ Public Class HAT828
                     For j As Integer = 0 To 239
                         ' CByte throws for an entry above 255. This is outside the inner Try,
                         ' so the whole load returns False.
-                        PicData(CInt(i), j) = CByte(ListPicDataStr(ii))
+                        PicDefine.PicData(CInt(i), j) = CByte(PicDefine.ListPicDataStr(ii))
                         ii += 1
                     Next
                 Next
@@ -511,7 +513,7 @@ Public Class HAT828
                     For i As Double = 0 To 15
                         For j As Integer = 0 To 239
                             For h As Integer = 0 To 7
-                                b = PicData(CInt(i), j)
+                                b = PicDefine.PicData(CInt(i), j)
                                 ' Set bits become black pixels and clear bits white.
                                 If BitDataN(b, h) Then
                                     pImage.SetPixel(j, CInt(i * 8 + h), Color.Black) '将相应的象素点设置为黑色

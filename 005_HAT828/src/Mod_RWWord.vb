@@ -581,7 +581,7 @@ LoopSend2:
         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") _
                  & "发送数据" & vbTab & NorleNix.SharedFun.ByteArray2HexString(dataBuf), False)
         If USB_Com Then
-            If USB_HID_828.WriteReport(dataBuf) = 0 Then
+            If USB_HID.WriteReport(dataBuf) = 0 Then
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKuUSB发送数据失败", False)
                 GoTo Out62
             End If
@@ -603,7 +603,7 @@ LoopSend2:
 
         '接收 '这传输时间时间最大超时调节4s
         If USB_Com Then
-            While Not USB_HID_828.ReadReport(dataBuf)
+            While Not USB_HID.ReadReport(dataBuf)
                 If Now.Ticks - StartTime > 40000000 Then '超时，置错误  4s
                     debugPrint("接收超时", False)
                     Exit While

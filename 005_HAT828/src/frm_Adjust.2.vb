@@ -16,7 +16,7 @@ Partial Public Class frm_Adjust
     ''' divided by the live reading, and is kept only within 700 to 1300. A zero reading or an
     ''' out-of-range factor puts 65535 in that slot, and the other slots are still sent.
     ''' </summary>
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Common_828.ShowPassWordInPutAdjust()
         ' A nonzero WriteJZData means an earlier write is still pending, so the click is dropped
         ' rather than overwriting the buffer.
@@ -280,7 +280,7 @@ Partial Public Class frm_Adjust
     ''' Writes the same nine-slot layout as the generator Set All: 1000 in the six voltage slots and
     ''' 65535 in slots 3 to 5.
     ''' </summary>
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Common.JZCSFlag = False Then Exit Sub
@@ -306,7 +306,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Resets the single factor at offset 31 to 1000.
     ''' </summary>
-    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Common.JZCSFlag = False Then Exit Sub
@@ -322,7 +322,7 @@ Partial Public Class frm_Adjust
     ''' Single current channel: the reference is multiplied by 10 before the ratio. Example: a 50.0
     ''' reference with JZCSData(13) = 1000 and a reading of 500 gives 50 × 10 × 1000 / 500 = 1000.
     ''' </summary>
-    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         ' Or evaluates both sides. A zero reading or a False JZCSFlag drops the click without any
@@ -342,7 +342,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_828.RealTimeData(41) = 0 Or Common.JZCSFlag = False Then Exit Sub
@@ -359,7 +359,7 @@ Partial Public Class frm_Adjust
     End Sub
 
 
-    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_828.RealTimeData(42) = 0 Or Common.JZCSFlag = False Then Exit Sub
@@ -378,7 +378,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Resets the three current factors at offsets 13 to 15 to 1000. Offset 16 is not included.
     ''' </summary>
-    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Common.JZCSFlag = False Then Exit Sub
@@ -396,7 +396,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Sends four slots at offsets 13 to 16, each skipped or rejected channel holding 65535.
     ''' </summary>
-    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Common.JZCSFlag = False Then Exit Sub
@@ -451,7 +451,7 @@ Partial Public Class frm_Adjust
     ''' Battery voltage at offset 17, with the reference scaled by 10 as for the currents. Example:
     ''' 27.6 with JZCSData(17) = 1000 and a reading of 276 gives 27.6 × 10 × 1000 / 276 = 1000.
     ''' </summary>
-    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_828.RealTimeData(80) = 0 Or Common.JZCSFlag = False Then Exit Sub
@@ -468,7 +468,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Resets the battery factor to 1000; no error icons are cleared.
     ''' </summary>
-    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Common.JZCSFlag = False Then Exit Sub
@@ -481,7 +481,7 @@ Partial Public Class frm_Adjust
     ''' Same computation and offset as Button30_Click, but success does not clear the error icon on
     ''' NumericUpDown14.
     ''' </summary>
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         If Define_828.RealTimeData(80) = 0 Or Common.JZCSFlag = False Then Exit Sub
@@ -499,7 +499,7 @@ Partial Public Class frm_Adjust
     ''' The hardware version goes to offset 10 of Addr_ModuleInfo in tenths, so 2.3 becomes 23. This
     ''' handler checks no JZCSFlag and no range beyond the control's own limits.
     ''' </summary>
-    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         ReDim Define_828.JZDataBuf(0)
@@ -512,7 +512,7 @@ Partial Public Class frm_Adjust
     ''' The release date goes as three slots from offset 12 of Addr_ModuleInfo: the full year, then
     ''' the month (1 to 12), then the day (1 to 31).
     ''' </summary>
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         Common_828.ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         ReDim Define_828.JZDataBuf(2)
@@ -629,7 +629,7 @@ Partial Public Class frm_Adjust
     ''' Only resets the on-screen reference values to the InitXSValue defaults. Nothing is sent to
     ''' the device and no factor changes.
     ''' </summary>
-    Private Sub Button50_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Button50_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button50.Click
         InitXSValue()
         LoadXSValue()
 

@@ -3,7 +3,7 @@ Partial Public Class frm_Adjust
 
     Friend WithEvents NumericUpDown19 As System.Windows.Forms.NumericUpDown
 
-    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click, Button27.Click
         Common_828.ShowPassWordInPutAdjust()
         ' A nonzero value means an earlier correction is still queued, so nothing new is written
         ' over it.
@@ -40,7 +40,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         Common_828.ShowPassWordInPutAdjust()
         If (NorleNix.Common.ComCmd.WriteJZData <> 0) Then
             Exit Sub
@@ -53,7 +53,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button34.Click
         Common_828.ShowPassWordInPutAdjust()
         If (NorleNix.Common.ComCmd.WriteJZData <> 0) Then
             Exit Sub
@@ -63,7 +63,7 @@ Partial Public Class frm_Adjust
         NorleNix.Common.ComCmd.WriteJZData = 20001
     End Sub
 
-    Private Sub Button35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button35.Click
         NorleNix.Common.ComCmd.ReWriteChars = True
         NorleNix.Common.ComCmd.WriteChars = True
     End Sub

@@ -9,7 +9,7 @@ Partial Public Class frm_Adjust
     ''' both. Buttons are disabled while there is a communication error or ContrMonitorName differs
     ''' from ContrConfigName, so no factor can be computed from stale or mismatched readings.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         If (ComData_Err = True Or Com_Err = True) Or (ContrMonitorName <> ContrConfigName) Then
             Label4.Text = "---"
             Label5.Text = "---"
@@ -140,7 +140,7 @@ Partial Public Class frm_Adjust
     ''' factor ÷ live reading. With a reference of 230, JZCSData(7) = 1000 and a reading of 220, it
     ''' is about 1045, which is accepted.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         ' A nonzero WriteJZData means a queued write has not been sent yet. Returning here keeps
@@ -171,12 +171,12 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Reading of calibration data stops when the form closes.
     ''' </summary>
-    Private Sub frmAdjust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmAdjust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ComCmd.ReadJZData = False
         SaveXSValue()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -194,7 +194,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -216,7 +216,7 @@ Partial Public Class frm_Adjust
     ''' Queues a reset of all nine slots in one write starting at offset 1. The order must match
     ''' slots 0–8, that is, offsets 1–9.
     ''' </summary>
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -246,7 +246,7 @@ Partial Public Class frm_Adjust
     ''' Unlike the single buttons, a rejected value does not abort the pass. The input is marked and
     ''' its slot gets 65535, and the write is queued even when every slot is 65535.
     ''' </summary>
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -362,7 +362,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Same scheme as Button1_Click for reading 0, factor JZCSData(1) and offset 1.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -384,7 +384,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Same scheme for reading 1, factor JZCSData(2) and offset 2.
     ''' </summary>
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -405,7 +405,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Same scheme for reading 2, factor JZCSData(3) and offset 3.
     ''' </summary>
-    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -426,7 +426,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Same scheme for reading 23, factor JZCSData(10) and offset 10.
     ''' </summary>
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -448,7 +448,7 @@ Partial Public Class frm_Adjust
     ''' Same scheme for reading 13, factor JZCSData(31) and offset 31. This slot lies outside the
     ''' nine-slot block written by Button8 and Button11.
     ''' </summary>
-    Private Sub Button311_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button311_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click, Button33.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -470,7 +470,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Same scheme for reading 24, factor JZCSData(11) and offset 11.
     ''' </summary>
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -491,7 +491,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Same scheme for reading 25, factor JZCSData(12) and offset 12.
     ''' </summary>
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -512,7 +512,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Computes the factor for reading 20 with JZCSData(4) at offset 4.
     ''' </summary>
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If RealTimeData(20) = 0 Or JZCSFlag = False Then Exit Sub
@@ -531,7 +531,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Same scheme for reading 21, factor JZCSData(5) and offset 5.
     ''' </summary>
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
@@ -552,7 +552,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Same scheme for reading 22, factor JZCSData(6) and offset 6.
     ''' </summary>
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
         If ComCmd.WriteJZData <> 0 Then Exit Sub
