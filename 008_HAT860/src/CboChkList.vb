@@ -24,7 +24,7 @@ Public Class CboChkList
             ' With nothing ticked the box shows a placeholder in the current language instead of
             ' empty text.
             If _Value = 0 Then
-                If Common.Language = Common._Language.Chinese Then
+                If Common.Language = Common._Language.简体中文 Then
                     TextBox1.Text = "未使用"
                 Else
                     TextBox1.Text = "No Used"

@@ -5,7 +5,7 @@ Imports System.Text
 Imports System.Threading
 Imports System.Math
 
-Module Common_860
+Public Module Common_860
     ''' <summary>
     ''' 操作COM口数据 ReadData
     ''' </summary>
@@ -329,9 +329,9 @@ err:
         End If
  
         ' Any language other than the two Chinese settings falls back to English.
-        If Language = _Language.SimpleChinese Then
+        If Language = _Language.简体中文 Then
             Return Str_C(Index)
-        ElseIf Language = _Language.Traditionalchinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Return Str_TW(Index)
         Else
             Return Str_E(Index)
@@ -612,9 +612,9 @@ err2:
 
 
     Public Function Info(ByVal inftxt As ParaSet_860.info_Text) As String
-        If Language = _Language.SimpleChinese Then
+        If Language = _Language.简体中文 Then
             Return ParaSet_860.info_Text_C(inftxt)
-        ElseIf Language = _Language.Traditionalchinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Return ParaSet_860.info_Text_TW(inftxt)
         Else
             Return ParaSet_860.info_Text_E(inftxt)
@@ -625,9 +625,9 @@ err2:
     Public Sub AddComboItem(ByRef Combo As ComboBox, ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String)
 
         Combo.Items.Clear()
-        If Language = _Language.SimpleChinese Then
+        If Language = _Language.简体中文 Then
             Combo.Items.AddRange(Str_C)
-        ElseIf Language = _Language.Traditionalchinese Then
+        ElseIf Language = _Language.繁体中文 Then
             Combo.Items.AddRange(Str_TW)
         Else
             Combo.Items.AddRange(Str_E)
@@ -903,22 +903,22 @@ err2:
         ' The dialog opens only for the listed power levels; for any other level the call returns
         ' without prompting.
         If OperatePower = PowerType.Admin Or OperatePower = PowerType.AdjustConfig Then
-            inPw.TopMost = True
-            inPw.ShowDialog(Frm_MDI)
+            Common.inPw.TopMost = True
+            Common.inPw.ShowDialog(Frm_MDI)
         End If
     End Sub
 
     Public Sub ShowPassWordInPutClearHistory()
         If OperatePower = PowerType.Admin Then
-            inPw.TopMost = True
-            inPw.ShowDialog(Frm_MDI)
+            Common.inPw.TopMost = True
+            Common.inPw.ShowDialog(Frm_MDI)
         End If
     End Sub
 
     Public Sub ShowPassWordInPutWConfig()
         If OperatePower = PowerType.Admin Or OperatePower = PowerType.WriteConfig Then
-            inPw.TopMost = True
-            inPw.ShowDialog(Frm_MDI)
+            Common.inPw.TopMost = True
+            Common.inPw.ShowDialog(Frm_MDI)
         End If
     End Sub
 

@@ -6,7 +6,7 @@ Imports Microsoft.Win32
 ''' Module members are shared program-wide, so every form reads and writes the same single copy of
 ''' these buffers.
 ''' </summary>
-Module Define_860
+Public Module Define_860
 
     Public InData() As UInt16
 
@@ -25,12 +25,7 @@ Module Define_860
     '设置整定设置密码，首次密码为默认318
     Public ContrPassword As UInt16 = 318
 
-    Public Const EventAddr As UInt32 = 10000
     Public Const EventCount As UInt16 = 398
-    ''' <summary>
-    ''' Stays Nothing until sized with ReDim; each new record's strings start as Nothing.
-    ''' </summary>
-    Public EventRecord() As _EventRecord
     '控制器修改密码，只能通过关于菜单
     Public IFWriteContrPassword As Boolean
     Public ReadModdataCount As Integer
@@ -96,29 +91,6 @@ Module Define_860
     End Enum
 
 
-    Public Structure _EventRecord
-        Dim EventType As String
-        Dim EventItem As String
-        Dim EventDate As String
-        Dim EventTime As String
-        Dim 市电UAB As String
-        Dim 市电UBC As String
-        Dim 市电UCA As String
-        Dim 市电频率 As String
-        Dim 发电UAB As String
-        Dim 发电UBC As String
-        Dim 发电UCA As String
-        Dim 发电频率 As String
-        Dim A相电流 As String
-        Dim B相电流 As String
-        Dim C相电流 As String
-        Dim 水温温度值 As String
-        Dim 油压值 As String
-        Dim 液位值 As String
-        Dim 转速 As String
-        Dim 电池电压 As String
-        Dim 有功功率 As String
-    End Structure
 
     ''' <summary>
     ''' Holds 42 elements (0 to 41); RealTimeData below holds 170.

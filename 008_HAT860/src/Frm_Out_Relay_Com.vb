@@ -73,9 +73,9 @@ Public Class Frm_Out_Relay_Com
         Call SharedFun.AddComboItem(ComboBox12, ParaSet_860.OutputAv_C, ParaSet_860.OutputAv_TW, ParaSet_860.OutputAv_E)
 
 
-        If Common.Language = Common._Language.TChinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox3.Text = "自定义组合输出配置内容"
-        ElseIf Common.Language = Common._Language.English Then
+        ElseIf Common.Language = Common._Language.英文 Then
             Me.GroupBox3.Text = "Custom Combined Outputs"
         Else
             Me.GroupBox3.Text = "自定義組合輸出配置內容"

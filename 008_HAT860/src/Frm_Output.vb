@@ -94,9 +94,9 @@ Public Class Frm_Output
 
 
         ' Any language other than zh_CN or zh_TW gets the English title.
-        If Common.Language = Common._Language.zh_CN Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox3.Text = "模块继电器输出(无源输出)"
-        ElseIf Common.Language = Common._Language.zh_TW Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox3.Text = "模塊繼電器輸出(無源輸出)"
         Else
             Me.GroupBox3.Text = "Relay Output(Volts Free)"

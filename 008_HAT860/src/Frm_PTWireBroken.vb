@@ -79,7 +79,7 @@ Public Class Frm_PTWireBroken
 
     '翻译函数
     Private Sub Linguister()
-        If Common.Language = Common._Language.Chinese Then '简体中文
+        If Common.Language = Common._Language.简体中文 Then '简体中文
             CheckBox1.Text = "PT断线通信检测使能"
             EditConfig_1.CName = "综保1模块地址"
             EditConfig_2.CName = "综保2模块地址"
@@ -88,7 +88,7 @@ Public Class Frm_PTWireBroken
             EditConfig_5.CName = "最大电流倍数"
             EditConfig_6.CName = "线电压幅值差倍数"
             EditConfig_7.CName = "断线复位电压倍数"
-        ElseIf Common.Language = Common._Language.Taiwan Then  ' 繁体中文
+        ElseIf Common.Language = Common._Language.繁体中文 Then  ' 繁体中文
             CheckBox1.Text = "PT斷線通信檢測使能"
             EditConfig_1.CName = "綜保1模組地址"
             EditConfig_2.CName = "綜保2模組地址"

@@ -77,7 +77,7 @@ Public Class Frm_SBSOption
         NorleNix.SharedFun.AddComboItem(ComboBox2, ParaSet_860.Action_C, ParaSet_860.Action_TW, ParaSet_860.Action_E)
         NorleNix.SharedFun.AddComboItem(ComboBox3, ParaSet_860.Transfer_C, ParaSet_860.Transfer_TW, ParaSet_860.Transfer_E)
 
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Me.GroupBox0.Text = "逐级投切"
             Me.Label1.Text = "控制方式"
             Me.Label2.Text = "逐级投切失败动作"
@@ -91,7 +91,7 @@ Public Class Frm_SBSOption
             Me.EditConfig_2.CName = "开关合闸时间"
             Me.EditConfig_3.CName = "开关分闸时间"
             Me.EditConfig_4.CName = "开关转换间隔时间"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TW Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Me.GroupBox0.Text = "逐級投切"
             Me.Label1.Text = "控制方式"
             Me.Label2.Text = "逐級投切失敗動作"

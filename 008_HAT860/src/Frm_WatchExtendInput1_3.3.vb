@@ -11,7 +11,7 @@ Partial Public Class Frm_WatchExtendInput1_3
     Private Sub Linguister()
         ' Only ZHCN and ZHTW get Chinese text. Every other value of Common._Language falls through
         ' to the English branch, including any value added to the enumeration later.
-        If Common.Language = Common._Language.ZHCN Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox0.Text = "扩展输入模块"
             Me.LabelInA1.Text = "可编程输入口1"
             Me.LabelInA2.Text = "可编程输入口2"
@@ -68,7 +68,7 @@ Partial Public Class Frm_WatchExtendInput1_3
             Me.LabelInC15.Text = "可编程输入口15"
             Me.LabelInC16.Text = "可编程输入口16"
 
-        ElseIf Common.Language = Common._Language.ZHTW Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             ' Each branch must assign the same 49 controls. A label missing from one branch keeps
             ' whatever text it had before that language was chosen, so new labels go into all
             ' three branches.

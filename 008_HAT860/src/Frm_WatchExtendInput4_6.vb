@@ -8,15 +8,15 @@ Partial Public Class Frm_WatchExtendInput4_6
     ''' window is closed.
     ''' </summary>
     Private Sub Frm_ModuleInfo_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        RMonitorConfig = False
+        ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
     End Sub
 
     Private Sub Frm_ModuleInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Both flags are set before the timer starts and before the direct tick call, so the very
         ' first tick already sees them.
-        RMonitorConfigOnce = True
-        OnCommunicationSet = False
+        ComCmd.RMonitorConfigOnce = True
+        ComCmd.OnCommunicationSet = False
         Timer1.Enabled = True
         ' The timer's first Tick only comes after one full interval, so one poll is run at once to
         ' fill the indicators on opening.

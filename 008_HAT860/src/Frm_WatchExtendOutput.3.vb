@@ -31,7 +31,7 @@ Partial Public Class Frm_WatchExtendOutput
     Private Sub Linguister()
         ' Only the simplified and traditional values get Chinese captions. Every other Language
         ' value falls through to English.
-        If Language = _Language.中文 Then
+        If Language = _Language.简体中文 Then
             GroupBox0.Text = "扩展输出模块"
             LabelOutA1.Text = "可编程输出口1"
             LabelOutA2.Text = "可编程输出口2"
@@ -88,7 +88,7 @@ Partial Public Class Frm_WatchExtendOutput
             LabelOutC15.Text = "可编程输出口15"
             LabelOutC16.Text = "可编程输出口16"
 
-        ElseIf Language = _Language.繁体 Then
+        ElseIf Language = _Language.繁体中文 Then
             ' The traditional branch mirrors the simplified one label for label. When a caption
             ' changes, both Chinese branches and the English branch need the same edit.
             GroupBox0.Text = "擴展輸出模組"

@@ -40,7 +40,7 @@ Public Class HAT860
     Public Overrides Sub LoadTree(ByRef TV As Windows.Forms.TreeView)
         TV.Nodes.Clear()
         Select Case Language
-            Case _Language.CN
+            Case _Language.简体中文
                 TV.Nodes.Add("模块配置", "模块配置")
                 ' Nodes(key) finds a node by key, so each parent must be added before its children
                 ' are attached, and keys must stay unique among siblings.
@@ -114,7 +114,7 @@ Public Class HAT860
                     .Add("日期/时间及累计数据", "日期/时间及累计数据")
                     .Add("通讯设置", "通讯设置")
                 End With
-            Case _Language.Hongkang
+            Case _Language.繁体中文
                 TV.Nodes.Add("模块配置", "模塊配置")
                 With TV.Nodes("模块配置").Nodes
                     .Add("交流设置", "交流設置")
@@ -158,13 +158,6 @@ Public Class HAT860
                     .Add("电压", "電壓")
                     .Add("频率", "頻率")
                 End With
-                ' Only this branch and the English one add the 开关 child, and only for the HAT820S
-                ' model. It opens the same page as its parent.
-                If ContrConfigName = "HAT820S" Then
-                    With TV.Nodes("模块配置").Nodes("开关设置").Nodes
-                        .Add("开关", "開關設置")
-                    End With
-                End If
                 With TV.Nodes("模块配置").Nodes("输出口").Nodes
                     .Add("输出口设置", "輸出口設置")
                     .Add("自定义组合输出1-2", "自定義組合輸出1-2")
@@ -189,7 +182,7 @@ Public Class HAT860
                     .Add("日期/时间及累计数据", "日期/時間及累計數據")
                     .Add("通讯设置", "通訊設置")
                 End With
-            ' English is used for every language other than CN and Hongkang.
+            ' English is used for every language other than the two Chinese ones.
             Case Else
                 TV.Nodes.Add("模块配置", "Module")
                 With TV.Nodes("模块配置").Nodes
@@ -234,11 +227,6 @@ Public Class HAT860
                     .Add("电压", "Voltage")
                     .Add("频率", "Frequency")
                 End With
-                If ContrConfigName = "HAT820S" Then
-                    With TV.Nodes("模块配置").Nodes("开关设置").Nodes
-                        .Add("开关", "Switch")
-                    End With
-                End If
                 With TV.Nodes("模块配置").Nodes("输出口").Nodes
                     .Add("输出口设置", "Relay Outputs")
                     .Add("自定义组合输出1-2", "Combined Output 1-2")
@@ -413,10 +401,11 @@ Public Class HAT860
         End If
         ReadValueFlag = False
 
-        ' fr must be set. With no page open this throws before the file is created. Turning
-        ' Enabled off and on leaves the page enabled.
-        fr.Enabled = False
-        fr.Enabled = True
+        ' Turning Enabled off and on makes the open page store its values; it stays enabled.
+        If fr IsNot Nothing Then
+            fr.Enabled = False
+            fr.Enabled = True
+        End If
         Dim setting As New XmlWriterSettings()
         setting.Indent = True
         Using writer As XmlWriter = XmlWriter.Create(FileName, setting)
@@ -582,7 +571,7 @@ Public Class HAT860
             writer.WriteStartElement("PicData")
             Dim sb As New System.Text.StringBuilder
             Dim stembp As String
-            For Each stembp In ListPicDataStr
+            For Each stembp In PicDefine.ListPicDataStr
                 ' Each entry is parsed with Val and written as exactly six uppercase hex digits:
                 ' "255" becomes "0000FF", and values above &HFFFFFF keep only their low six
                 ' digits. All entries go into one attribute, 23040 characters for a full picture.
@@ -654,7 +643,7 @@ Public Class HAT860
             ' The list is cleared before the picture is read, so a file without a usable PicData
             ' leaves it empty. userPagePic itself is left unchanged; only isLoadPicture stays
             ' False.
-            ListPicDataStr.Clear()
+            PicDefine.ListPicDataStr.Clear()
             node = xml.SelectSingleNode("//PicData")
             Dim PicString As String = ""
             If (Not (node Is Nothing)) Then
@@ -668,7 +657,7 @@ Public Class HAT860
                 ' makes Substring throw to the outer Catch, so LoadFile returns False after the
                 ' parameter blocks were already applied.
                 For i As Double = 0 To 3839
-                    ListPicDataStr.Add(CType("&H" + PicString.Substring(i * 6, 6), System.UInt32))
+                    PicDefine.ListPicDataStr.Add(CType("&H" + PicString.Substring(i * 6, 6), System.UInt32))
                 Next
 
                 ' The display is 240 × 128 pixels stored as 16 bands of 8 rows; each byte is one
@@ -680,7 +669,7 @@ Public Class HAT860
                         ' Each value must fit in a Byte. A larger one throws outside the inner Try
                         ' and fails the whole load. Entry k lands in band k \ 240, column k Mod
                         ' 240, e.g. entry 241 goes to band 1, column 1.
-                        PicData(j, i) = CType(ListPicDataStr(index1), Byte)
+                        PicDefine.PicData(j, i) = CType(PicDefine.ListPicDataStr(index1), Byte)
                         index1 += 1
                     Next
                 Next
@@ -692,7 +681,7 @@ Public Class HAT860
                     For i = 0 To 15
                         For j = 0 To 239
                             For ix = 0 To 7
-                                bit1 = PicData(i, j)
+                                bit1 = PicDefine.PicData(i, j)
                                 ' Bit ix of a byte is the pixel at y = band × 8 + ix, so bit 0 is
                                 ' the top row of its band; e.g. band 2, bit 3 gives y = 19. Set
                                 ' bits draw black, clear bits white.
@@ -714,10 +703,11 @@ Public Class HAT860
             End If
             ReadValueFlag = True
 
-            ' Needs a page to be open. With fr Nothing this throws and LoadFile returns False
-            ' although all data has been loaded.
-            fr.Enabled = False
-            fr.Enabled = True
+            ' The open page, if any, shows the loaded values.
+            If fr IsNot Nothing Then
+                fr.Enabled = False
+                fr.Enabled = True
+            End If
             Return True
         Catch ex As Exception
             Return False

@@ -843,7 +843,7 @@ Module Mod_RWWord
                 End If
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & vbTab & ByteArray2HexString(SendByte))
                 If USB_Com Then
-                    If USB_HID_860.WriteReport(SendByte) = 0 Then
+                    If USB_HID.WriteReport(SendByte) = 0 Then
                         debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "ReadWriteZiKuUSB发送数据失败")
                         GoTo Exit_Err
                     End If
@@ -864,7 +864,7 @@ Module Mod_RWWord
                 End If
                 Dim StartTime As Long = Now.Ticks
                 If USB_Com Then
-                    Do While Not USB_HID_860.ReadReport(SendByte)
+                    Do While Not USB_HID.ReadReport(SendByte)
                         ' Ticks are 100 ns, so 20,000,000 ticks is a 2 s wait.
                         If Now.Ticks - StartTime > 20000000 Then  '1s=1000000*10
                             debugPrint("接收超时")

@@ -12,7 +12,6 @@ Module NewReadWriteFont
     Public AddFontStr As String
     Public CommonUcode As String
     Public AddFontUcode As String
-    Public ModAddr As UInt16 = 0
     Public NewByteNum As String = ""
     Public NewRestore_ZK As Boolean
     Public NewReWriteZK As Boolean

@@ -10,12 +10,12 @@ Public Class frmConfirm
         timer = Now
         timer = timer.AddSeconds(10)
         Timer1.Start()
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.Text = "请确认"
             Me.Label1.Text = "确认负载逐级投切吗"
             Me.OKButton.Text = "确定(&O)"
             Me.NoButton.Text = "取消(&N)"
-        ElseIf Common.Language = Common._Language.Taiwanese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.Text = "請確認"
             Me.Label1.Text = "確認負載逐級投切嗎?"
             Me.OKButton.Text = "確定(&O)"

@@ -11,6 +11,7 @@ Partial Public Class frm_Adjust
     ''' Shared, so these values outlive any one form instance and stay in place for the whole
     ''' process.
     ''' </summary>
+    Private Shared Default_UA1 As UInt16
     Private Shared Default_UB1 As UInt16
     Private Shared Default_UC1 As UInt16
     Private Shared Default_UAB1 As UInt16
@@ -35,7 +36,7 @@ Partial Public Class frm_Adjust
 
 
 #Region "修改记录"
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         ShowPassWordInPutAdjust()
 
         ' A nonzero WriteJZData means a calibration write is already queued, so the click leaves
@@ -61,7 +62,7 @@ Partial Public Class frm_Adjust
         NumericUpDownUAB1.Value = Default_UAB1
         NumericUpDownUBC1.Value = Default_UBC1
         NumericUpDownUCA1.Value = Defalut_UCA1
-        NumericUpDownUA1.Value = Default_UC1
+        NumericUpDownUA1.Value = Default_UA1
         NumericUpDownUB1.Value = Default_UB1
         NumericUpDownUC1.Value = Default_UC1
         NumericUpDownUAB2.Value = Default_UAB2
@@ -91,7 +92,7 @@ Partial Public Class frm_Adjust
         Default_UAB1 = NumericUpDownUAB1.Value
         Default_UBC1 = NumericUpDownUBC1.Value
         Defalut_UCA1 = NumericUpDownUCA1.Value
-        Default_UC1 = NumericUpDownUA1.Value
+        Default_UA1 = NumericUpDownUA1.Value
         Default_UB1 = NumericUpDownUB1.Value
         Default_UC1 = NumericUpDownUC1.Value
         Default_UAB2 = NumericUpDownUAB2.Value
@@ -118,7 +119,7 @@ Partial Public Class frm_Adjust
         Default_UAB1 = 380
         Default_UBC1 = 380
         Defalut_UCA1 = 380
-        Default_UC1 = 220
+        Default_UA1 = 220
         Default_UB1 = 220
         Default_UC1 = 220
 
@@ -143,7 +144,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' The defaults are set first so that LoadXSValue shows them rather than the old values.
     ''' </summary>
-    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         InitXSValue()
 
         LoadXSValue()

@@ -71,10 +71,10 @@ Public Class Frm_Out_Relay_Com
 
         ' Only the outer heading follows the language setting. The SW captions keep their designer
         ' text.
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox3.Text = "自定义组合输出配置内容"
 
-        ElseIf Common.Language = Common._Language.TW Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox3.Text = "自定義組合輸出配置內容"
         Else
             Me.GroupBox3.Text = "Custom Combined Outputs"
@@ -98,48 +98,48 @@ Public Class Frm_Out_Relay_Com
                     ' pair being edited.
                     Label1.Text = 1
                     Label2.Text = 2
-                    Me.ComboBox1.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(27).IndataValue
-                    Me.ComboBox3.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(29).IndataValue
-                    Me.ComboBox5.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(31).IndataValue
-                    Me.ComboBox7.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(33).IndataValue
-                    Me.ComboBox9.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(35).IndataValue
-                    Me.ComboBox11.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(37).IndataValue
-                    Me.ComboBox2.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(26).IndataValue
-                    Me.ComboBox4.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(28).IndataValue
-                    Me.ComboBox6.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(30).IndataValue
-                    Me.ComboBox8.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(32).IndataValue
-                    Me.ComboBox10.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(34).IndataValue
-                    Me.ComboBox12.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(36).IndataValue
+                    Me.ComboBox1.SelectedIndex = Define_860.BigConfig_3200.ConfigList(27).IndataValue
+                    Me.ComboBox3.SelectedIndex = Define_860.BigConfig_3200.ConfigList(29).IndataValue
+                    Me.ComboBox5.SelectedIndex = Define_860.BigConfig_3200.ConfigList(31).IndataValue
+                    Me.ComboBox7.SelectedIndex = Define_860.BigConfig_3200.ConfigList(33).IndataValue
+                    Me.ComboBox9.SelectedIndex = Define_860.BigConfig_3200.ConfigList(35).IndataValue
+                    Me.ComboBox11.SelectedIndex = Define_860.BigConfig_3200.ConfigList(37).IndataValue
+                    Me.ComboBox2.SelectedIndex = Define_860.BigConfig_3200.ConfigList(26).IndataValue
+                    Me.ComboBox4.SelectedIndex = Define_860.BigConfig_3200.ConfigList(28).IndataValue
+                    Me.ComboBox6.SelectedIndex = Define_860.BigConfig_3200.ConfigList(30).IndataValue
+                    Me.ComboBox8.SelectedIndex = Define_860.BigConfig_3200.ConfigList(32).IndataValue
+                    Me.ComboBox10.SelectedIndex = Define_860.BigConfig_3200.ConfigList(34).IndataValue
+                    Me.ComboBox12.SelectedIndex = Define_860.BigConfig_3200.ConfigList(36).IndataValue
                 Case "3-4"
                     Label1.Text = 3
                     Label2.Text = 4
-                    Me.ComboBox1.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(39).IndataValue
-                    Me.ComboBox3.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(41).IndataValue
-                    Me.ComboBox5.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(43).IndataValue
-                    Me.ComboBox7.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(45).IndataValue
-                    Me.ComboBox9.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(47).IndataValue
-                    Me.ComboBox11.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(49).IndataValue
-                    Me.ComboBox2.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(38).IndataValue
-                    Me.ComboBox4.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(40).IndataValue
-                    Me.ComboBox6.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(42).IndataValue
-                    Me.ComboBox8.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(44).IndataValue
-                    Me.ComboBox10.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(46).IndataValue
-                    Me.ComboBox12.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(48).IndataValue
+                    Me.ComboBox1.SelectedIndex = Define_860.BigConfig_3200.ConfigList(39).IndataValue
+                    Me.ComboBox3.SelectedIndex = Define_860.BigConfig_3200.ConfigList(41).IndataValue
+                    Me.ComboBox5.SelectedIndex = Define_860.BigConfig_3200.ConfigList(43).IndataValue
+                    Me.ComboBox7.SelectedIndex = Define_860.BigConfig_3200.ConfigList(45).IndataValue
+                    Me.ComboBox9.SelectedIndex = Define_860.BigConfig_3200.ConfigList(47).IndataValue
+                    Me.ComboBox11.SelectedIndex = Define_860.BigConfig_3200.ConfigList(49).IndataValue
+                    Me.ComboBox2.SelectedIndex = Define_860.BigConfig_3200.ConfigList(38).IndataValue
+                    Me.ComboBox4.SelectedIndex = Define_860.BigConfig_3200.ConfigList(40).IndataValue
+                    Me.ComboBox6.SelectedIndex = Define_860.BigConfig_3200.ConfigList(42).IndataValue
+                    Me.ComboBox8.SelectedIndex = Define_860.BigConfig_3200.ConfigList(44).IndataValue
+                    Me.ComboBox10.SelectedIndex = Define_860.BigConfig_3200.ConfigList(46).IndataValue
+                    Me.ComboBox12.SelectedIndex = Define_860.BigConfig_3200.ConfigList(48).IndataValue
                 Case "5-6"
                     Label1.Text = 5
                     Label2.Text = 6
-                    Me.ComboBox1.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(51).IndataValue
-                    Me.ComboBox3.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(53).IndataValue
-                    Me.ComboBox5.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(55).IndataValue
-                    Me.ComboBox7.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(57).IndataValue
-                    Me.ComboBox9.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(59).IndataValue
-                    Me.ComboBox11.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(61).IndataValue
-                    Me.ComboBox2.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(50).IndataValue
-                    Me.ComboBox4.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(52).IndataValue
-                    Me.ComboBox6.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(54).IndataValue
-                    Me.ComboBox8.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(56).IndataValue
-                    Me.ComboBox10.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(58).IndataValue
-                    Me.ComboBox12.SelectedIndex = Define_860S.BigConfig_3200.ConfigList(60).IndataValue
+                    Me.ComboBox1.SelectedIndex = Define_860.BigConfig_3200.ConfigList(51).IndataValue
+                    Me.ComboBox3.SelectedIndex = Define_860.BigConfig_3200.ConfigList(53).IndataValue
+                    Me.ComboBox5.SelectedIndex = Define_860.BigConfig_3200.ConfigList(55).IndataValue
+                    Me.ComboBox7.SelectedIndex = Define_860.BigConfig_3200.ConfigList(57).IndataValue
+                    Me.ComboBox9.SelectedIndex = Define_860.BigConfig_3200.ConfigList(59).IndataValue
+                    Me.ComboBox11.SelectedIndex = Define_860.BigConfig_3200.ConfigList(61).IndataValue
+                    Me.ComboBox2.SelectedIndex = Define_860.BigConfig_3200.ConfigList(50).IndataValue
+                    Me.ComboBox4.SelectedIndex = Define_860.BigConfig_3200.ConfigList(52).IndataValue
+                    Me.ComboBox6.SelectedIndex = Define_860.BigConfig_3200.ConfigList(54).IndataValue
+                    Me.ComboBox8.SelectedIndex = Define_860.BigConfig_3200.ConfigList(56).IndataValue
+                    Me.ComboBox10.SelectedIndex = Define_860.BigConfig_3200.ConfigList(58).IndataValue
+                    Me.ComboBox12.SelectedIndex = Define_860.BigConfig_3200.ConfigList(60).IndataValue
             End Select
         Catch ex As Exception
             ' A failure stops at the control being set, and controls after it keep what they
@@ -162,44 +162,44 @@ Public Class Frm_Out_Relay_Com
                     ' SelectedIndex is an Integer but the entry takes a UShort. A failing
                     ' conversion ends the whole write at that entry, and later entries keep their
                     ' old values.
-                    Define_860S.BigConfig_3200.ConfigList(27).IndataValue = CType(Me.ComboBox1.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(29).IndataValue = CType(Me.ComboBox3.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(31).IndataValue = CType(Me.ComboBox5.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(33).IndataValue = CType(Me.ComboBox7.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(35).IndataValue = CType(Me.ComboBox9.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(37).IndataValue = CType(Me.ComboBox11.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(26).IndataValue = CType(Me.ComboBox2.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(28).IndataValue = CType(Me.ComboBox4.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(30).IndataValue = CType(Me.ComboBox6.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(32).IndataValue = CType(Me.ComboBox8.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(34).IndataValue = CType(Me.ComboBox10.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(36).IndataValue = CType(Me.ComboBox12.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(27).IndataValue = CType(Me.ComboBox1.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(29).IndataValue = CType(Me.ComboBox3.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(31).IndataValue = CType(Me.ComboBox5.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(33).IndataValue = CType(Me.ComboBox7.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(35).IndataValue = CType(Me.ComboBox9.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(37).IndataValue = CType(Me.ComboBox11.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(26).IndataValue = CType(Me.ComboBox2.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(28).IndataValue = CType(Me.ComboBox4.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(30).IndataValue = CType(Me.ComboBox6.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(32).IndataValue = CType(Me.ComboBox8.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(34).IndataValue = CType(Me.ComboBox10.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(36).IndataValue = CType(Me.ComboBox12.SelectedIndex, UShort)
                 Case "3-4"
-                    Define_860S.BigConfig_3200.ConfigList(39).IndataValue = CType(Me.ComboBox1.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(41).IndataValue = CType(Me.ComboBox3.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(43).IndataValue = CType(Me.ComboBox5.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(45).IndataValue = CType(Me.ComboBox7.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(47).IndataValue = CType(Me.ComboBox9.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(49).IndataValue = CType(Me.ComboBox11.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(38).IndataValue = CType(Me.ComboBox2.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(40).IndataValue = CType(Me.ComboBox4.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(42).IndataValue = CType(Me.ComboBox6.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(44).IndataValue = CType(Me.ComboBox8.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(46).IndataValue = CType(Me.ComboBox10.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(48).IndataValue = CType(Me.ComboBox12.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(39).IndataValue = CType(Me.ComboBox1.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(41).IndataValue = CType(Me.ComboBox3.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(43).IndataValue = CType(Me.ComboBox5.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(45).IndataValue = CType(Me.ComboBox7.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(47).IndataValue = CType(Me.ComboBox9.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(49).IndataValue = CType(Me.ComboBox11.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(38).IndataValue = CType(Me.ComboBox2.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(40).IndataValue = CType(Me.ComboBox4.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(42).IndataValue = CType(Me.ComboBox6.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(44).IndataValue = CType(Me.ComboBox8.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(46).IndataValue = CType(Me.ComboBox10.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(48).IndataValue = CType(Me.ComboBox12.SelectedIndex, UShort)
                 Case "5-6"
-                    Define_860S.BigConfig_3200.ConfigList(51).IndataValue = CType(Me.ComboBox1.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(53).IndataValue = CType(Me.ComboBox3.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(55).IndataValue = CType(Me.ComboBox5.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(57).IndataValue = CType(Me.ComboBox7.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(59).IndataValue = CType(Me.ComboBox9.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(61).IndataValue = CType(Me.ComboBox11.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(50).IndataValue = CType(Me.ComboBox2.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(52).IndataValue = CType(Me.ComboBox4.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(54).IndataValue = CType(Me.ComboBox6.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(56).IndataValue = CType(Me.ComboBox8.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(58).IndataValue = CType(Me.ComboBox10.SelectedIndex, UShort)
-                    Define_860S.BigConfig_3200.ConfigList(60).IndataValue = CType(Me.ComboBox12.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(51).IndataValue = CType(Me.ComboBox1.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(53).IndataValue = CType(Me.ComboBox3.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(55).IndataValue = CType(Me.ComboBox5.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(57).IndataValue = CType(Me.ComboBox7.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(59).IndataValue = CType(Me.ComboBox9.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(61).IndataValue = CType(Me.ComboBox11.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(50).IndataValue = CType(Me.ComboBox2.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(52).IndataValue = CType(Me.ComboBox4.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(54).IndataValue = CType(Me.ComboBox6.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(56).IndataValue = CType(Me.ComboBox8.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(58).IndataValue = CType(Me.ComboBox10.SelectedIndex, UShort)
+                    Define_860.BigConfig_3200.ConfigList(60).IndataValue = CType(Me.ComboBox12.SelectedIndex, UShort)
 
             End Select
 

@@ -14,7 +14,7 @@ Partial Public Class Frm_WatchExtendInput4_6
     Private Sub Linguister()
         ' The three branches must stay parallel, each assigning GroupBox0 and all 48 labels. If
         ' one language omits a label, that label shows whatever text it held before.
-        If Common.Language = Common._Language.Language_SimplifiedChinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox0.Text = "扩展输入模块"
             LabelInA1.Text = "可编程输入口1"
             LabelInA2.Text = "可编程输入口2"
@@ -68,7 +68,7 @@ Partial Public Class Frm_WatchExtendInput4_6
             LabelInC14.Text = "可编程输入口14"
             LabelInC15.Text = "可编程输入口15"
             LabelInC16.Text = "可编程输入口16"
-        ElseIf Common.Language = Common._Language.Language_TraditionalChinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox0.Text = "擴展輸入模組"
             LabelInA1.Text = "可編程輸入口1"
             LabelInA2.Text = "可編程輸入口2"
