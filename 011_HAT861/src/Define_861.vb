@@ -11,7 +11,7 @@ Module Define_861
     ''' Every field is a String, so a new record holds Nothing, not empty text, until each field is
     ''' set.
     ''' </summary>
-    Public Structure _EventRecord
+    Private Structure _EventRecord
         Public EventType As String
         Public EventItem As String
         Public EventDate As String
@@ -117,12 +117,12 @@ Module Define_861
     Public ModPassword As UInt16
     Public DisCurve As Curve
     Public CurveDefine As _CurveDefine
-    Public Const EventAddr As UInt32 = 10000
+    Private Const EventAddr As UInt32 = 10000
     Public Const EventCount As UInt16 = 398
     ''' <summary>
     ''' No bounds are given, and EventCount does not size this array here, so it is Nothing until it
     ''' is sized.
     ''' </summary>
-    Public EventRecord() As _EventRecord
+    Private EventRecord() As _EventRecord
     Public Config_string As _Config_string
 End Module

@@ -24,7 +24,7 @@ Partial Public Class Frm_DateTime
     Friend WithEvents NumericUpDown19 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown20 As System.Windows.Forms.NumericUpDown
 
-    Private Sub TimeSet_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TimeSet_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimeSet_Command.Click
         Call Common_861.ShowPassWordInPutAdjust()
         ' While WriteJZData is nonzero, the click does nothing and the buffer from the earlier
         ' request is left untouched. The password prompt still runs first.
@@ -50,7 +50,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 100
     End Sub
 
-    Private Sub PCTime_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PCTime_Command_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PCTime_Command.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -69,7 +69,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 100
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -84,7 +84,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 155
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -103,7 +103,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 117
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -119,7 +119,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 121
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -135,7 +135,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 125
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -149,7 +149,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 129
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -161,7 +161,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 127
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -173,7 +173,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 131
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -187,7 +187,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 133
     End Sub
 
-    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -199,7 +199,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 135
     End Sub
 
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -211,12 +211,12 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 137
     End Sub
 
-    Private Sub Panel1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Panel1_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Panel1.MouseEnter
         ' Moves focus to CheckBox1 whenever the pointer enters Panel1.
         CheckBox1.Focus()
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -232,7 +232,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 114
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub
@@ -248,7 +248,7 @@ Partial Public Class Frm_DateTime
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_861.Addr_Monitor + 158
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         Call Common_861.ShowPassWordInPutAdjust()
         If NorleNix.Common.ComCmd.WriteJZData <> 0 Then
             Exit Sub

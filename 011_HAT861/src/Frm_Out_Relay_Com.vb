@@ -65,9 +65,9 @@ Public Class Frm_Out_Relay_Com
         Call NorleNix.SharedFun.AddComboItem(ComboBox12, ParaSet_861.OutputAv_C, ParaSet_861.OutputAv_TW, ParaSet_861.OutputAv_E)
 
         ' Any language other than Chinese or TChinese gets the English caption.
-        If NorleNix.Common.Language = NorleNix.Common._Language.Chinese Then
+        If NorleNix.Common.Language = NorleNix.Common._Language.简体中文 Then
             Me.GroupBox3.Text = "自定义组合输出配置内容"
-        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.TChinese Then
+        ElseIf NorleNix.Common.Language = NorleNix.Common._Language.繁体中文 Then
             Me.GroupBox3.Text = "自定義組合輸出配置內容"
         Else
             Me.GroupBox3.Text = "Custom Combined Outputs"

@@ -122,9 +122,9 @@ Public Class Frm_Output
         SharedFun.AddComboItem(ComboBox26, Output_C, Output_TW, Output_E)
 
         ' Any language other than the two Chinese ones gets the English title.
-        If Language = _Language.Simpchinese Then
+        If Language = _Language.简体中文 Then
             GroupBox3.Text = "模块继电器输出(无源输出)"
-        ElseIf Language = _Language.TraditionalChinese Then
+        ElseIf Language = _Language.繁体中文 Then
             GroupBox3.Text = "模塊繼電器輸出(無源輸出)"
         Else
             GroupBox3.Text = "Relay Output(Volts Free)"

@@ -33,7 +33,7 @@ Public Class HAT861
     Public Overrides Sub LoadTree(ByRef TV As System.Windows.Forms.TreeView)
         TV.Nodes.Clear()
         Select Case Common.Language
-            Case _Language.Chinese
+            Case _Language.简体中文
                 ' Children are found by key. A parent must be added under this exact key before
                 ' its children can be added.
                 TV.Nodes.Add("模块配置", "模块配置")
@@ -83,7 +83,7 @@ Public Class HAT861
                     .Add("日期/时间及累计数据", "日期/时间及累计数据")
                     .Add("通讯设置", "通讯设置")
                 End With
-            Case _Language.TraditionalLanguage
+            Case _Language.繁体中文
                 TV.Nodes.Add("模块配置", "模塊配置")
                 With TV.Nodes("模块配置").Nodes
                     .Add("交流设置", "交流設置")

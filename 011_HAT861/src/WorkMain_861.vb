@@ -2,7 +2,7 @@ Imports System.IO.Ports
 Imports NorleNix.Common
 Imports NorleNix.SharedFun
 
-Module WorkMain_861
+Public Module WorkMain_861
 
 
     ''' <summary>

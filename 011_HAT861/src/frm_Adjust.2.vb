@@ -3,7 +3,7 @@ Imports NorleNix.Common
 Partial Public Class frm_Adjust
     Inherits System.Windows.Forms.Form
 
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         ShowPassWordInPutAdjust()
         If (ComCmd.WriteJZData <> 0) Then
             Exit Sub
@@ -25,6 +25,7 @@ Partial Public Class frm_Adjust
     ''' Shared fields keep their values across every instance of this form for the life of the
     ''' process. They are not stored on disk.
     ''' </summary>
+    Private Shared Default_UA1 As UInt16
     Private Shared Default_UB1 As UInt16
     Private Shared Default_UC1 As UInt16
     Private Shared Default_UAB1 As UInt16
@@ -54,7 +55,7 @@ Partial Public Class frm_Adjust
         NumericUpDownUAB1.Value = Default_UAB1
         NumericUpDownUBC1.Value = Default_UBC1
         NumericUpDownUCA1.Value = Defalut_UCA1
-        NumericUpDownUA1.Value = Default_UC1
+        NumericUpDownUA1.Value = Default_UA1
         NumericUpDownUB1.Value = Default_UB1
         NumericUpDownUC1.Value = Default_UC1
         NumericUpDownUAB2.Value = Default_UAB2
@@ -82,7 +83,7 @@ Partial Public Class frm_Adjust
         Default_UAB1 = CUShort(NumericUpDownUAB1.Value)
         Default_UBC1 = CUShort(NumericUpDownUBC1.Value)
         Defalut_UCA1 = CUShort(NumericUpDownUCA1.Value)
-        Default_UC1 = CUShort(NumericUpDownUA1.Value)
+        Default_UA1 = CUShort(NumericUpDownUA1.Value)
         Default_UB1 = CUShort(NumericUpDownUB1.Value)
         Default_UC1 = CUShort(NumericUpDownUC1.Value)
         Default_UAB2 = CUShort(NumericUpDownUAB2.Value)
@@ -109,7 +110,7 @@ Partial Public Class frm_Adjust
         Default_UAB1 = 380
         Default_UBC1 = 380
         Defalut_UCA1 = 380
-        Default_UC1 = 220
+        Default_UA1 = 220
         Default_UB1 = 220
         Default_UC1 = 220
         Default_UAB2 = 380
@@ -133,7 +134,7 @@ Partial Public Class frm_Adjust
     ''' The defaults are reset first because LoadXSValue only copies the shared fields into the
     ''' controls.
     ''' </summary>
-    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         InitXSValue()
         LoadXSValue()
     End Sub
