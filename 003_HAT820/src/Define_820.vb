@@ -2,12 +2,11 @@
 ''' Module members exist once for the whole program, so every form reads and writes these same
 ''' fields.
 ''' </summary>
-Module Define_820
+Public Module Define_820
     Public ContrPassword As UShort = 318
     Public IFWriteContrPassword As Boolean
 
 
-    Public Const EventAddr As UInteger = 10000
     Public InData() As UShort
     Public Tmr_Rxd_Flag As Boolean
     Public ReadModdataCount As Integer
@@ -25,40 +24,7 @@ Module Define_820
     Public ModPassword As UShort
     Public Const EventCount As UInt16 = 398
 
-    Public EventRecord() As _EventRecord
-    ''' <summary>
-    ''' Every field is text, so a reading must be parsed before any numeric comparison or
-    ''' arithmetic.
-    ''' </summary>
-    Public Structure _EventRecord
-        Public EventType As String
-        Public EventItem As String
-        Public EventDate As String
-        Public EventTime As String
-
-        '电压、电流、频率
-        Public 市电UAB As String           '市电UAB
-        Public 市电UBC As String           '市电UBC
-        Public 市电UCA As String           '市电UCA
-        Public 市电频率 As String           '市电频率
-
-        Public 发电UAB As String           '发电UAB
-        Public 发电UBC As String           '发电UBC
-        Public 发电UCA As String           '发电UCA
-        Public 发电频率 As String           '发电频率
-
-        Public A相电流 As String           'A相电流
-        Public B相电流 As String           'B相电流
-        Public C相电流 As String           'C相电流
-
-        Public 水温温度值 As String        '水温温度值
-        Public 油压值 As String            '油压值
-        Public 液位值 As String            '液位值
-        Public 转速 As String              '转速
-        Public 电池电压 As String          '电池电压
-        Public 有功功率 As String          '有功功率
-
-    End Structure
+    ' 事件记录 EventAddr / EventRecord / _EventRecord 见 Mod_Event
 
 
     Public DisCurve As Curve

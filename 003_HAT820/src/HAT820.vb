@@ -35,7 +35,7 @@ Public Class HAT820
         ' loads the treeview with elements
         TV.Nodes.Clear()
         Select Case Language
-            Case _Language.CH
+            Case _Language.简体中文
                 TV.Nodes.Add("模块配置", "模块配置")
                 With TV.Nodes("模块配置").Nodes
                     .Add("交流设置", "交流设置")
@@ -93,7 +93,7 @@ Public Class HAT820
                     .Add("日期/时间及累计数据", "日期/时间及累计数据")
                     .Add("通信设置", "通信设置")
                 End With
-            Case _Language.TW
+            Case _Language.繁体中文
                 TV.Nodes.Add("模块配置", "模塊配置")
                 With TV.Nodes("模块配置").Nodes
                     .Add("交流设置", "交流設置")

@@ -1,4 +1,4 @@
-Module Initvalue_820
+Public Module Initvalue_820
     ''' <summary>
     ''' Each upper bound is one less than the word count passed to its BigConfig below. For example,
     ''' 2000(32) holds 33 words and 2600(77) holds 78, so resizing an array means changing its count

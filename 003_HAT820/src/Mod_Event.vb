@@ -4,7 +4,7 @@ Option Explicit On
 Imports NorleNix.Language
 Imports NorleNix.SharedFun
 Imports NorleNix.Common
-Module Mod_Event
+Public Module Mod_Event
 
   ''' <summary>
   ''' Every field holds display text already scaled and translated.

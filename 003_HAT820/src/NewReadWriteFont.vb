@@ -4,7 +4,7 @@ Imports NorleNix.Common
 ''' Holds the device's add-font state in shared fields. ReadUnicode refreshes them, and the write
 ''' paths end by calling it.
 ''' </summary>
-Module NewReadWriteFont
+Public Module NewReadWriteFont
     Public CommonNum As Integer
     Public AddFontUum As Integer
     Public AddFontUumMax As Integer
@@ -15,7 +15,17 @@ Module NewReadWriteFont
     Public AddFontStr As String
     Public NewByteNum As String = ""
     Public CommonUcode As String, AddFontUcode As String
-    Public ModAddr As UInt16 = 0
+    ''' <summary>
+    ''' 模块地址即 Common.ModAddr（本模块不另存一份，字库帧发往当前模块地址）
+    ''' </summary>
+    Public Property ModAddr As UInt16
+        Get
+            Return NorleNix.Common.ModAddr
+        End Get
+        Set(value As UInt16)
+            NorleNix.Common.ModAddr = CByte(value)
+        End Set
+    End Property
     Public NewRestore_ZK As Boolean, NewReWriteZK As Boolean, NewRestore_BZZK As Boolean, NewLangString_WriteZk As Boolean
     Public zkFlag As Boolean
 

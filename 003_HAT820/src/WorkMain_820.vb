@@ -6,7 +6,7 @@ Imports NorleNix.Common.Global_snText
 ''' 工作主函数
 ''' </summary>
 ''' <remarks></remarks>
-Module WorkMain_820
+Public Module WorkMain_820
     ''' <summary>
     ''' The number of Case 2 passes between full monitor reads; see the times counter.
     ''' </summary>
@@ -146,6 +146,7 @@ Module WorkMain_820
                         System.Threading.Thread.Sleep(450)
                         ReadValueFlag = True
                         FromRefresh()
+                        RaiseEvent Ev_Set_fr_From()
                         ProgressBarShow(-1)
                         If (changeTree) Then
                             RaiseEvent Ev_ChangeTreeview()
@@ -211,7 +212,7 @@ Module WorkMain_820
                                 Exit Select
                             End If
                         Else
-                            If Len(NewReadWriteFont.AddFontUum) > NewReadWriteFont.AddFontUumMax Then
+                            If Len(NewReadWriteFont.AddFontStr) > NewReadWriteFont.AddFontUumMax Then
                                 If Not NewReadWriteFont.ClearZK() Then
                                     WorkNum = 0
                                     ComCmd.WConfig = 0
