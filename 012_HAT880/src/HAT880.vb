@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports System.Xml
 Imports NorleNix
-Imports NorleNix.CONTR_EV
+Imports NorleNix.Common
 Public Class HAT880
     Inherits NorleNix.Common
     ''' <summary>
@@ -39,7 +39,7 @@ Public Class HAT880
     Public Overrides Sub LoadTree(ByRef TV As System.Windows.Forms.TreeView)
         TV.Nodes.Clear()
         Select Case Language
-            Case _Language.CN
+            Case _Language.简体中文
                 ' Node keys stay in simplified Chinese for every language, and only the display
                 ' text changes. TreeViewEvents matches on the key, so a renamed key must change in
                 ' all three branches and in the Select Case together.
@@ -99,7 +99,7 @@ Public Class HAT880
                 With TV.Nodes("模块校准").Nodes
                     .Add("日期/时间及累计数据", "日期/时间及累计数据")
                 End With
-            Case _Language.ZH
+            Case _Language.繁体中文
                 TV.Nodes.Add("模块配置", "模塊配置")
                 With TV.Nodes("模块配置").Nodes
                     .Add("交流设置", "交流設置")
@@ -482,7 +482,7 @@ No_Create:
             End Try
 
             '图片数据赋值
-            ListPicDataStr.Clear()
+            PicDefine.ListPicDataStr.Clear()
             node = xmlDoc.SelectSingleNode("//PicData")
             Dim DataStr As String = ""
             If node Is Nothing = False Then
@@ -497,7 +497,7 @@ No_Create:
                 ' string longer than 5000 but shorter than that makes Substring throw, and the
                 ' outer handler then returns False.
                 For j As Double = 0 To 6 * 64 * 10 - 1
-                    ListPicDataStr.Add(CUInt("&H" + DataStr.Substring(j * 6, 6)))
+                    PicDefine.ListPicDataStr.Add(CUInt("&H" + DataStr.Substring(j * 6, 6)))
                 Next
                 Dim bmp1 As Bitmap = New Bitmap(240, 128)
                 Dim dataIndex As Integer = 0
@@ -505,7 +505,7 @@ No_Create:
                 ' 0-239 form strip 0.
                 For l As Double = 0 To 15
                     For k As Integer = 0 To 239
-                        PicData(l, k) = ListPicDataStr(dataIndex)
+                        PicDefine.PicData(l, k) = PicDefine.ListPicDataStr(dataIndex)
                         dataIndex += 1
                     Next
                 Next
@@ -519,7 +519,7 @@ No_Create:
                                 ' significant first, lands on row y*8+z, and 16 strips of 8 rows
                                 ' fill the 128-pixel height. Example: 0x81 at strip 0, column 5
                                 ' blackens (5,0) and (5,7).
-                                Dim Data As Byte = PicData(y, x)
+                                Dim Data As Byte = PicDefine.PicData(y, x)
                                 If BitDataN(Data, z) Then
                                     bmp1.SetPixel(x, y * 8 + z, Color.Black)
                                 Else

@@ -1,4 +1,4 @@
-Module Define_881
+Public Module Define_881
     '实时数据处理
     Public InData() As UInt16  '接收数据存储地址
     Public Tmr_Rxd_Flag As Boolean  '接收标识
@@ -79,33 +79,5 @@ Module Define_881
     Public ContrPassword As UInt16 = 318   '理论上的用户登陆密码
     Public ModPassword As UInt16  '实际上的用户密码
     '事件定义
-    Public Const EventAddr As UInt32 = 10000  '事件记录起始地址
     Public Const EventCount As UInt16 = 398   '事件总记录数
-    Public Structure _EventRecord
-        Public EventType As String
-        Public EventItem As String
-        Public EventDate As String
-        Public EventTime As String
-        Public 市电UAB As String
-        Public 市电UBC As String
-        Public 市电UCA As String
-        Public 市电频率 As String
-        Public 发电UAB As String
-        Public 发电UBC As String
-        Public 发电UCA As String
-        Public 发电频率 As String
-        Public A相电流 As String
-        Public B相电流 As String
-        Public C相电流 As String
-        Public 水温温度值 As String
-        Public 油压值 As String
-        Public 液位值 As String
-        Public 转速 As String
-        Public 电池电压 As String
-        Public 有功功率 As String
-    End Structure
-    ''' <summary>
-    ''' Nothing until assigned or ReDim'd, so indexing before that throws.
-    ''' </summary>
-    Public EventRecord() As _EventRecord
 End Module

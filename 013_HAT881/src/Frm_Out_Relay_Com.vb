@@ -66,9 +66,9 @@ Public Class Frm_Out_Relay_Com
         Call SharedFun.AddComboItem(ComboBox12, ParaSet_881.OutputAv_C, ParaSet_881.OutputAv_TW, ParaSet_881.OutputAv_E)
 
         ' Any language other than the two Chinese variants gets the English heading.
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             GroupBox3.Text = "自定义组合输出配置内容"
-        ElseIf Common.Language = Common._Language.TraditionalChinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             GroupBox3.Text = "自定義組合輸出配置內容"
         Else
             GroupBox3.Text = "Custom Combined Outputs"

@@ -13,7 +13,7 @@ Partial Public Class Frm_WatchExtendInput1_3
     Private Sub Linguister()
         ' The Simplified and Traditional Chinese branches set the same controls in the same order.
         ' When adding or removing a label, change all three branches together.
-        If (Common.Language = Common._Language.SimpChinese) Then
+        If (Common.Language = Common._Language.简体中文) Then
 
             ' GroupBox0 is the only container captioned here, and it gets one shared title. No
             ' caption in this method tells the three modules apart.
@@ -74,7 +74,7 @@ Partial Public Class Frm_WatchExtendInput1_3
             Me.LabelInC14.Text = "可编程输入口14"
             Me.LabelInC15.Text = "可编程输入口15"
             Me.LabelInC16.Text = "可编程输入口16"
-        ElseIf (Common.Language = Common._Language.TradChinese) Then
+        ElseIf (Common.Language = Common._Language.繁体中文) Then
             Me.GroupBox0.Text = "擴展輸入模組"
             Me.LabelInA1.Text = "可編程輸入口1"
             Me.LabelInA2.Text = "可編程輸入口2"

@@ -31,7 +31,7 @@ Partial Public Class Frm_WatchExtendOutput
     Private Sub Linguister()
         ' Only China and TaiWan get Chinese captions. Any other language value falls through to
         ' the English branch.
-        If Common.Language = Common._Language.China Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox0.Text = "扩展输出模块"
 
             ' Each of the three banks restarts its numbering at 1. The A, B and C labels therefore
@@ -90,7 +90,7 @@ Partial Public Class Frm_WatchExtendOutput
             Me.LabelOutC15.Text = "可编程输出口15"
             Me.LabelOutC16.Text = "可编程输出口16"
 
-        ElseIf Common.Language = Common._Language.TaiWan Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             ' The traditional Chinese branch sets the same 49 controls as the simplified one. A
             ' label added to one branch must be added to every branch, or it keeps its old caption
             ' in that language.

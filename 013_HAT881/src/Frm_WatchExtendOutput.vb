@@ -1,4 +1,3 @@
-Imports NorleNix.Common.ComCmd
 
 Partial Public Class Frm_WatchExtendOutput
     Inherits System.Windows.Forms.Form
@@ -6,14 +5,14 @@ Partial Public Class Frm_WatchExtendOutput
     Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Switches off the configuration monitoring that Load switched on, so it does not stay on
         ' after the window is gone.
-        RMonitorConfig = False
+        ComCmd.RMonitorConfig = False
         Me.Timer1.Enabled = False
     End Sub
 
     Private Sub Frm_ModuleInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Monitoring is switched on before the timer is enabled and before the first refresh runs.
-        RMonitorConfig = True
-        OnCommunicationSet = False
+        ComCmd.RMonitorConfig = True
+        ComCmd.OnCommunicationSet = False
         Me.Timer1.Enabled = True
 
         ' Runs one refresh straight away so the indicators show current states on opening instead

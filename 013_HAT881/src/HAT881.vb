@@ -41,7 +41,7 @@ Public Class HAT881
         TV.Nodes.Clear()
         Dim rootNodes As TreeNodeCollection
         Select Case Language
-            Case _Language.Chinese_Simple
+            Case _Language.简体中文
                 TV.Nodes.Add("模块配置", "模块配置")
                 rootNodes = TV.Nodes("模块配置").Nodes
                 rootNodes.Add("交流设置", "交流设置")
@@ -120,7 +120,7 @@ Public Class HAT881
                 rootNodes.Add("通讯设置", "通讯设置")
                 rootNodes = Nothing
 
-            Case _Language.Chinese_Traditional
+            Case _Language.繁体中文
                 TV.Nodes.Add("模块配置", "模塊配置")
                 rootNodes = TV.Nodes("模块配置").Nodes
                 rootNodes.Add("交流设置", "交流設置")
@@ -166,13 +166,9 @@ Public Class HAT881
                 rootNodes.Add("电压", "電壓")
                 rootNodes.Add("频率", "頻率")
                 rootNodes = Nothing
-                ' In this branch and the English one the "开关" child is added only for HAT820S; the
-                ' simplified Chinese branch always adds it.
-                If contrConfigName = "HAT820S" Then
-                    rootNodes = TV.Nodes("模块配置").Nodes("开关设置").Nodes
-                    rootNodes.Add("开关", "開關設置")
-                    rootNodes = Nothing
-                End If
+                rootNodes = TV.Nodes("模块配置").Nodes("开关设置").Nodes
+                rootNodes.Add("开关", "開關設置")
+                rootNodes = Nothing
 
 
                 rootNodes = TV.Nodes("模块配置").Nodes("输出口").Nodes
@@ -247,11 +243,9 @@ Public Class HAT881
                 rootNodes.Add("电压", "Voltage")
                 rootNodes.Add("频率", "Frequency")
                 rootNodes = Nothing
-                If contrConfigName = "HAT820S" Then
-                    rootNodes = TV.Nodes("模块配置").Nodes("开关设置").Nodes
-                    rootNodes.Add("开关", "Switch")
-                    rootNodes = Nothing
-                End If
+                rootNodes = TV.Nodes("模块配置").Nodes("开关设置").Nodes
+                rootNodes.Add("开关", "Switch")
+                rootNodes = Nothing
 
                 rootNodes = TV.Nodes("模块配置").Nodes("输出口").Nodes
                 rootNodes.Add("输出口设置", "Relay Outputs")

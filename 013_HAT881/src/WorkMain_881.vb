@@ -4,7 +4,7 @@ Imports System.Threading
 Imports System.Math
 Imports NorleNix.SharedFun
 
-Module WorkMain_881
+Public Module WorkMain_881
 
     ''' <summary>
     ''' This is used only as the wrap limit of ComCmd.times in case 2.

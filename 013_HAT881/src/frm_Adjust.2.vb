@@ -39,7 +39,7 @@ Partial Public Class frm_Adjust
 
     Private Shared Version_No As Double
     '写入校准数:
-    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         ShowPassWordInPutAdjust()
         ' A nonzero WriteJZData means a request is already set, so the click returns and leaves
         ' that request and its buffer as they are.
@@ -149,7 +149,7 @@ Partial Public Class frm_Adjust
 
         Version_No = 1
     End Sub
-    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button50_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         ' Reset first, then load, because LoadXSValue only shows what the fields already hold.
         InitXSValue()
         LoadXSValue()
