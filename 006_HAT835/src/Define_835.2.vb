@@ -1,9 +1,8 @@
-Module Define_835
+Public Module Define_835
     ''' <summary>
     ''' Declared without bounds, so it stays Nothing until it is ReDim'd or assigned.
     ''' </summary>
     Public InData() As UInt16
-    Public Tmr_Rxd_Flag As Boolean
     Public ReadModdataCount As Int32
     Public BigConfig_2000 As BigConfig
     Public BigConfig_2200 As BigConfig
@@ -39,39 +38,7 @@ Module Define_835
     Public ComCmd_Loc As Cmd_Loc
 #End Region
 #Region "EventRecord"
-    ''' <summary>
-    ''' Declared without bounds, so it stays Nothing until it is ReDim'd, for example to hold
-    ''' EventCount entries.
-    ''' </summary>
-    Public EventRecord() As _EventRecord
-    ''' <summary>
-    ''' &amp;H2710 is 10000 decimal, where the event records begin.
-    ''' </summary>
-    Public Const EventAddr As UInt32 = &H2710 '起始地址，事件记录的起始地址
     Public Const EventCount As UInt16 = 398 '事件记录的总数量
-    Public Structure _EventRecord
-        Dim EventType As String ' 事件类型
-        Dim EventItem As String ' 分项
-        Dim EventDate As String '日期
-        Dim EventTime As String '时间
-        Dim 市电UAB As String '市电UAB
-        Dim 市电UBC As String '市电UBC
-        Dim 市电UCA As String '市电UCA
-        Dim 市电频率 As String '市电频率
-        Dim 发电UAB As String '发电UAB
-        Dim 发电UBC As String '发电UBC
-        Dim 发电UCA As String '发电UCA
-        Dim 发电频率 As String '发电频率
-        Dim A相电流 As String  'A相电流
-        Dim B相电流 As String  'B相电流
-        Dim C相电流 As String  'C相电流
-        Dim 水温温度值 As String
-        Dim 油压值 As String
-        Dim 液位值 As String
-        Dim 转速 As String
-        Dim 电池电压 As String
-        Dim 有功功率 As String
-    End Structure
 #End Region
 
 #Region "定义接了传感器的控制器给主机的传感器数据"

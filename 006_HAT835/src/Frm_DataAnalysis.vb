@@ -61,7 +61,7 @@ Public Class Frm_DataAnalysis
     End Sub
 
     Private Sub Linguister()
-        If NorleNix.Common.Language = _Language.Chinese Then
+        If NorleNix.Common.Language = _Language.简体中文 Then
             GroupBox18.Text = "黑匣子记录"
             With DataGridView1
                 .Columns(0).HeaderText = "序号"
@@ -75,7 +75,7 @@ Public Class Frm_DataAnalysis
             Button3.Text = "清除记录"
             Button2.Text = "导出到文本"
 
-        ElseIf NorleNix.Common.Language = _Language.Taiwan Then
+        ElseIf NorleNix.Common.Language = _Language.繁体中文 Then
             GroupBox18.Text = "黑匣子記錄"
             With DataGridView1
                 .Columns(0).HeaderText = "序號"
@@ -118,9 +118,9 @@ Public Class Frm_DataAnalysis
                 Exit Sub
             End If
             Dim mydialog As New System.Windows.Forms.SaveFileDialog
-            If Common.Language = _Language.Chinese Then
+            If Common.Language = _Language.简体中文 Then
                 mydialog.Filter = "文本文件(.txt)|*.txt"
-            ElseIf Common.Language = _Language.Taiwan Then
+            ElseIf Common.Language = _Language.繁体中文 Then
                 mydialog.Filter = "文本文件(.txt)|*.txt"
             Else
                 mydialog.Filter = "File(.txt)|*.txt"

@@ -13,7 +13,7 @@ Partial Public Class Frm_DateTime
 
         ' A nonzero WriteJZData marks a write still queued. Leaving here keeps that write's
         ' JZDataBuf from being replaced before it is sent.
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         JZDataBuf = New Int64(3) {}
         ' The 32-bit value is sent as the low word, then the high word. For example, 70000 gives
         ' 4464 and 1. Convert.ToInt64 rounds any fraction to even, so 2.5 becomes 2.
@@ -27,7 +27,7 @@ Partial Public Class Frm_DateTime
         ' calibration writes.
         JZFFFFEnable = True
         '32位设定
-        WriteJZData = Addr_Monitor + 149
+        ComCmd.WriteJZData = Addr_Monitor + 149
     End Sub
 
     ''' <summary>
@@ -36,14 +36,14 @@ Partial Public Class Frm_DateTime
     Private Sub Button_10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_10.Click
         Call ShowPassWordInPutAdjust()
 
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         ' Each value takes two words, so these addresses step by 2: 153, 155, 157, 159 and 161.
         JZDataBuf = New Int64(1) {}
         JZDataBuf(0) = Convert.ToInt64(NumericUpDown_19.Value) And &HFFFF
         JZDataBuf(1) = Convert.ToInt64(NumericUpDown_19.Value) >> 16
         JZFFFFEnable = True
         '32位设定
-        WriteJZData = Addr_Monitor + 153
+        ComCmd.WriteJZData = Addr_Monitor + 153
     End Sub
 
     ''' <summary>
@@ -52,13 +52,13 @@ Partial Public Class Frm_DateTime
     Private Sub Button_11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_11.Click
         Call ShowPassWordInPutAdjust()
 
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         JZDataBuf = New Int64(1) {}
         JZDataBuf(0) = Convert.ToInt64(NumericUpDown_20.Value) And &HFFFF
         JZDataBuf(1) = Convert.ToInt64(NumericUpDown_20.Value) >> 16
         JZFFFFEnable = True
         '32位设定
-        WriteJZData = Addr_Monitor + 155
+        ComCmd.WriteJZData = Addr_Monitor + 155
     End Sub
 
     ''' <summary>
@@ -67,13 +67,13 @@ Partial Public Class Frm_DateTime
     Private Sub Button_12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_12.Click
         Call ShowPassWordInPutAdjust()
 
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         JZDataBuf = New Int64(1) {}
         JZDataBuf(0) = Convert.ToInt64(NumericUpDown_21.Value) And &HFFFF
         JZDataBuf(1) = Convert.ToInt64(NumericUpDown_21.Value) >> 16
         JZFFFFEnable = True
         '32位设定
-        WriteJZData = Addr_Monitor + 157
+        ComCmd.WriteJZData = Addr_Monitor + 157
     End Sub
 
     ''' <summary>
@@ -82,13 +82,13 @@ Partial Public Class Frm_DateTime
     Private Sub Button_13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_13.Click
         Call ShowPassWordInPutAdjust()
 
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         JZDataBuf = New Int64(1) {}
         JZDataBuf(0) = Convert.ToInt64(NumericUpDown_22.Value) And &HFFFF
         JZDataBuf(1) = Convert.ToInt64(NumericUpDown_22.Value) >> 16
         JZFFFFEnable = True
         '32位设定
-        WriteJZData = Addr_Monitor + 159
+        ComCmd.WriteJZData = Addr_Monitor + 159
     End Sub
 
     ''' <summary>
@@ -97,13 +97,13 @@ Partial Public Class Frm_DateTime
     Private Sub Button_14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_14.Click
         Call ShowPassWordInPutAdjust()
 
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         JZDataBuf = New Int64(1) {}
         JZDataBuf(0) = Convert.ToInt64(NumericUpDown_23.Value) And &HFFFF
         JZDataBuf(1) = Convert.ToInt64(NumericUpDown_23.Value) >> 16
         JZFFFFEnable = True
         '32位设定
-        WriteJZData = Addr_Monitor + 161
+        ComCmd.WriteJZData = Addr_Monitor + 161
     End Sub
 
     ''' <summary>
@@ -112,7 +112,7 @@ Partial Public Class Frm_DateTime
     Private Sub Button_15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_15.Click
         Call ShowPassWordInPutAdjust()
 
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         ' Same four-word layout as Button_9, filling Addr_Monitor+163 to +166.
         JZDataBuf = New Int64(3) {}
         JZDataBuf(0) = Convert.ToInt64(NumericUpDown_24.Value) And &HFFFF
@@ -121,7 +121,7 @@ Partial Public Class Frm_DateTime
         JZDataBuf(3) = 0     '预留位高位
         JZFFFFEnable = True
         '32位设定
-        WriteJZData = Addr_Monitor + 163
+        ComCmd.WriteJZData = Addr_Monitor + 163
     End Sub
 #End Region
 
@@ -134,7 +134,7 @@ Partial Public Class Frm_DateTime
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Call ShowPassWordInPutAdjust()
 
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         ' Each calibration write takes three words, so the three buttons use addresses 111, 114
         ' and 117.
         JZDataBuf = New Int64(2) {}
@@ -146,32 +146,32 @@ Partial Public Class Frm_DateTime
         JZFFFFEnable = False
         ' This is assigned last, after JZDataBuf is complete, because a nonzero value is what
         ' marks the write as pending.
-        WriteJZData = Addr_Monitor + 111
+        ComCmd.WriteJZData = Addr_Monitor + 111
     End Sub
 
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Call ShowPassWordInPutAdjust()
 
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         JZDataBuf = New Int64(2) {}
         JZDataBuf(0) = Convert.ToInt64(NumericUpDown4.Value)
         JZDataBuf(1) = Convert.ToInt64(NumericUpDown3.Value)
         JZDataBuf(2) = 0        '预留位高位
         JZFFFFEnable = False
-        WriteJZData = Addr_Monitor + 114
+        ComCmd.WriteJZData = Addr_Monitor + 114
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Call ShowPassWordInPutAdjust()
 
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         JZDataBuf = New Int64(2) {}
         JZDataBuf(0) = Convert.ToInt64(NumericUpDown6.Value)
         JZDataBuf(1) = Convert.ToInt64(NumericUpDown5.Value)
         JZDataBuf(2) = 0       '预留位高位
         JZFFFFEnable = False
-        WriteJZData = Addr_Monitor + 117
+        ComCmd.WriteJZData = Addr_Monitor + 117
     End Sub
 
 

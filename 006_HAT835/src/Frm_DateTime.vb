@@ -31,7 +31,7 @@ Partial Public Class Frm_DateTime
         DateTimePicker2.Value = Now
 
         ' Only CN, TW and EN are handled; any other language keeps the designer text.
-        If Language = _Language.Language_CN Then 'CN  
+        If Language = _Language.简体中文 Then 'CN  
             Groupbox11.Text = "日期/时间 "
             Groupbox12.Text = "设置模块日期/时间"
             LblC_11.Text = "日期 "
@@ -107,7 +107,7 @@ Partial Public Class Frm_DateTime
             Button_14.Text = "设置"
             Button_15.Text = "设置"
 
-        ElseIf Language = _Language.Language_TW Then 'TW  
+        ElseIf Language = _Language.繁体中文 Then 'TW  
             Groupbox11.Text = "日期/時間 "
             Groupbox12.Text = "設置模塊日期/時間"
             LblC_11.Text = "日期 "
@@ -183,7 +183,7 @@ Partial Public Class Frm_DateTime
             Button_14.Text = "設置"
             Button_15.Text = "設置"
 
-        ElseIf Language = _Language.Language_EN Then    'English
+        ElseIf Language = _Language.英文 Then    'English
             Groupbox11.Text = "Date/Time "
             Groupbox12.Text = "Set Value"
             LblC_11.Text = "Date "

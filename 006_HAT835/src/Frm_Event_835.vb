@@ -220,7 +220,7 @@ Public Class Frm_Event_835
     Private Sub Linguister()
         ' These texts overwrite the designer headers by position. A language value not listed here
         ' keeps the designer's Chinese text.
-        If Common.Language = Common._Language.中文 Then
+        If Common.Language = Common._Language.简体中文 Then
             GroupBox2.Text = "历史记录"
             With DataGridView1
                 .Columns(0).HeaderText = "序号"
@@ -258,7 +258,7 @@ Public Class Frm_Event_835
                 Button3.Text = "清除记录"
                 Button2.Text = "导出到文本"
             End With
-        ElseIf Common.Language = Common._Language.繁体 Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             GroupBox2.Text = "歷史記錄"
             With DataGridView1
 
@@ -298,7 +298,7 @@ Public Class Frm_Event_835
                 Button3.Text = "清除記錄"
                 Button2.Text = "導出到文本"
             End With
-        ElseIf Common.Language = Common._Language.English Then
+        ElseIf Common.Language = Common._Language.英文 Then
             GroupBox2.Text = "Historical Records"
             With DataGridView1
                 .Columns(0).HeaderText = "NO."

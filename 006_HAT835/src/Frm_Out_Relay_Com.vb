@@ -69,9 +69,9 @@ Public Class Frm_Out_Relay_Com
         SharedFun.AddComboItem(Me.ComboBox10, ParaSet_835.OutputAv_C, ParaSet_835.OutputAv_TW, ParaSet_835.OutputAv_E)
         SharedFun.AddComboItem(Me.ComboBox12, ParaSet_835.OutputAv_C, ParaSet_835.OutputAv_TW, ParaSet_835.OutputAv_E)
 
-        If Common.Language = Common._Language.ZH_CN Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.GroupBox3.Text = "自定义组合输出配置内容"
-        ElseIf Common.Language = Common._Language.ZH_TW Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.GroupBox3.Text = "自定義組合輸出配置內容"
         Else
             Me.GroupBox3.Text = "Custom Combined Outputs"

@@ -31,26 +31,26 @@ Partial Class Frm_PLC_Function
         Me.TabPage5 = New System.Windows.Forms.TabPage
         Me.Button1 = New System.Windows.Forms.Button
         Me.Button2 = New System.Windows.Forms.Button
-        Me.UC_PLC_Function4 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function3 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function2 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function1 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function8 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function7 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function6 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function5 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function12 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function11 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function10 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function9 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function16 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function15 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function14 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function13 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function20 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function19 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function18 = New HAT835.UC_PLC_Function
-        Me.UC_PLC_Function17 = New HAT835.UC_PLC_Function
+        Me.UC_PLC_Function4 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function3 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function2 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function1 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function8 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function7 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function6 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function5 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function12 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function11 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function10 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function9 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function16 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function15 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function14 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function13 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function20 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function19 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function18 = New Global.HAT835.UC_PLC_Function
+        Me.UC_PLC_Function17 = New Global.HAT835.UC_PLC_Function
         Me.TabControl1.SuspendLayout()
         Me.TabPage1.SuspendLayout()
         Me.TabPage2.SuspendLayout()
@@ -357,20 +357,20 @@ Partial Class Frm_PLC_Function
     Friend WithEvents UC_PLC_Function2 As UC_PLC_Function
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents Button2 As System.Windows.Forms.Button
-    Friend WithEvents UC_PLC_Function8 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function7 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function6 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function5 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function12 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function11 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function10 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function9 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function16 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function15 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function14 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function13 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function20 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function19 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function18 As HAT835.UC_PLC_Function
-    Friend WithEvents UC_PLC_Function17 As HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function8 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function7 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function6 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function5 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function12 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function11 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function10 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function9 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function16 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function15 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function14 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function13 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function20 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function19 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function18 As Global.HAT835.UC_PLC_Function
+    Friend WithEvents UC_PLC_Function17 As Global.HAT835.UC_PLC_Function
 End Class

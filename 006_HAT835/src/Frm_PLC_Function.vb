@@ -18,14 +18,14 @@ Public Class Frm_PLC_Function
         For Each MyFun In UC_Funs
             ' Only the list index is stored, so the three language lists must keep the same order
             ' for a saved value to mean the same item in every language.
-            If Common.Language = Common._Language.Chinese Then
+            If Common.Language = Common._Language.简体中文 Then
                 MyFun.ComboBox1.Items.Clear()
                 MyFun.ComboBox1.Items.AddRange(ParaSet_835.Input_C)
                 MyFun.ComboBox2.Items.Clear()
                 MyFun.ComboBox2.Items.AddRange(ParaSet_835.Input_Type_C)
                 MyFun.Label1.Text = "功能"
                 MyFun.Label2.Text = "极性"
-            ElseIf Common.Language = Common._Language.TradChinese Then
+            ElseIf Common.Language = Common._Language.繁体中文 Then
                 MyFun.ComboBox1.Items.Clear()
                 MyFun.ComboBox1.Items.AddRange(ParaSet_835.Input_TW)
                 MyFun.ComboBox2.Items.Clear()
@@ -41,7 +41,7 @@ Public Class Frm_PLC_Function
                 MyFun.Label2.Text = "Polarity"
             End If
         Next
-        If Common.Language = Common._Language.Chinese Then
+        If Common.Language = Common._Language.简体中文 Then
             Me.Text = "功能函数"
             TabPage1.Text = "功能函数1-4"
             TabPage2.Text = "功能函数5-8"
@@ -50,7 +50,7 @@ Public Class Frm_PLC_Function
             TabPage5.Text = "功能函数17-20"
             Button1.Text = "确定"
             Button2.Text = "取消"
-        ElseIf Common.Language = Common._Language.TradChinese Then
+        ElseIf Common.Language = Common._Language.繁体中文 Then
             Me.Text = "功能函數"
             TabPage1.Text = "功能函數1-4"
             TabPage2.Text = "功能函數5-8"

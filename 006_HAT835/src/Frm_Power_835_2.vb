@@ -4,12 +4,12 @@ Imports NorleNix.SharedFun
 
 Public Class Frm_Power_835_2
     Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        RMonitorConfig = False
+        ComCmd.RMonitorConfig = False
     End Sub
     Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This is set on load and cleared in FormClosed. Keep the two in step.
-        RMonitorConfig = True
-        OnCommunicationSet = False
+        ComCmd.RMonitorConfig = True
+        ComCmd.OnCommunicationSet = False
         Timer1.Enabled = True
         ' Run one tick at once so the values appear without waiting for the first 1000 ms
         ' interval.
@@ -110,7 +110,7 @@ Public Class Frm_Power_835_2
     Private Sub Linguister()
 
         Select Case Language
-            Case _Language.Chinese
+            Case _Language.简体中文
                 GroupBox2.Text = ("电参量显示")
                 GroupBox5.Text = ("累计")
                 title0.Text = ("当前已连续受电时间")
@@ -122,7 +122,7 @@ Public Class Frm_Power_835_2
                 title5.Text = ("累计合闸次数")
                 title6.Text = ("累计自动转换运行时间")
 
-            Case _Language.TraditionalChinese
+            Case _Language.繁体中文
                 GroupBox2.Text = ("電參量顯示")
                 GroupBox5.Text = ("累計 ")
                 title0.Text = ("當前已連續受電時間")

@@ -120,7 +120,7 @@ Partial Public Class Frm_WatchExtendOutput_835
     Private Sub Linguister()
         ' Only Chinese and Taiwan have their own text. Every other language value falls through to
         ' the English branch.
-        If (Common.Language = Common._Language.Chinese) Then
+        If (Common.Language = Common._Language.简体中文) Then
 
             GroupBox0.Text = ("扩展输出模块")
 
@@ -178,7 +178,7 @@ Partial Public Class Frm_WatchExtendOutput_835
             LabelOutC16.Text = ("可编程输出口16")
 
 
-        ElseIf (Common.Language = Common._Language.Taiwan) Then
+        ElseIf (Common.Language = Common._Language.繁体中文) Then
             ' Traditional Chinese set. It must cover the same 49 controls as the other two
             ' branches, or a label keeps the text from the previous language.
             GroupBox0.Text = ("擴展輸出模組")

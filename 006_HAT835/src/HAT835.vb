@@ -32,7 +32,7 @@ Public Class HAT835
         InitPLCAlarmStr()
         TV.Nodes.Clear()
         Select Case Language
-            Case _Language.中文
+            Case _Language.简体中文
                 With TV
                     .Nodes.Add("模块配置", "模块配置")
                     With .Nodes("模块配置").Nodes
@@ -135,13 +135,9 @@ Public Class HAT835
                         .Add("频率", "頻率")
                     End With
 
-                    ' Outside the Simplified Chinese branch, the switch sub-node is added only for
-                    ' HAT820S.
-                    If ContrConfigName = "HAT820S" Then
                         With .Nodes("模块配置").Nodes("开关设置").Nodes
                             .Add("开关", "開關設置")
                         End With
-                    End If
 
                     With .Nodes("模块配置").Nodes("输出口").Nodes
                         .Add("输出口设置", "輸出口設置")
@@ -171,7 +167,7 @@ Public Class HAT835
 
 
                 End With
-            Case _Language.English
+            Case _Language.英文
                 With TV
 
                     .Nodes.Add("模块配置", "Module")
@@ -208,11 +204,9 @@ Public Class HAT835
                         .Add("频率", "Frequency")
                     End With
 
-                    If ContrConfigName = "HAT820S" Then
                         With .Nodes("模块配置").Nodes("开关设置").Nodes
                             .Add("开关", "Switch")
                         End With
-                    End If
 
                     With .Nodes("模块配置").Nodes("输出口").Nodes
                         .Add("输出口设置", "Relay Outputs")
@@ -278,11 +272,9 @@ Public Class HAT835
                         .Add("频率", "Frequency")
                     End With
 
-                    If ContrConfigName = "HAT820S" Then
                         With .Nodes("模块配置").Nodes("开关设置").Nodes
                             .Add("开关", "Switch")
                         End With
-                    End If
 
                     With .Nodes("模块配置").Nodes("输出口").Nodes
                         .Add("输出口设置", "Relay Outputs")

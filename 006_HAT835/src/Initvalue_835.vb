@@ -6,7 +6,7 @@ Imports NorleNix.Resources
 ''' members are shared, so all code reading these arrays sees the same storage. A change made
 ''' elsewhere stays until SetInitvalue writes that index again.
 ''' </summary>
-Module Initvalue_835
+Public Module Initvalue_835
 
     ''' <summary>
     ''' Each array is declared by its upper bound, so "41 - 1" gives 41 elements, indexes 0 to 40.

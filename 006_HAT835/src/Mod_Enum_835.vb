@@ -4,7 +4,7 @@
 ''' Inserting or removing any member, reserved ones included, shifts every later offset and the
 ''' count.
 ''' </summary>
-Module Mod_Enum_835
+Public Module Mod_Enum_835
 
 
     '======================================================================================地址范围

@@ -1,4 +1,4 @@
-Module Mod_MoreEvent_835
+Public Module Mod_MoreEvent_835
     Public selectID As Integer '界面选择的ID，0表示未选
 
 

@@ -1,7 +1,7 @@
 Imports NorleNix
 Imports NorleNix.Common
 
-Module Mod_PLCReadWrite
+Public Module Mod_PLCReadWrite
     ''' <summary>
     ''' Each block address is the previous address plus the previous block's length: 2 bytes of
     ''' count, then 40 (&amp;H28), 40, 80 (&amp;H50), 80 and 440 (&amp;H1B8) bytes. Resizing any
@@ -208,16 +208,16 @@ Module Mod_PLCReadWrite
     ''' and bytes 8-11 and 12-15 two little-endian values. For example, bytes 8-11 of
     ''' &amp;H10,&amp;H27,0,0 give 10000. Types not listed keep only NodeType and NodeConditionType.
     ''' </summary>
-    Private Sub RestoreNode(ByRef tempNode As PLC_Condition_Node, ByVal i As Integer, ByVal tempPLCData(,) As Byte)
+    Public Sub RestoreNode(ByRef tempNode As PLC_Condition_Node, ByVal i As Integer, ByVal tempPLCData(,) As Byte)
         tempNode.NodeType = Enum_NodeType.Leaf
         tempNode.NodeConditionType = tempPLCData(i, 4)
         Dim tempUnit As String
         Select Case tempPLCData(i, 4)
             Case &H0
                 tempNode.Source = tempPLCData(i, 6) * 256 + tempPLCData(i, 5)
-                If Language = _Language.L_Chinese Then
+                If Language = _Language.简体中文 Then
                     tempNode.LblTop.Text = ParaSet_835.Output_C(tempNode.Source)
-                ElseIf Language = _Language.L_TURidsh Then
+                ElseIf Language = _Language.繁体中文 Then
                     tempNode.LblTop.Text = ParaSet_835.Output_TW(tempNode.Source)
                 Else
                     tempNode.LblTop.Text = ParaSet_835.Output_E(tempNode.Source)
@@ -283,19 +283,19 @@ Module Mod_PLCReadWrite
                 ' Types 6 to 9 and B are bit masks, and GetDisplayStr lists the name for each set
                 ' bit.
                 tempNode.DayOfWeek = tempPLCData(i, 8)
-                tempNode.LblTop.Text = GetDisplayStr(tempNode.DayOfWeek, Str_Week_C, Str_Week_E, Str_Week_TW)
+                tempNode.LblTop.Text = GetBitsDisplayStr(tempNode.DayOfWeek, Str_Week_C, Str_Week_E, Str_Week_TW)
 
             Case &H7
                 tempNode.DayOfMonth = tempPLCData(i, 11) * 256 ^ 3 + tempPLCData(i, 10) * 256 ^ 2 + tempPLCData(i, 9) * 256 ^ 1 + tempPLCData(i, 8)
-                tempNode.LblTop.Text = GetDisplayStr(tempNode.DayOfMonth, Str_Day_C, Str_Day_E, Str_Day_TW)
+                tempNode.LblTop.Text = GetBitsDisplayStr(tempNode.DayOfMonth, Str_Day_C, Str_Day_E, Str_Day_TW)
 
             Case &H8
                 tempNode.WeekInMonth = tempPLCData(i, 8)
-                tempNode.LblTop.Text = GetDisplayStr(tempNode.WeekInMonth, Str_WeekInMonth_C, Str_WeekInMonth_E, Str_WeekInMonth_TW)
+                tempNode.LblTop.Text = GetBitsDisplayStr(tempNode.WeekInMonth, Str_WeekInMonth_C, Str_WeekInMonth_E, Str_WeekInMonth_TW)
 
             Case &H9
                 tempNode.Month = tempPLCData(i, 9) * 256 + tempPLCData(i, 8)
-                tempNode.LblTop.Text = GetDisplayStr(tempNode.Month, Str_Month_C, Str_Month_E, Str_Month_TW)
+                tempNode.LblTop.Text = GetBitsDisplayStr(tempNode.Month, Str_Month_C, Str_Month_E, Str_Month_TW)
 
             Case &HA
                 ' The year is stored without its century and shown after "20", so 24 displays as
@@ -305,7 +305,7 @@ Module Mod_PLCReadWrite
 
             Case &HB
                 tempNode.Buttons = tempPLCData(i, 9) * 256 + tempPLCData(i, 8)
-                tempNode.LblTop.Text = GetDisplayStr(tempNode.Buttons, Str_Button_20_C, Str_Button_20_E, Str_Button_20_TW)
+                tempNode.LblTop.Text = GetBitsDisplayStr(tempNode.Buttons, Str_Button_20_C, Str_Button_20_E, Str_Button_20_TW)
 
             Case &HD
                 tempNode.Parameter_Address = tempPLCData(i, 6) * 256 + tempPLCData(i, 5)
@@ -378,16 +378,16 @@ Module Mod_PLCReadWrite
     ''' A value of 0 returns a fixed "unused" text. Otherwise bit i selects entry i and the entries
     ''' are joined by commas, so 5 gives entries 0 and 2. Bits beyond the array length are ignored.
     ''' </summary>
-    Private Function GetDisplayStr(ByVal value As UInt32, ByVal Str_C() As String, ByVal Str_E() As String, ByVal Str_TW() As String) As String
+    Private Function GetBitsDisplayStr(ByVal value As UInt32, ByVal Str_C() As String, ByVal Str_E() As String, ByVal Str_TW() As String) As String
         Dim DisplayStr As String
         Dim ArrString() As String
-        If Language = _Language.L_Chinese Then
+        If Language = _Language.简体中文 Then
             If value = 0 Then
                 Return "未使用"
             Else
                 ArrString = Str_C
             End If
-        ElseIf Language = _Language.L_TURidsh Then
+        ElseIf Language = _Language.繁体中文 Then
             If value = 0 Then
                 Return "未使用"
             Else
@@ -414,9 +414,9 @@ Module Mod_PLCReadWrite
     ''' Any language other than Chinese and L_TURidsh falls back to English.
     ''' </summary>
     Private Function GetLanStr(ByVal Str_C As String, ByVal Str_E As String, ByVal Str_TW As String) As String
-        If Language = _Language.L_Chinese Then
+        If Language = _Language.简体中文 Then
             Return Str_C
-        ElseIf Language = _Language.L_TURidsh Then
+        ElseIf Language = _Language.繁体中文 Then
             Return Str_TW
         Else
             Return Str_E

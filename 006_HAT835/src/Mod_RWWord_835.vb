@@ -1,7 +1,7 @@
 Imports NorleNix.Common
 Imports NorleNix.SharedFun
 
-Module Mod_RWWord_835
+Public Module Mod_RWWord_835
     ''' <summary>
     ''' Global state for glyph and menu writing. Every member except Reserve is Shared.
     ''' </summary>

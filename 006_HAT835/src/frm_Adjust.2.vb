@@ -11,12 +11,12 @@ Partial Public Class frm_Adjust
     Friend WithEvents NumericUpDown19 As System.Windows.Forms.NumericUpDown
     Friend WithEvents NumericUpDown20 As System.Windows.Forms.NumericUpDown
 
-    Private Sub Button33_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Button33_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button33.Click
 
         Common_835.ShowPassWordInPutAdjust()
         ' A nonzero value means an earlier block is still waiting to be written, so a repeat click
         ' before it is cleared changes nothing.
-        If WriteJZData <> 0 Then Exit Sub
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
         If JZCSFlag = False Then Exit Sub
         ' Six slots, 0 to 5, cleared on every click so no factor from an earlier run survives.
         ReDim JZDataBuf(5)
@@ -109,6 +109,6 @@ Partial Public Class frm_Adjust
         End If
 
         ' Setting this nonzero queues the block and blocks new clicks until it is cleared.
-        WriteJZData = CUInt(0 + Mod_Enum_835.Addr_Adjust_9000 + 13)
+        ComCmd.WriteJZData = CUInt(0 + Mod_Enum_835.Addr_Adjust_9000 + 13)
     End Sub
 End Class

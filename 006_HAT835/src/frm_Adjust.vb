@@ -8,7 +8,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Refreshes the readings and button states from the shared link state on each tick.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' On any link error, or when the monitored controller name differs from the configured
         ' one, every reading shows "---" and every button is disabled. No calibration can then be
         ' started from readings that may belong to another controller.
@@ -208,7 +208,7 @@ Partial Public Class frm_Adjust
     ''' Builds one correction factor as reference × current stored factor ÷ live reading. For
     ''' example, 230 × 1000 ÷ 220 gives about 1045, which is accepted.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Call ShowPassWordInPutAdjust()
 
@@ -245,13 +245,13 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Reading of the factors stops before SaveXSValue runs on close.
     ''' </summary>
-    Private Sub frmAdjust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub frmAdjust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ComCmd.ReadJZData = False
         SaveXSValue()
     End Sub
 
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -272,7 +272,7 @@ Partial Public Class frm_Adjust
     End Sub
 
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -293,7 +293,7 @@ Partial Public Class frm_Adjust
 
     End Sub
     '标定 复位
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -324,7 +324,7 @@ Partial Public Class frm_Adjust
 
     End Sub
     '写入
-    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
 
         ' Computes all six factors in one pass. A channel with a zero reading or an out-of-range
         ' factor gets 65535 and an error icon beside its input. Every other channel is still
@@ -448,7 +448,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
         Call ShowPassWordInPutAdjust()
@@ -472,7 +472,7 @@ Partial Public Class frm_Adjust
 
     End Sub
     '三相电流
-    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -494,7 +494,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -517,7 +517,7 @@ Partial Public Class frm_Adjust
 
 
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -539,7 +539,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -560,7 +560,7 @@ Partial Public Class frm_Adjust
 
     End Sub
 
-    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -582,7 +582,7 @@ Partial Public Class frm_Adjust
     End Sub
 
     '电压调整
-    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Call ShowPassWordInPutAdjust()
 
         ' Readings 20 to 22 pair with JZCSData(4) to JZCSData(6) and offsets 4 to 6. In the batch
@@ -605,7 +605,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 
@@ -626,7 +626,7 @@ Partial Public Class frm_Adjust
         End If
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         Call ShowPassWordInPutAdjust()
         If Common.ComCmd.WriteJZData <> 0 Then Exit Sub
 

@@ -6,7 +6,7 @@ Imports NorleNix
 Imports NorleNix.Mod_Var_Temp
 Imports NorleNix.Mod_Var_Temp_835N_HT
 
-Module WorkMain_835S
+Public Module WorkMain_835S
 
     ''' <summary>
     ''' Raised after a Small event-log read succeeds in step 14.
@@ -172,7 +172,7 @@ Module WorkMain_835S
                                     RaiseEvent Ev_ChangeTreeview()
                                 End If
 
-                                MsgboxShow(Info(info_Text.读取配置完成))
+                                MsgboxShow(Common_835.Info(ParaSet_835.info_Text.读取配置完成))
                             Else
                                 WorkNum = 0
                             End If
@@ -205,7 +205,7 @@ Module WorkMain_835S
                                 Else
                                     If WriteConfig() = False Then
                                         ProgressBarShow(-1)
-                                        MsgboxShow(Info(info_Text.写入数据失败))
+                                        MsgboxShow(Common_835.Info(ParaSet_835.info_Text.写入数据失败))
                                         WorkNum = 0
                                         Exit Sub
                                     End If
@@ -214,13 +214,13 @@ Module WorkMain_835S
                                         '图片
                                         If WritePicture() = False Then
                                             ProgressBarShow(-1)
-                                            MsgboxShow(Info(info_Text.写入数据失败))
+                                            MsgboxShow(Common_835.Info(ParaSet_835.info_Text.写入数据失败))
                                             WorkNum = 0
                                             Exit Sub
                                         End If
                                     End If
                                     ProgressBarShow(-1)
-                                    MsgboxShow(Info(info_Text.模块配置写入完成))
+                                    MsgboxShow(Common_835.Info(ParaSet_835.info_Text.模块配置写入完成))
                                 End If
                             End If
                             ProgressBarShow(-1)
@@ -261,7 +261,7 @@ Module WorkMain_835S
                         JZFFFFEnable = False
 
                     Else
-                        MsgboxShow(Info(info_Text.密码错误或无权操作))
+                        MsgboxShow(Common_835.Info(ParaSet_835.info_Text.密码错误或无权操作))
                     End If
                     ' This is cleared after a full pass and after a denied permission alike, so
                     ' each request sends the calibration data at most once.
@@ -282,7 +282,7 @@ Module WorkMain_835S
                             End If
                             ProgressBarShow(-1)
 
-                            MsgboxShow(Info(info_Text.读历史记录成功))
+                            MsgboxShow(Common_835.Info(ParaSet_835.info_Text.读历史记录成功))
 
                             If TypeOf (fr) Is Frm_Event_835S Then
                                 Dim f As Frm_Event_835S = CType(fr, Frm_Event_835S)
@@ -292,7 +292,7 @@ Module WorkMain_835S
 
                             ComCmd.ReadEventLog = False
                             ProgressBarShow(-1)
-                            MsgboxShow(Info(info_Text.读历史记录失败))
+                            MsgboxShow(Common_835.Info(ParaSet_835.info_Text.读历史记录失败))
 
                         End If
                     End If
@@ -306,11 +306,11 @@ Module WorkMain_835S
                             If ClearEvent() = False Then
                                 ComCmd.ClrEventLog = False
 
-                                MsgboxShow(Info(info_Text.清除历史记录失败))
+                                MsgboxShow(Common_835.Info(ParaSet_835.info_Text.清除历史记录失败))
                             Else
                                 ComCmd.ClrEventLog = False
 
-                                MsgboxShow(Info(info_Text.清除历史记录成功))
+                                MsgboxShow(Common_835.Info(ParaSet_835.info_Text.清除历史记录成功))
 
                                 If TypeOf (fr) Is Frm_Event_835S Then
                                     Dim f As Frm_Event_835S = CType(fr, Frm_Event_835S)
@@ -427,13 +427,13 @@ Module WorkMain_835S
                             SetProgressBarValue(-1)
                             ComCmd.ReadMoreEventLog_Big = 0
                             ProgressBarShow(-1)
-                            MsgboxShow(Info(info_Text.读历史记录成功))
+                            MsgboxShow(Common_835.Info(ParaSet_835.info_Text.读历史记录成功))
 
                         Else
                             WorkNum = 0
                             SetProgressBarValue(-1)
                             ComCmd.ReadMoreEventLog_Big = 0
-                            MsgboxShow(Info(info_Text.读历史记录失败))
+                            MsgboxShow(Common_835.Info(ParaSet_835.info_Text.读历史记录失败))
                             GoTo Err1
                         End If
                     End If
@@ -444,13 +444,13 @@ Module WorkMain_835S
                             End If
                             SetProgressBarValue(-1)
                             ComCmd.ReadMoreEventLog_Small = 0
-                            MsgboxShow(Info(info_Text.读历史记录成功))
+                            MsgboxShow(Common_835.Info(ParaSet_835.info_Text.读历史记录成功))
                             RaiseEvent ReadMoreOverEvent_Small()
                         Else
                             WorkNum = 0
                             SetProgressBarValue(-1)
                             ComCmd.ReadMoreEventLog_Small = 0
-                            MsgboxShow(Info(info_Text.读历史记录失败))
+                            MsgboxShow(Common_835.Info(ParaSet_835.info_Text.读历史记录失败))
                         End If
                     End If
                 Case 15
@@ -460,10 +460,10 @@ Module WorkMain_835S
 
                             If ClearMoreEvent() = False Then
 
-                                MsgboxShow(Info(info_Text.清除历史记录失败))
+                                MsgboxShow(Common_835.Info(ParaSet_835.info_Text.清除历史记录失败))
                             Else
 
-                                MsgboxShow(Info(info_Text.清除历史记录成功))
+                                MsgboxShow(Common_835.Info(ParaSet_835.info_Text.清除历史记录成功))
 
                                 If TypeOf (fr) Is Frm_DataAnalysis Then
                                     Dim f As Frm_DataAnalysis = CType(fr, Frm_DataAnalysis)
