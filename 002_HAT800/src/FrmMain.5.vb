@@ -189,6 +189,26 @@ Partial Public Class FrmMain
         AddHandler Main_Work.Ev_ProgressBarShow, AddressOf ProgressBarShow
         AddHandler Main_Work.Ev_Set_fr_From, AddressOf FromRefresh
         AddHandler Main_Work.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT820.WorkMain_820.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT820.WorkMain_820.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT820SI.WorkMain_821SI.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT820SI.WorkMain_821SI.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT828.WorkMain_828.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT828.WorkMain_828.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT835.WorkMain_835.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT835.WorkMain_835.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT835S.WorkMain_835S.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT835S.WorkMain_835S.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT860.WorkMain_860.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT860.WorkMain_860.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT860S01.WorkMain_860S01.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT860S01.WorkMain_860S01.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT861.WorkMain_861.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT861.WorkMain_861.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT880.WorkMain_880.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT880.WorkMain_880.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        AddHandler HAT881.WorkMain_881.Ev_Set_fr_From, AddressOf FromRefresh
+        AddHandler HAT881.WorkMain_881.Ev_ChangeTreeview, AddressOf _ChangeTreeview
     End Sub
 
     ''' <summary>
@@ -221,9 +241,10 @@ Partial Public Class FrmMain
 
     Private Sub WriteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WriteToolStripMenuItem.Click, WriteToolStripButton.Click
         If MsgBox(Info(Parameter.info_Text.确认将配置写入模块_非专业人员请勿操作), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(Parameter.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
-        ' 打开的画面先把值写回
+        ' 打开的画面先把值写回（各机型的画面在 Enabled 或重新显示时写回）
         ReadValueFlag = False
         If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
+        FromRefresh()
         CancelFlag = False
         ExitButtonShow(True)
         ComCmd.WConfig = True

@@ -137,9 +137,9 @@ Namespace Global.HAT833
         Public Overrides Function SaveFile(ByVal FileName As String) As Boolean
             If Len(FileName) < 5 Then Return False
             If LCase(Mid(FileName, Len(FileName) - 3, 4)) <> ".hgm" Then Return False
-            ' 先让打开的画面把值写回
+            ' 先让打开的画面把值写回（本程序的画面在重新显示时写回）
             ReadValueFlag = False
-            If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
+            FromRefresh()
             Try
                 Dim xmlSetting As New Xml.XmlWriterSettings With {.Indent = True}
                 Using xw As Xml.XmlWriter = Xml.XmlWriter.Create(FileName, xmlSetting)
@@ -193,7 +193,7 @@ Namespace Global.HAT833
                 End Try
                 ' 打开的画面重新读入
                 ReadValueFlag = True
-                If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
+                FromRefresh()
                 Return True
             Catch ex As Exception
                 debugPrint("LoadFile " & ex.Message, True)

@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 Imports HAT800
 Imports NorleNix
+Imports NorleNix.Common
 Imports Xunit
 
 Public Class AdjustTests

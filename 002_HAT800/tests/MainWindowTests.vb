@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Windows.Forms
 Imports HAT800
 Imports NorleNix
+Imports NorleNix.Common
 Imports Xunit
 
 ''' <summary>
@@ -21,6 +22,8 @@ Public Class MainWindowTests
         Peer.Registers(20001) = 1
         Peer.Registers(20004) = &H4E2D
         Main = StartMain("HAT833")
+        ' the link is up once the module is detected and the font table is read
+        Assert.True(RunUntil(Function() Common.ContrMonitorName = "HAT833" AndAlso ZK.StrWord <> "" AndAlso WorkNum > 2))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -77,9 +80,11 @@ Public Class MainWindowTests
     Public Sub MonitorButton_SendsItsRemoteCommand()
         Main.TreeView1.SelectedNode = Node("模块监控")
         Dim watch = Assert.IsType(Of frmWatch_833)(Common.fr)
-        watch.S1Start.PerformClick()
-        ' Fun_05.遥控S1发电机组开机 is coil 15008
-        Assert.True(RunUntil(Function() Peer.Requests.ToList().Any(Function(r) r(1) = 5 AndAlso r(2) * 256 + r(3) = 15008 AndAlso r(4) = &HFF)))
+        ' the device's system type (word 2007) is 0, which shows the S2 generator buttons
+        Assert.True(RunUntil(Function() watch.S2Start.Visible))
+        watch.S2Start.PerformClick()
+        ' Fun_05.遥控S2发电机组开机 is coil 15010
+        Assert.True(RunUntil(Function() Peer.Requests.ToList().Any(Function(r) r(1) = 5 AndAlso r(2) * 256 + r(3) = 15010 AndAlso r(4) = &HFF)))
     End Sub
 
     <Fact>

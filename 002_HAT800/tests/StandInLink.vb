@@ -15,7 +15,7 @@ Public Class StandInLink
 
     Public Shared ReadOnly Property StandInExe As String
         Get
-            Return IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs", "Controller", "bin", "Debug", "ControllerStandIn.exe"))
+            Return IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(StandInLink).Assembly.Location), "..", "..", "..", "..", "stubs", "Controller", "bin", "Debug", "ControllerStandIn.exe"))
         End Get
     End Property
 
