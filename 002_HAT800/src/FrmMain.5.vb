@@ -72,6 +72,7 @@ Partial Public Class FrmMain
     End Sub
 
     Private Sub FrmMain_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        SubscribeWorkEvents(False)
         If COM.IsOpen Then COM.Close()
         USB_HID.Close()
     End Sub
@@ -184,32 +185,34 @@ Partial Public Class FrmMain
     ''' <summary>
     ''' 各机型工作循环的界面事件
     ''' </summary>
-    Private Sub SubscribeWorkEvents()
-        AddHandler Main_Work.Ev_MsgboxShow, AddressOf UI_MsgboxShow
-        AddHandler Main_Work.Ev_ProgressBarShow, AddressOf ProgressBarShow
-        AddHandler Main_Work.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler Main_Work.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT820.WorkMain_820.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT820.WorkMain_820.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT820SI.WorkMain_821SI.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT820SI.WorkMain_821SI.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT828.WorkMain_828.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT828.WorkMain_828.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT835.WorkMain_835.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT835.WorkMain_835.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT835S.WorkMain_835S.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT835S.WorkMain_835S.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT860.WorkMain_860.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT860.WorkMain_860.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT860S01.WorkMain_860S01.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT860S01.WorkMain_860S01.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT861.WorkMain_861.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT861.WorkMain_861.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT880.WorkMain_880.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT880.WorkMain_880.Ev_ChangeTreeview, AddressOf _ChangeTreeview
-        AddHandler HAT881.WorkMain_881.Ev_Set_fr_From, AddressOf FromRefresh
-        AddHandler HAT881.WorkMain_881.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+    Private Sub SubscribeWorkEvents(Optional ByVal subscribe As Boolean = True)
+        If subscribe Then AddHandler Main_Work.Ev_MsgboxShow, AddressOf UI_MsgboxShow Else RemoveHandler Main_Work.Ev_MsgboxShow, AddressOf UI_MsgboxShow
+        If subscribe Then AddHandler Main_Work.Ev_ProgressBarShow, AddressOf ProgressBarShow Else RemoveHandler Main_Work.Ev_ProgressBarShow, AddressOf ProgressBarShow
+        If subscribe Then AddHandler Main_Work.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler Main_Work.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler Main_Work.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler Main_Work.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT820.WorkMain_820.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT820.WorkMain_820.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT820.WorkMain_820.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT820.WorkMain_820.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT820SI.WorkMain_821SI.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT820SI.WorkMain_821SI.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT820SI.WorkMain_821SI.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT820SI.WorkMain_821SI.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT828.WorkMain_828.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT828.WorkMain_828.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT828.WorkMain_828.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT828.WorkMain_828.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT835.WorkMain_835.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT835.WorkMain_835.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT835.WorkMain_835.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT835.WorkMain_835.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT835S.WorkMain_835S.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT835S.WorkMain_835S.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT835S.WorkMain_835S.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT835S.WorkMain_835S.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT860.WorkMain_860.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT860.WorkMain_860.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT860.WorkMain_860.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT860.WorkMain_860.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT860S01.WorkMain_860S01.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT860S01.WorkMain_860S01.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT860S01.WorkMain_860S01.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT860S01.WorkMain_860S01.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT861.WorkMain_861.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT861.WorkMain_861.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT861.WorkMain_861.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT861.WorkMain_861.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT880.WorkMain_880.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT880.WorkMain_880.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT880.WorkMain_880.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT880.WorkMain_880.Ev_ChangeTreeview, AddressOf _ChangeTreeview
+        If subscribe Then AddHandler HAT881.WorkMain_881.Ev_Set_fr_From, AddressOf FromRefresh Else RemoveHandler HAT881.WorkMain_881.Ev_Set_fr_From, AddressOf FromRefresh
+        If subscribe Then AddHandler HAT881.WorkMain_881.Ev_ChangeTreeview, AddressOf _ChangeTreeview Else RemoveHandler HAT881.WorkMain_881.Ev_ChangeTreeview, AddressOf _ChangeTreeview
     End Sub
+
+    Private ModuleInfoTime As Date
 
     ''' <summary>
     ''' TmrWork_Tick 每次调用：运行当前机型的工作循环一步
@@ -217,6 +220,11 @@ Partial Public Class FrmMain
     Private Sub ComTimer_Handler(ByVal sender As Object, ByVal e As EventArgs)
         If CurrentContr Is Nothing Then Exit Sub
         Try
+            ' 其他机型的工作循环不读模块信息：每 2 秒读一次 9900 起的 19 字，得到机型与软件版本
+            If Not IsOwnModel(ContrConfigName) AndAlso Not Com_Err AndAlso (Date.Now - ModuleInfoTime).TotalSeconds >= 2 Then
+                ModuleInfoTime = Date.Now
+                If ReadWriteData(ModAddr, 3, 9900, 19) Then SetModuleInfo(InData)
+            End If
             CurrentContr.Main_Cycle()
         Catch ex As Exception
             debugPrint("Main_Cycle " & ex.ToString, True)

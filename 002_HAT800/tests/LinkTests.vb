@@ -11,6 +11,8 @@ Imports Xunit
 Public Class LinkTests
     Implements IDisposable
 
+    Private ReadOnly Answers As New Dialogs(DialogResult.OK)
+
     Public Sub New()
         Common.ProgressBar = New ToolStripProgressBar
         Common.ButtonCancel = New Button
@@ -21,6 +23,7 @@ Public Class LinkTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Answers.Dispose()
         Common.OperatePower = 0
     End Sub
 

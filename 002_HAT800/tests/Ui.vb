@@ -1,6 +1,9 @@
 Imports System.Windows.Forms
 Imports HAT800
 Imports NorleNix
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' The main window as the program starts it, for the tests of its jobs.

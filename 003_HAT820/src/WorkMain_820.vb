@@ -71,8 +71,6 @@ Public Module WorkMain_820
                     Else
                         i = 10
                     End If
-                    ' 模块信息：机型（ContrMonitorName）与软件版本
-                    If ReadWriteData(ModAddr, 3, 9900, 19, 0, -1, 100) Then NorleNix.Common.SetModuleInfo(InData)
                     If (ReadWriteData(ModAddr, 3, Addr_JianKong, i, 0, -1, 100)) = 0 Then
                         WorkNum = 0
                     Else

@@ -62,8 +62,6 @@ Public Module WorkMain_821SI
                             Thread.Sleep(50)
                         End If
                     End If
-                    ' 模块信息：机型（ContrMonitorName）与软件版本
-                    If ReadWriteData(ModAddr, 3, 9900, 19, 0, -1, 100) Then NorleNix.Common.SetModuleInfo(InData)
                     If (SofVersion >= 11) Then
                         ' Firmware version 11 and later reports 44 live registers; older firmware
                         ' reports 43.

@@ -95,8 +95,6 @@ Public Module WorkMain_835
                     ' While the PLC editor is open and no configuration read or write is pending,
                     ' the live block is not read, so the alarm flags and RealTimeByteData keep
                     ' their last values.
-                    ' 模块信息：机型（ContrMonitorName）与软件版本
-                    If ReadWriteData(ModAddr, 3, 9900, 19, 0, -1, 100) Then NorleNix.Common.SetModuleInfo(InData)
                     If ComCmd_Loc.EditPLC = True And ComCmd.RConfig = False And ComCmd.WConfig = False Then
                         '在编辑PLC界面中 像监控界面一样 连续处理数据
                     ElseIf ReadWriteData(ModAddr, 3, Addr_JianKong, 23, 0, -1, 100) = False Then

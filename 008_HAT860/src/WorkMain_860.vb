@@ -63,8 +63,6 @@ Public Module WorkMain_860
                             Thread.Sleep(50)
                         End If
                     End If
-                    ' 模块信息：机型（ContrMonitorName）与软件版本
-                    If ReadWriteData(ModAddr, 3, 9900, 19, 0, -1, 100) Then NorleNix.Common.SetModuleInfo(InData)
                     If ReadWriteData(ModAddr, 3, Addr_JianKong, 42, 0, -1, 100) = False Then WorkNum = 0 : Exit Select
                     InData.CopyTo(RealTimeByteData, 0)
 

@@ -68,8 +68,6 @@ Public Module WorkMain_860S01
                     ' Setting WorkNum to 0 sends the next call to step 1, which clears the pending
                     ' command flags. A failed transfer therefore drops the queued command instead
                     ' of retrying it.
-                    ' 模块信息：机型（ContrMonitorName）与软件版本
-                    If ReadWriteData(ModAddr, 3, 9900, 19, 0, -1, 100) Then NorleNix.Common.SetModuleInfo(InData)
                     If Not ReadWriteData(ModAddr, 3, Addr_JianKong, 20, 0, -1, 100) Then WorkNum = 0 : Exit Sub
                     InData.CopyTo(RealTimeByteData, 0)
                     '基本状态

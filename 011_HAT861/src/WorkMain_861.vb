@@ -60,8 +60,6 @@ Public Module WorkMain_861
                         End If
                     End If
 
-                    ' 模块信息：机型（ContrMonitorName）与软件版本
-                    If ReadWriteData(ModAddr, 3, 9900, 19, 0, -1, 100) Then NorleNix.Common.SetModuleInfo(InData)
                     If ReadWriteData(ModAddr, 3, Addr_JianKong, 11) = False Then
                         WorkNum = 0
                     Else

@@ -59,6 +59,8 @@ Friend Module Env
     Public Function Open(ByVal m As Global.HAT880.HAT880, ByVal key As String) As Form
         Dim node = Tree(m).Nodes.Find(key, True)(0)
         m.TreeViewEvents(New TreeViewEventArgs(node))
+        ' as FrmMain does after a node click: Mono loops laying out a self-sizing maximized child
+        If Common.fr IsNot Nothing Then Common.fr.AutoSize = False
         Return Common.fr
     End Function
 

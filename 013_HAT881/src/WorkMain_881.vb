@@ -91,8 +91,6 @@ Public Module WorkMain_881
                     ' A failed read restarts the cycle and skips everything below. CopyTo copies
                     ' all of InData, so RealTimeByteData must be at least as long; otherwise the
                     ' exception handler ends the call.
-                    ' 模块信息：机型（ContrMonitorName）与软件版本
-                    If ReadWriteData(ModAddr, 3, 9900, 19, 0, -1, 100) Then NorleNix.Common.SetModuleInfo(InData)
                     If ReadWriteData(ModAddr, 3, Addr_JianKong, 42, 0, -1, 100) = False Then WorkNum = 0 : Exit Sub
                     InData.CopyTo(RealTimeByteData, 0)
 
