@@ -44,6 +44,8 @@ Public Module Setup
     ''' </summary>
     Public Sub Click(ByVal c As Global.HAT860S01.HAT860S01, ByVal key As String)
         c.TreeViewEvents(New TreeViewEventArgs(FindNode(key)))
+        ' as FrmMain does after a node click: Mono loops laying out a self-sizing maximized child
+        If Common.fr IsNot Nothing Then Common.fr.AutoSize = False
     End Sub
 
     Public Function Ctl(Of T As Control)(ByVal name As String) As T
