@@ -470,7 +470,7 @@ Public Class Common
         End If
     End Sub
     Public Shared Sub UI_Set_fr_From()
-        If Not fr Is Nothing Then
+        If Not fr Is Nothing AndAlso Not fr.IsDisposed Then
             ' Hiding and re-showing fr forces it to go through its visibility change again.
             fr.Visible = False
             fr.Visible = True

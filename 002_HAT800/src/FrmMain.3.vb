@@ -372,8 +372,8 @@ Partial Public Class FrmMain
 
     Private Sub Label2_TextChanged(sender As Object, e As EventArgs) Handles Label2.TextChanged
         ' Writing ComboBox1.Text can raise ComboBox1_SelectedIndexChanged. That handler returns
-        ' early when isLoad is False or Tag is True.
-        ComboBox1.Text = Label2.Text
+        ' early when isLoad is False or Tag is True. HAT881 is listed as HMAT880.
+        ComboBox1.Text = IIf(Label2.Text = "HAT881", "HMAT880", Label2.Text)
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged

@@ -77,6 +77,15 @@ Partial Public Class FrmMain
         USB_HID.Close()
     End Sub
 
+    ''' <summary>
+    ''' Under Mono a modal box or dialog sets Enabled on FrmMain, then on the open screen, both ways:
+    ''' the screen's EnabledChanged then puts what was typed into the blocks (WriteValue) instead of
+    ''' reading the blocks over it. Read and Open set the flag again before they refresh the screen.
+    ''' </summary>
+    Private Sub FrmMain_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
+        ReadValueFlag = False
+    End Sub
+
     Private Sub FrmMain_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Leave
         SaveSettings()
     End Sub
@@ -249,6 +258,14 @@ Partial Public Class FrmMain
 
     Private Sub WriteToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles WriteToolStripMenuItem.Click, WriteToolStripButton.Click
         If MsgBox(Info(Parameter.info_Text.确认将配置写入模块_非专业人员请勿操作), MsgBoxStyle.OkCancel + MsgBoxStyle.Question, Info(Parameter.info_Text.警告)) <> MsgBoxResult.Ok Then Exit Sub
+        ' 其他机型的工作循环写配置时不问密码（本程序的机型在 Main_Work 中问）
+        If Not IsOwnModel(ContrConfigName) Then
+            HAT860.Common_860.ShowPassWordInPutWConfig()
+            If Not (OperatePower = 1 Or OperatePower = 2 Or OperatePower = 4 Or OperatePower = 5) Then
+                UI_MsgboxShow(Info(Parameter.info_Text.密码错误或无权操作))
+                Exit Sub
+            End If
+        End If
         ' 打开的画面先把值写回（各机型的画面在 Enabled 或重新显示时写回）
         ReadValueFlag = False
         If fr IsNot Nothing Then fr.Enabled = False : fr.Enabled = True
@@ -289,7 +306,8 @@ Partial Public Class FrmMain
             MsgBox(Info(Parameter.info_Text.文件类型错误), MsgBoxStyle.Exclamation, Info(Parameter.info_Text.提示))
             Return False
         End Try
-        If fileModel <> ContrConfigName AndAlso Not CurrentContr.ConvertConfigFile(FileName, fileModel) Then
+        ' HAT881 saves its files as HMAT880
+        If IIf(fileModel = "HMAT880", "HAT881", fileModel) <> ContrConfigName AndAlso Not CurrentContr.ConvertConfigFile(FileName, fileModel) Then
             MsgBox(Info(Parameter.info_Text.请选择正确的控制器型号), MsgBoxStyle.Exclamation, Info(Parameter.info_Text.提示))
             Return False
         End If

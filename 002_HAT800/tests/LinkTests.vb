@@ -65,6 +65,42 @@ Public Class LinkTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' The program started on the stand-in (USB), as README starts them, runs Read to its end and
+    ''' then the job given; the stand-in keeps its default firmware, 30.
+    ''' </summary>
+    Private Sub ReadThen(ByVal model As String, ByVal job As Action(Of FrmMain))
+        Using link As New StandInLink(model, usb:=True)
+            Dim main As FrmMain = StartMain(model)
+            Try
+                Assert.True(RunUntil(Function() Common.ContrMonitorSofVersionNum = 30 AndAlso WorkNum > 2))
+                main.ReadToolStripButton.PerformClick()
+                Assert.True(RunUntil(Function() Answers.Messages.Contains(Info(Parameter.info_Text.读取配置完成)), 30))
+                job(main)
+            Finally
+                Common.closeWithNoAlert = True
+                main.Close()
+                Common.closeWithNoAlert = False
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Hat820_ReadsItsConfig_AtTheDefaultFirmware()
+        ' firmware 27 and later reads the font table at 14000 before the config
+        ReadThen("HAT820", Sub(main) Assert.Equal("中文", HAT820.NewReadWriteFont.CommonStr))
+    End Sub
+
+    <Fact>
+    Public Sub Hat860_SaveAsAfterRead_OpensAgain()
+        ReadThen("HAT860", Sub(main)
+                               Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".hgm")
+                               Assert.True(main.SaveConfigFile(file))
+                               Assert.True(main.OpenConfigFile(file))
+                               IO.File.Delete(file)
+                           End Sub)
+    End Sub
+
     <Fact>
     Public Sub Usb_RemoteCommand_CalibrationAndEventLog()
         Using link As New StandInLink("HAT821", usb:=True)

@@ -50,19 +50,35 @@ Public Class MainWindowTests
         Assert.Equal(7US, IndataConfig(PY_Module + Config_Module.模块地址))
     End Sub
 
+    ''' <summary>The 额定电压 row of the 市电电源电压 screen (word 2012).</summary>
+    Private Function RatedVoltRow() As UserControl.EditConfig_
+        Main.TreeView1.SelectedNode = Node("市电电源电压")
+        Dim screen = Assert.IsType(Of Frm_Config800)(Common.fr)
+        Return screen.Controls.OfType(Of FlowLayoutPanel).Single().Controls.OfType(Of UserControl.EditConfig_)().ElementAt(Config_ACVolt.额定电压 - Config_ACVolt.主用设置)
+    End Function
+
     <Fact>
-    Public Sub Read_BringsTheDeviceConfig_AndWrite_SendsAnEditBack()
-        Peer.Registers(2000) = 17
+    Public Sub Read_BringsTheDeviceConfigOntoTheOpenScreen()
+        Dim row = RatedVoltRow()
+        Peer.Registers(2012) = 17
         Using d As New Dialogs(DialogResult.OK)
             Main.ReadToolStripButton.PerformClick()
-            Assert.True(RunUntil(Function() IndataConfig(0) = 17 And Not ComCmd.RConfig))
+            Assert.True(RunUntil(Function() d.Messages.Contains(Info(Parameter.info_Text.读取配置完成))))
         End Using
-        Main.TreeView1.SelectedNode = Node("市电电源选项")
-        Dim screen = Assert.IsType(Of Frm_Delay)(Common.fr)
-        screen.EditConfig_3.CValue = 33
+        Assert.Equal(17L, row.CValue)
+    End Sub
+
+    <Fact>
+    Public Sub Write_SendsTheEditOnTheOpenScreen_AfterARead()
+        Using d As New Dialogs(DialogResult.OK)
+            Main.ReadToolStripButton.PerformClick()
+            Assert.True(RunUntil(Function() d.Messages.Contains(Info(Parameter.info_Text.读取配置完成))))
+        End Using
+        ' the confirmation box disables the screen and enables it again under Mono
+        RatedVoltRow().CValue = 230
         Using d As New Dialogs(DialogResult.OK)
             Main.WriteToolStripButton.PerformClick()
-            Assert.True(RunUntil(Function() Peer.Registers.ContainsKey(2002) AndAlso Peer.Registers(2002) = 33))
+            Assert.True(RunUntil(Function() Peer.Registers.ContainsKey(2012) AndAlso Peer.Registers(2012) = 230))
         End Using
     End Sub
 
@@ -104,6 +120,44 @@ Public Class MainWindowTests
             Assert.Contains(Info(Parameter.info_Text.请选择正确的控制器型号), d.Messages)
         End Using
         IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub Hat881_SaveAsThenOpen_GivesItsConfigBack()
+        Pick(Main, "HAT881")
+        Assert.Equal("HMAT880", Main.ComboBox1.Text)
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".hgm")
+        HAT881.Define_881.BigConfig_2000.ConfigList(0).IndataValue = 33
+        Using New Dialogs(DialogResult.OK)
+            Assert.True(Main.SaveConfigFile(file))
+        End Using
+        HAT881.Define_881.BigConfig_2000.ConfigList(0).IndataValue = 0
+        Assert.True(Main.OpenConfigFile(file))
+        Assert.Equal(33US, HAT881.Define_881.BigConfig_2000.ConfigList(0).IndataValue)
+        IO.File.Delete(file)
+    End Sub
+
+    <Fact>
+    Public Sub ModelPartWrite_AsksForThePassword_AWrongOneWritesNothing()
+        Pick(Main, "HAT860")
+        Common.OperatePower = 0
+        Common.OperatePW(0, 0) = "config"
+        ' the device holds the blocks' values, so a write sends only the edit
+        For Each b In GetType(HAT860.Define_860).GetFields().Where(Function(x) x.FieldType Is GetType(HAT860.BigConfig))
+            For Each c In CType(b.GetValue(Nothing), HAT860.BigConfig).ConfigList
+                Peer.Registers(c.Address) = c.IndataValue
+            Next
+        Next
+        HAT860.Define_860.BigConfig_2000.ConfigList(3).IndataValue = 66
+        Using d As New Dialogs(DialogResult.OK, "wrong")
+            Main.WriteToolStripButton.PerformClick()
+            Assert.Contains(Info(Parameter.info_Text.密码错误或无权操作), d.Messages)
+            Assert.False(RunUntil(Function() Peer.Registers(2003) = 66, 2))
+        End Using
+        Using d As New Dialogs(DialogResult.OK, "config")
+            Main.WriteToolStripButton.PerformClick()
+            Assert.True(RunUntil(Function() Peer.Registers(2003) = 66))
+        End Using
     End Sub
 
     <Fact>

@@ -140,10 +140,9 @@ Public Module Mod_Event
 
     EventCount = InData(0)         '事件个数
     ReadCount = InData(1)          '索引值
-    ' An empty log still yields a one-element array holding a blank record, and ReadOverEvent is
-    ' not raised.
+    ' An empty log yields an empty array, and ReadOverEvent is not raised.
     If EventCount = 0 Then
-      ReDim EventRecord(0)
+      ReDim EventRecord(-1)
       Return True
     Else
       ReDim EventRecord(EventCount - 1)

@@ -201,6 +201,19 @@ Public Class LoopTests
     End Sub
 
     <Fact>
+    Public Sub EventLogStep_EmptyLog_ListsNoRow()
+        Dim m = NewModel()
+        Using peer As New LinkPeer
+            Dim f = Open(m, "历史记录")
+            f.Hide()
+            Common.ComCmd.ReadEventLog = True
+            LoopStep(m, 7)
+            Assert.Empty(All(Of DataGridView)(f).Single().Rows)
+            Common.fr.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ClearEventStep_ZeroesCountAndIndex()
         Dim m = NewModel()
         Using peer As New LinkPeer

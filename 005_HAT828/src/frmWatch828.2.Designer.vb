@@ -644,7 +644,7 @@ Partial Class frmWatch828
         Me.ButtonG0Stop.Name = "ButtonG0Stop"
         Me.ButtonG0Stop.Size = New System.Drawing.Size(98, 23)
         Me.ButtonG0Stop.TabIndex = 3
-        Me.ButtonG0Stop.Text = "发电机组开机"
+        Me.ButtonG0Stop.Text = "发电机组停机"
         Me.ButtonG0Stop.UseVisualStyleBackColor = True
         '
         'Panel_BTN3

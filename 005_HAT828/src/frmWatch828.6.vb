@@ -52,7 +52,9 @@ Partial Public Class frmWatch828
         S1主用 = 76
         报警复位 = 77
         发电机组1开机 = 78
+        发电机组1待机
         发电机组2开机 = 80
+        发电机组2待机
         S2合闸 = 82
         S2主用 = 84
         分闸 = 90
@@ -91,6 +93,12 @@ Partial Public Class frmWatch828
         Button14.Text = GetStr(UseStr.S1主用)
         Button18.Text = GetStr(UseStr.S2主用)
         Button21.Text = GetStr(UseStr.报警复位)
+        ButtonG0Start.Text = GetDisplayStr(动作_Info_C, 动作_Info_TW, 动作_Info_E, 8)
+        ButtonG0Stop.Text = GetDisplayStr(动作_Info_C, 动作_Info_TW, 动作_Info_E, 11)
+        ButtonG1Start.Text = GetStr(UseStr.发电机组1开机)
+        ButtonG1Stop.Text = GetStr(UseStr.发电机组1待机)
+        ButtonG2Start.Text = GetStr(UseStr.发电机组2开机)
+        ButtonG2Stop.Text = GetStr(UseStr.发电机组2待机)
         ButtonM1.Text = GetStr(UseStr.S1合闸)
         ButtonM2.Text = GetStr(UseStr.S2合闸)
         ButtonMO.Text = GetStr(UseStr.分闸)
@@ -158,11 +166,11 @@ Partial Public Class frmWatch828
 
     ' 发电机组开机 / 停机
     Private Sub ButtonG0Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonG0Start.Click
-        SendRemote(7, 1)
+        SendRemote(9, 1)
     End Sub
 
     Private Sub ButtonG0Stop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonG0Stop.Click
-        SendRemote(1, 1)
+        SendRemote(10, 1)
     End Sub
 
     ' 发电机组1 开机 / 停机

@@ -414,10 +414,10 @@ Partial Public Class frmWatch860
     End Sub
     '发电机组开机 / 停机
     Private Sub ButtonStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStart.Click
-        SendRemote(7, 1)
+        SendRemote(9, 1)
     End Sub
     Private Sub ButtonStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonStop.Click
-        SendRemote(1, 1)
+        SendRemote(10, 1)
     End Sub
     '发电机组1、2 开机 / 停机
     Private Sub ButtonG1Start_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonG1Start.Click

@@ -112,6 +112,19 @@ Public Class LoopTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MonitorGensetStartStop_SendCoils15008And15009()
+        Using peer As New LinkPeer
+            For Each b In {"ButtonStart", "ButtonStop"}
+                Dim f = Ui.OpenNode("实时监控")
+                Ui.Click(Ui.Find(Of Button)(f, b))
+                f.Close()
+                Model_Cycle()
+            Next
+            Assert.Equal({Tuple.Create(15008, &HFF00), Tuple.Create(15009, &HFF00)}, Ui.Frames(peer, 5).ToArray())
+        End Using
+    End Sub
+
     Private Shared Sub Model_Cycle()
         Ui.Model.Main_Cycle()
     End Sub

@@ -187,6 +187,8 @@ Public Class HAT860S01
                 fr = New Frm_DateTime
             Case "通讯设置"
                 fr = New Frm_Communication
+            Case "数据校准"
+                fr = New frm_Adjust
         End Select
         If (fr Is Nothing) Then
         Else
@@ -219,8 +221,10 @@ Public Class HAT860S01
         End If
         ' 先把当前页面的值取回参数块
         ReadValueFlag = False
-        fr.Enabled = False
-        fr.Enabled = True
+        If fr IsNot Nothing Then
+            fr.Enabled = False
+            fr.Enabled = True
+        End If
         Dim setting As New XmlWriterSettings()
         setting.Indent = True
         Using writer As XmlWriter = XmlWriter.Create(FileName, setting)
@@ -325,8 +329,10 @@ Public Class HAT860S01
             End If
             ' 再把参数块的值送到当前页面
             ReadValueFlag = True
-            fr.Enabled = False
-            fr.Enabled = True
+            If fr IsNot Nothing Then
+                fr.Enabled = False
+                fr.Enabled = True
+            End If
             Return True
         Catch ex As Exception
             Return False

@@ -21,6 +21,7 @@ Module Mod_Enum_860S01
     Public Addr_Config_4900 As UInt16 = Addr_Config_2000 + 2900 ' 4900 PT断线通信检测
     Public Addr_Config_Communication_3405 As UInt16 = 3405
     Public Addr_Adjust_9000 As UInt16 = 9000
+    Public Addr_ModuleInfo As UInt16 = 9900
     Public Addr_Fun_05 As UInt16 = 15000
 
     ''' <summary>

@@ -317,4 +317,42 @@ Public Class JobTests
             Common.fr.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Calibration_DefaultButtonWrites1000ThroughLoop()
+        Dim c = NewController()
+        Common.OperatePower = 1
+        Common.JZCSFlag = False
+        ' 上一次校准写入已完成（日期/时间的写入会置 True）
+        Define_860S01.JZFFFFEnable = False
+        Using peer As New LinkPeer
+            ' 可校准的权限下 FrmMain.AddAdjustNode 在模块校准下加数据校准
+            FindNode("模块校准").Nodes.Add("数据校准", "数据校准")
+            Click(c, "数据校准")
+            Assert.IsType(Of frm_Adjust)(Common.fr)
+            ' 第 5 步读校准系数 9000 起 32 个字
+            Common.WorkNum = 4
+            c.Main_Cycle()
+            Assert.True(Common.JZCSFlag)
+            Ctl(Of Button)("ButtonU1Default").PerformClick()
+            c.Main_Cycle()
+            Dim writes = peer.Requests.Where(Function(r) r(1) = 6).Select(Function(r) {r(2) * 256 + r(3), r(4) * 256 + r(5)}).ToList()
+            Assert.Equal({9001, 9002, 9003, 9007, 9008, 9009}, writes.Select(Function(w) w(0)).ToArray())
+            Assert.True(writes.All(Function(w) w(1) = 1000))
+            Assert.Equal(0UI, Common.ComCmd.WriteJZData)
+            Common.fr.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub File_SaveAndOpenWithNoScreenOpen()
+        Dim c = NewController()
+        Dim f = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".hgm")
+        Try
+            Assert.True(c.SaveFile(f))
+            Assert.True(c.LoadFile(f))
+        Finally
+            IO.File.Delete(f)
+        End Try
+    End Sub
 End Class

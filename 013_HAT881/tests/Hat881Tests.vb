@@ -268,6 +268,22 @@ Public Class Hat881Tests
     End Function
 
     <Fact>
+    Public Sub DateTimeScreen_SyncWithPcWritesTheTime()
+        Ui.Init()
+        Using peer As New LinkPeer
+            Dim f = CType(Ui.Open("日期/时间及累计数据"), Frm_DateTime)
+            Common.OperatePower = 1
+            f.PCTime_Command.PerformClick()
+            Common.fr.Close()
+            Common.fr = Nothing
+            Ui.Model.Main_Cycle()
+            Dim w = Frames(peer, 6)
+            Assert.Equal(Enumerable.Range(1100, 7), w.Select(Function(r) AddrOf_(r)))
+            Assert.Equal(Now.Month, w(1)(4) * 256 + w(1)(5))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MonitorButtons_QueueRemoteCommandsThatTheLoopSends()
         Ui.Init()
         Using peer As New LinkPeer

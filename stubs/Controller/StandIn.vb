@@ -4,6 +4,7 @@
 ' 5 coil writes (remote commands at 15000+) and 1 coil reads, and the flash frames of the font
 ' and picture writes (9 clear/lock, 10 write, 11 read). Requests come on stdin and replies go to
 ' stdout; socat links stdin/stdout to a pseudo-terminal where the program opens its serial port.
+' Flash frames are answered in the form the model's code reads (see FlashForm).
 ' With --usb each frame travels in a 256-byte report (byte 0 the frame length), as USB_HID sends.
 ' Usage: mono ControllerStandIn.exe MODEL [--usb] [--fw N]
 Imports System.IO
@@ -13,6 +14,7 @@ Public Module StandIn
     Public ReadOnly Coils As New Dictionary(Of Integer, Boolean)
     Public ReadOnly Flash As New Dictionary(Of Long, Byte)
     Public Firmware As UShort = 30
+    Public Model As String = "HAT833"
 
     Private ReadOnly Codes As New Dictionary(Of String, UShort) From {
         {"HAT821", 100}, {"HAT821S", 101}, {"HAT832", 110}, {"HAT833", 120}, {"HAT833S", 121},
@@ -47,11 +49,14 @@ Public Module StandIn
 
     ''' <summary>
     ''' The words the program reads at start: module info at 9900 (word 16 the model code, word 5
-    ''' the firmware), live data at 1000, the font table at 20000 (fixed count, total, codes).
+    ''' the firmware), live data at 1000, the font table at 20000 (fixed count, added count 0,
+    ''' capacity, codes) and at 14000 (count, codes; firmware ≥ 27 of HAT820/HAT880), and the
+    ''' module block's description words as spaces, as the program writes a blank description.
     ''' </summary>
     Public Sub Init(ByVal model As String)
         Dim code As UShort = 0
         Codes.TryGetValue(model, code)
+        StandIn.Model = model
         Regs(9900 + 16) = code
         Regs(9900 + 5) = Firmware
         Regs(9900 + 10) = 10
@@ -59,10 +64,42 @@ Public Module StandIn
             Regs(1000 + k) = If(k < 3, 380US, 220US)
         Next
         Regs(20000) = 2
-        Regs(20001) = 2
+        Regs(20003) = 100
         Regs(20004) = &H4E2D
         Regs(20005) = &H6587
+        Regs(14000) = 2
+        Regs(14001) = &H4E2D
+        Regs(14002) = &H6587
+        ' description 1 and 2, ten words each, where each model's string_Conversion_B reads them
+        Dim desc As Integer = If(code >= 100 And code <= 121, 3410, If(code = 130 Or code = 131, 3414, 3415))
+        For k = 0 To 19
+            Regs(desc + k) = &H2020
+        Next
+        ' HAT821SI also reads 24 load descriptions, ten words each, from 4030 every 20 words
+        For k = 0 To If(model = "HAT821SI", 239, -1)
+            Regs(4030 + (k \ 10) * 20 + k Mod 10) = &H2020
+        Next
     End Sub
+
+    Public Enum Reply
+        OldForm  ' 9: the request echoed (10 bytes); 10: address, function, 4 address bytes, length (9 bytes)
+        NewForm  ' 9 and 10: address, function, 4 address bytes, 02 55 AA (11 bytes)
+        PLC      ' address, function, 4 address bytes (8 bytes)
+    End Enum
+
+    ''' <summary>
+    ''' The reply form the model's code reads for a flash frame at this address: the PLC area of
+    ''' HAT835/HAT835S, the new form at firmware ≥ 19 for pictures, for the language strings of
+    ''' HAT860/HAT860S/HAT860-S01/HAT881 and (firmware ≥ 27) the added font of HAT820/HAT880.
+    ''' </summary>
+    Public Function FlashForm(ByVal fa As Long) As Reply
+        If (Model = "HAT835" Or Model = "HAT835S") And fa >= &H8042000 And fa < &H8046000 Then Return Reply.PLC
+        If Firmware < 19 Then Return Reply.OldForm
+        If fa >= &H8040000 And fa < &H8041000 Then Return Reply.NewForm
+        If {"HAT860", "HAT860S", "HAT860-S01", "HAT881"}.Contains(Model) And fa >= &H8038000 And fa < &H803C000 Then Return Reply.NewForm
+        If {"HAT820", "HAT820S", "HAT880", "HAT880S"}.Contains(Model) And Firmware >= 27 And ((fa >= &H803C800 And fa < &H803E800) Or fa < &H10000) Then Return Reply.NewForm
+        Return Reply.OldForm
+    End Function
 
     Private Function ReadExact(ByVal s As Stream, ByVal n As Integer) As Byte()
         Dim buf(n - 1) As Byte, got As Integer = 0
@@ -182,8 +219,10 @@ Public Module StandIn
                     Flash.Clear()
                 End If
                 body.AddRange(req.Skip(2).Take(4))
-                If Firmware >= 19 Then
+                Dim form As Reply = FlashForm(fa)
+                If form = Reply.NewForm Then
                     body.AddRange({CByte(2), CByte(&H55), CByte(&HAA)})
+                ElseIf form = Reply.PLC Then
                 ElseIf fn = 9 Then
                     body.AddRange(req.Skip(6).Take(2))
                 Else
@@ -193,9 +232,8 @@ Public Module StandIn
                 Dim fa As Long = (CLng(req(2)) << 24) Or (CLng(req(3)) << 16) Or (CLng(req(4)) << 8) Or req(5)
                 body.AddRange(req.Skip(2).Take(5))
                 For k = 0 To req(6) - 1
-                    Dim v As Byte = &HFF
-                    Flash.TryGetValue(fa + k, v)
-                    body.Add(v)
+                    Dim v As Byte
+                    body.Add(If(Flash.TryGetValue(fa + k, v), v, CByte(&HFF)))
                 Next
             Case Else
                 Return Nothing
