@@ -330,6 +330,96 @@ Public Module Mod_RWWord
         Dim StrTemp As String
         Dim ZkLen As Integer = 0
         Dim StrChar As String = ""
+        If ContrMonitorSofVersionNum >= 27 Then
+            Dim ReadHZResult As String
+            Dim Currentchar As String
+            Dim ParaDlistrLen As Integer
+            Dim ConfigLenNum As Integer '配置文件一个变量的长度
+            Dim PreviousByte As Integer '前面已占用的字节数
+            Dim DebugNum As Integer
+            ReadHZResult = ""
+            PreviousByte = 0
+            ' Length is counted in bytes of Encoding.Default, the system ANSI code page.
+            ParaDlistrLen = Text.Encoding.Default.GetBytes(DataGridstr).Length '按字节，1汉字2字节
+            If ParaDlistrLen > 20 Then
+                ' Cuts to the longest prefix that fits in 20 bytes, trying from 10 characters up.
+                ' Example: 12 two-byte characters (24 bytes) keep 10. "a" plus 11 two-byte
+                ' characters reach 21 bytes at 11 characters, so 10 characters (19 bytes) are
+                ' kept.
+                For i = 10 To 20
+                    ParaDlistrLen = Text.Encoding.Default.GetBytes(Microsoft.VisualBasic.Left(DataGridstr, i)).Length
+                    If ParaDlistrLen = 20 Then
+                        DataGridstr = Microsoft.VisualBasic.Left(DataGridstr, i)
+                        Exit For
+                    ElseIf ParaDlistrLen > 20 Then
+                        DataGridstr = Microsoft.VisualBasic.Left(DataGridstr, i - 1) '不超过20字节
+                        Exit For
+                    End If
+                Next
+            Else
+                If LabelStr = False Then
+                    ' Text is padded to 20 bytes only when it is not a label.
+                    For i = ParaDlistrLen To 19 '不足20字节的用空格补齐
+                        DataGridstr = DataGridstr & " "
+                    Next i
+                End If
+            End If
+            If Len(DataGridstr) > 0 Then
+                DebugNum = 1
+                ' Walks 20 byte slots. Past the end of the text each slot gets a space.
+                For ConfigLenNum = 1 To 20
+                    If Len(DataGridstr) < DebugNum Then
+                        Currentchar = " "
+                    Else
+                        Currentchar = Mid(DataGridstr, DebugNum, 1)
+                        DebugNum = DebugNum + 1
+                    End If
+                    If Asc(Currentchar) < 0 Or AscW(Currentchar) >= 128 Then '一个字
+                        '有可能是由于128当负数解析
+                        If Asc(Currentchar) = &H80 Or AscW(Currentchar) < &HF0 Then
+                            PreviousByte = PreviousByte + 1
+                        Else
+
+                            ' Changing the For variable makes a wide character take two of the 20
+                            ' slots, matching the four hex digits it adds to MenuString.
+                            ConfigLenNum = ConfigLenNum + 1
+                            If PreviousByte = 21 Then '奇数，最后1个字节用空格
+                                Currentchar = " "
+                                PreviousByte = PreviousByte + 1
+                            Else
+                                PreviousByte = PreviousByte + 2
+                                If InStr(NewReadWriteFont.CommonStr, Currentchar, vbBinaryCompare) = 0 And InStr(NewReadWriteFont.AddFontStr, Currentchar, vbBinaryCompare) = 0 Then '即不是标准字符，也不是已扩展的字符，写字库
+                                    NewReadWriteFont.AddFontStr = NewReadWriteFont.AddFontStr + Currentchar
+                                    ' Adding 65536 forces five hex digits, so Mid keeps four with
+                                    ' leading zeros. Example: &HF1 -> "100F1" -> "00F1".
+                                    NewReadWriteFont.AddFontUcode += Mid(Hex(AscW(Currentchar) + 65536), 2, 4) '4位不够补0
+                                    ZK.ByteNum += Currentchar
+                                End If
+                                ZK.WriteNewChinese = True
+                            End If
+                        End If
+                    Else '一个英文字符
+                        PreviousByte = PreviousByte + 1
+                    End If
+
+                    '##########################################################################################################################
+                    If LabelStr = False Then
+                        If InStr(NewReadWriteFont.CommonStr, Currentchar, vbBinaryCompare) > 0 Then
+                            ' Standard characters are coded from &HFA00 (64000) and added
+                            ' characters from &HF000 (61440), by 1-based position. Example: the
+                            ' third CommonStr character gives &HFA02, the first AddFontStr
+                            ' character &HF000.
+                            ZK.MenuString = ZK.MenuString & Hex(InStr(NewReadWriteFont.CommonStr, Currentchar, vbBinaryCompare) + 64000 - 1)
+                        ElseIf InStr(NewReadWriteFont.AddFontStr, Currentchar, vbBinaryCompare) > 0 Then
+                            ZK.MenuString = ZK.MenuString & Hex(InStr(NewReadWriteFont.AddFontStr, Currentchar, vbBinaryCompare) + 61440 - 1)
+                        Else
+                            ZK.MenuString = ZK.MenuString & Hex(Asc(Currentchar))
+                        End If
+                    End If
+                Next
+            End If
+            Exit Sub
+        End If
         If Len(DataGridstr) > 0 Then
             ' Encoding.Default is the system ANSI code page, so the 20-byte limit is measured in
             ' that code page's bytes.
@@ -402,6 +492,65 @@ Public Module Mod_RWWord
         Dim strTemp As String
         Dim i As Int16
         Dim WorkTimes As Integer
+        If ContrMonitorSofVersionNum >= 27 Then
+            Dim UcodeString As String
+            Dim Charnum As Integer '一个字符
+            Dim CharStr As String
+            Dim j As Integer
+            UcodeString = ""
+            If Len(inString) > 0 Then
+                Dim Mylist As List(Of Byte)
+                Mylist = New List(Of Byte)
+                For i = 1 To Len(inString)
+                    CharStr = Mid(inString, i, 1)
+                    ' Each character becomes one byte, or two bytes high first for a wide
+                    ' character: &HFA00 + index for CommonStr, &HF000 + index for AddFontStr, and
+                    ' two spaces if it is in neither.
+                    If AscW(CharStr) >= &HFA Or Asc(CharStr) < 0 Then
+                        Charnum = InStr(NewReadWriteFont.CommonStr, CharStr, vbBinaryCompare)
+                        If Charnum > 0 Then '标准
+                            UcodeString = CStr(64000 + Charnum - 1)
+                            Mylist.Add(CLng(UcodeString) >> 8)
+                            Mylist.Add(CLng(UcodeString) And &HFF)
+                        Else
+                            Charnum = InStr(NewReadWriteFont.AddFontStr, CharStr, vbBinaryCompare)
+                            If Charnum > 0 Then
+                                UcodeString = CStr(61440 + Charnum - 1)
+                                Mylist.Add(CLng(UcodeString) >> 8)
+                                Mylist.Add(CLng(UcodeString) And &HFF)
+                            Else
+                                Mylist.Add(32)
+                                Mylist.Add(32)
+                            End If
+                        End If
+                    Else
+                        Mylist.Add(Asc(CharStr))
+                    End If
+                Next
+                If Mylist.Count = 0 Then
+                    For j = 0 To 9
+                        config.ConfigList(N + j).IndataValue = &H2020 '填充为空格
+                    Next
+                Else
+                    If Mylist.Count < 20 Then
+                        For j = Mylist.Count To 19
+                            Mylist.Add(32)
+                        Next
+                    End If
+                    For j = 0 To 9 '往控制器的只有10个字，超过的不设置
+                        ' Two bytes go into each register, the first byte in the low half.
+                        ' Example: "AB" gives &H42 * 256 + &H41 = &H4241. Bytes past 20 are
+                        ' dropped, and a wide code may straddle two registers.
+                        config.ConfigList(N + j).IndataValue = Mylist((2 * j)) + Mylist(2 * j + 1) * 256
+                    Next
+                End If
+            Else
+                For j = 0 To 9   '空白的用空格填充
+                    config.ConfigList(N + j).IndataValue = &H2020
+                Next
+            End If
+            Exit Sub
+        End If
         If Len(inString) > 0 Then
             For i = 1 To Len(inString) Step 1
                 strTemp = Mid(inString, i, 1)
@@ -454,6 +603,81 @@ Public Module Mod_RWWord
         Dim WorkTimes As Integer
         Dim temp_string As Integer
         Dim temp_byte As Byte()
+        If ContrMonitorSofVersionNum >= 27 Then
+            Dim CharNum As Byte
+            Dim Temp1 As UInt16
+            Dim Temp2 As UInt16
+            Dim i As UInt16
+            Dim Uc As UInt16
+            Dim Indata As String
+            CharNum = 0
+            Temp1 = 0
+            Temp2 = 0
+            Uc = 0
+            Indata = ""
+            For CharNum = 0 To 9
+                Uc = config.ConfigList(N + CharNum).ModValue
+                ' Swaps the halves so the first stored byte becomes the high byte. Example: &H4241
+                ' -> &H4142, giving "A" then "B".
+                Temp1 = ((Uc And 255) * 256 + (Uc >> 8))
+                If Temp2 = 0 Then
+                    If (Temp1 >= &HF000) Then
+                        If Temp1 >= &HFA00 Then
+                            Uc = ((Temp1 >> 8) - &HFA) * 256 + (Temp1 And 255)
+                            If (Uc >= Len(NewReadWriteFont.CommonStr)) Then '超出标准字符范围
+                                ' An index past the table yields two spaces.
+                                Indata = Indata + "  "
+                            Else
+                                Indata = Indata + Mid(NewReadWriteFont.CommonStr, Uc + 1, 1)
+                            End If
+                        Else
+                            Uc = ((Temp1 >> 8) - &HF0) * 256 + (Temp1 And 255)
+                            If (Uc >= Len(NewReadWriteFont.AddFontStr)) Then '超出扩展字符范围
+                                Indata = Indata + "  "
+                            Else
+                                Indata = Indata + Mid(NewReadWriteFont.AddFontStr, Uc + 1, 1)
+                            End If
+                        End If
+                    Else
+                        Indata = Indata + (Microsoft.VisualBasic.Chr(Temp1 >> 8))
+                        ' A second byte of &HF0 or more is the first byte of a code that continues
+                        ' in the next register. Temp2 carries it over.
+                        If ((Temp1 And 255) >= &HF0) Then
+                            Temp2 = Temp1 And 255
+                        Else
+                            Indata = Indata + (Microsoft.VisualBasic.Chr(Temp1 And 255))
+                            Temp2 = 0
+                        End If
+                    End If
+                Else
+                    If Temp2 >= &HFA Then
+                        ' Example: Temp2 = &HFA and a next first byte of &H02 give index 2, the
+                        ' third CommonStr character.
+                        Uc = (Temp2 - &HFA) * 256 + (Temp1 >> 8)
+                        If (Uc >= Len(NewReadWriteFont.CommonStr)) Then '超出标准字符范围
+                            Indata = Indata + "  "
+                        Else
+                            Indata = Indata + Mid(NewReadWriteFont.CommonStr, Uc + 1, 1)
+                        End If
+                    Else
+                        Uc = (Temp2 - &HF0) * 256 + (Temp1 >> 8) '扩展字符
+                        If (Uc >= Len(NewReadWriteFont.AddFontStr)) Then '超出扩展字符范围
+                            Indata = Indata + "  "
+                        Else
+                            Indata = Indata + Mid(NewReadWriteFont.AddFontStr, Uc + 1, 1)
+                        End If
+                    End If
+                    If ((Temp1 And 255) >= &HF0) Then
+                        Temp2 = Temp1 And 255
+                    Else
+                        Indata = Indata + (Microsoft.VisualBasic.Chr(Temp1 And 255))
+                        Temp2 = 0
+                    End If
+                End If
+            Next
+            ' Trim removes the padding spaces at both ends.
+            Return Trim(Indata)
+        End If
         ' Without a loaded character table, table codes cannot be resolved, so every label reads
         ' as "***".
         If ZK.StrWord = "" Then

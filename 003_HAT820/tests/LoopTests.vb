@@ -262,4 +262,37 @@ Public Class LoopTests
             Assert.Equal(CUShort(3), peer.Registers(3405))
         End Using
     End Sub
+
+    ''' <summary>
+    ''' Firmware 30: a description with a standard (中) and an added (发) character is written
+    ''' once with the added font, and a fresh read of the font table and the words gives it back.
+    ''' </summary>
+    <Fact>
+    Public Sub Description_WithAnAddedCharacter_IsWrittenOnceAndReadBack()
+        Dim m = NewModel()
+        Using link As New StandInLink("HAT820", usb:=True)
+            Common.ContrMonitorSofVersionNum = 30
+            NewReadWriteFont.CommonStr = ""
+            Common.WorkNum = 1
+            Common.ComCmd.RConfig = True
+            Assert.True(Cycle(m, Function() Not Common.ComCmd.RConfig))
+            Define_820.Config_string.控制器描述1 = "Gen 中发"
+            Common.ComCmd.WConfig = True
+            Assert.True(Cycle(m, Function() Not Common.ComCmd.WConfig))
+            NewReadWriteFont.CommonStr = ""
+            Define_820.Config_string.控制器描述1 = ""
+            Common.ComCmd.RConfig = True
+            Assert.True(Cycle(m, Function() Not Common.ComCmd.RConfig))
+            Common.ContrMonitorSofVersionNum = 20
+            Assert.Equal("Gen 中发", Define_820.Config_string.控制器描述1)
+        End Using
+    End Sub
+
+    Private Shared Function Cycle(ByVal m As Global.HAT820.HAT820, ByVal done As Func(Of Boolean)) As Boolean
+        For i = 1 To 300
+            If done() Then Return True
+            ClosingMessages(Sub() m.Main_Cycle())
+        Next
+        Return False
+    End Function
 End Class

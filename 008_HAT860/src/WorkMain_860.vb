@@ -96,7 +96,8 @@ Public Module WorkMain_860
                     If Not ComCmd.RConfig Then  '如果不是在读取配置时，停止
                         Exit Select
                     End If
-                    If (ZK.StrWord = "") Then
+                    ' From firmware 19 the font table is NewReadWriteFont's (CommonStr), before it ZK's.
+                    If If(ContrMonitorSofVersionNum >= 19, NewReadWriteFont.CommonStr, ZK.StrWord) = "" Then
                         debugPrint("##############################还没读取字库呢,开始读取", False)
                         ComCmd.ReadUcode = True '读Ucode
                         ' 12 plus the increment on the next call gives step 13, the Ucode read.
@@ -129,7 +130,7 @@ Public Module WorkMain_860
                     If Not ComCmd.WConfig Then  '如果不是在写入配置时，停止
                         Exit Select
                     End If
-                    If (ZK.StrWord = "") Then
+                    If If(ContrMonitorSofVersionNum >= 19, NewReadWriteFont.CommonStr, ZK.StrWord) = "" Then
                         debugPrint("##############################还没读取字库呢,开始读取", False)
                         ComCmd.ReadUcode = True '读Ucode
                         WorkNum = 12 '读Ucode
@@ -138,11 +139,19 @@ Public Module WorkMain_860
                     If (OperatePower = 1 Or OperatePower = 2 Or OperatePower = 4 Or OperatePower = 5) Then
                         ZK.WriteNewChinese = False
                         Config_string_Conversion_A()
-                        ' New characters that are not yet in the device font leave WConfig set and
-                        ' request a flash clear. Steps 10 and 11 then rewrite the font, and this
-                        ' step retries the write on a later cycle.
-                        If ZK.WriteNewChinese Then
+                        ' Before firmware 19, new characters that are not yet in the device font
+                        ' leave WConfig set and request a flash clear. Steps 10 and 11 then rewrite
+                        ' the font, and this step retries the write on a later cycle. From 19 the
+                        ' added font is cleared when it passes its capacity, and written after the
+                        ' configuration.
+                        If ContrMonitorSofVersionNum < 19 And ZK.WriteNewChinese Then
                             ComCmd.WriteClearFlash = True
+                            Exit Select
+                        ElseIf ContrMonitorSofVersionNum >= 19 And Len(NewReadWriteFont.AddFontStr) > NewReadWriteFont.AddFontUumMax Then
+                            If Not NewReadWriteFont.ClearZK() Then
+                                WorkNum = 0
+                                ComCmd.WConfig = False
+                            End If
                             Exit Select
                         End If
                         If Not WriteConfig() Then
@@ -158,9 +167,13 @@ Public Module WorkMain_860
                                 Exit Select
                             End If
                         End If
-                        NewReadWriteFont.writeFont()
                         ProgressBarShow(-1)
-                        MsgboxShow(Info(ParaSet_860.info_Text.模块配置写入完成))
+                        If ContrMonitorSofVersionNum >= 19 AndAlso (Len(ZK.ByteNum) > 0 Or NewReadWriteFont.NewReWriteZK) AndAlso Not NewReadWriteFont.NewZK_Write() Then
+                            NewReadWriteFont.NewReWriteZK = True
+                            MsgboxShow(Info(ParaSet_860.info_Text.写入数据失败))
+                        Else
+                            MsgboxShow(Info(ParaSet_860.info_Text.模块配置写入完成))
+                        End If
                     End If
 
                     ' WConfig is cleared whatever the outcome, including when the permission check
@@ -281,6 +294,10 @@ Public Module WorkMain_860
                 Case 13
                     If Not ComCmd.ReadUcode Then Exit Select
                     ComCmd.ReadUcode = False
+                    If ContrMonitorSofVersionNum >= 19 Then
+                        If Not NewReadWriteFont.ReadUnicode() Then WorkNum = 0
+                        Exit Select
+                    End If
                     If ReadWriteData(ModAddr, 3, 20000, 4, 0, -1, 100) = False Then
                         WorkNum = 0
                         Exit Select

@@ -167,4 +167,35 @@ Public Class LoopTests
             Assert.Equal(3, Ui.Frames(peer, 3).Count)
         End Using
     End Sub
+
+    ''' <summary>
+    ''' 固件 30：描述中有标准字（中）和新字（发），新字写入附加字库一次，重新读字库和配置后原样读回
+    ''' </summary>
+    <Fact>
+    Public Sub Description_WithAnAddedCharacter_IsWrittenOnceAndReadBack()
+        Using link As New StandInLink("HAT860", usb:=True)
+            Common.ContrMonitorSofVersionNum = 30
+            NewReadWriteFont.CommonStr = ""
+            Common.WorkNum = 1
+            Common.ComCmd.RConfig = True
+            Assert.True(Cycle(Function() Not Common.ComCmd.RConfig))
+            Define_860.Config_string.控制器描述1 = "Gen 中发"
+            Common.ComCmd.WConfig = True
+            Assert.True(Cycle(Function() Not Common.ComCmd.WConfig))
+            NewReadWriteFont.CommonStr = ""
+            Define_860.Config_string.控制器描述1 = ""
+            Common.ComCmd.RConfig = True
+            Assert.True(Cycle(Function() Not Common.ComCmd.RConfig))
+            Common.ContrMonitorSofVersionNum = 0
+            Assert.Equal("Gen 中发", Define_860.Config_string.控制器描述1)
+        End Using
+    End Sub
+
+    Private Shared Function Cycle(ByVal done As Func(Of Boolean)) As Boolean
+        For i = 1 To 300
+            If done() Then Return True
+            Ui.Model.Main_Cycle()
+        Next
+        Return False
+    End Function
 End Class

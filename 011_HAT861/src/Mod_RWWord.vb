@@ -24,8 +24,13 @@ Module Mod_RWWord
         Public Shared StrWordUcode As String
         Public Shared StrDefaultNum As UShort '内置字库的位置
         Public Shared ZK_Num_FixedHZ As Integer '自带汉字个数，一个汉字占24字节
-        Public Shared ZK_Num_CustomHZ As Integer '自定义汉字个数，一个汉字占24字节
         Public Shared ZK_Num_CountHZ As Integer '汉字总个数（读取 Ucode 表的长度）
+        ''' <summary>自定义汉字个数（第 13 步读到的总数减去固定的），一个汉字占24字节</summary>
+        Public Shared ReadOnly Property ZK_Num_CustomHZ As Integer
+            Get
+                Return ZK_Num_CountHZ - ZK_Num_FixedHZ
+            End Get
+        End Property
         Public Shared WStrWordUcodeFlag As Boolean
         Public Shared WriteNewChinese As Boolean '写入新汉字
         Public Shared WritingLang As Boolean

@@ -270,102 +270,54 @@ Module Mod_RWWord
         Dim K As Integer
         Dim i As Integer
         Dim j As Integer
-        Dim KK As Integer
-        Dim jj As Integer
-        ' From monitor version 19 the transfer goes through ReadWriteZiKuNew. Older controllers
-        ' use ReadWriteZiKu, which takes the length in bytes, half the hex text.
-        If ContrMonitorSofVersionNum >= 19 Then
-            ' Assigning the Double quotient to an Integer rounds to nearest, halves to even, not
-            ' down. Example: 3000 bytes gives 1.46 -> 1, 3500 gives 1.71 -> 2, 3072 gives 1.5 ->
-            ' 2.
-            K = Len(ZK.MenuString) / 2 / 2048
-            ' This is (Len / 2) Mod 2048, since / binds tighter than Mod. An exact multiple erases
-            ' K pages. Otherwise the page after them is also erased, e.g. 4100 bytes erases pages
-            ' 0 to 2.
-            If Len(ZK.MenuString) / 2 Mod 2048 = 0 Then '因为写的时候不是2k的整数倍的时候先擦除包括这个2k的段，所以要要加1
-                If Not NewReadWriteFont.ReadWriteZiKuNew(0, 9, &H8038000, 0, "0") Then  '解锁
-                    WorkNum = 0
-                    Exit Sub
-                End If
-                For jj = 0 To K - 1
-                    If Not NewReadWriteFont.ReadWriteZiKuNew(0, 9, &H8038000 + jj * 2048, 1, "0") Then  '擦除
-                        WorkNum = 0
-                        Exit Sub
-                    End If
-                Next jj
-            Else
-                If Not NewReadWriteFont.ReadWriteZiKuNew(0, 9, &H8038000, 0, "0") Then  '解锁
-                    WorkNum = 0
-                    Exit Sub
-                End If
-                For KK = 0 To K - 1
-                    If Not NewReadWriteFont.ReadWriteZiKuNew(0, 9, &H8038000 + KK * 2048, 1, "0") Then  '擦除
-                        WorkNum = 0
-                        Exit Sub
-                    End If
-                Next KK
-                If Not NewReadWriteFont.ReadWriteZiKuNew(0, 9, &H8038000 + (K - 0) * 2048, 1, "0") Then  '擦除最后一个
-                    WorkNum = 0
-                    Exit Sub
-                End If
-            End If
-
-
-            If Not NewReadWriteFont.ReadWriteZiKuNew(0, 10, &H8038000, Len(ZK.MenuString), ZK.MenuString) Then  '写入
-                MsgBox(Common_881.Info(ParaSet_881.info_Text.写入数据失败))
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff@@@@@@@@@@@@@@@@@@@@@@@@").ToString + "WriteFlashString写入数据失败")
+        ' ReadWriteZiKu takes the length in bytes, half the hex text.
+        '先安全，后功能
+        j = Len(ZK.MenuString) / 2 / 2048
+        ' Assigning the Double quotient to an Integer rounds to nearest, halves to even. An exact
+        ' multiple of 2048 bytes erases j pages, otherwise the page after them too.
+        If Len(ZK.MenuString) / 2 Mod 2048 = 0 Then '因为写的时候不是2k的整数倍的时候先擦除包括这个2k的段，所以要要加1
+            If Not ReadWriteZiKu(0, 9, &H8038000, 0, "0") Then  '解锁
                 WorkNum = 0
                 Exit Sub
             End If
+            For i = 0 To j - 1
+                If Not ReadWriteZiKu(0, 9, &H8038000 + i * 2048, 1, "0") Then  '擦除
+                    WorkNum = 0
+                    Exit Sub
+                End If
+            Next i
         Else
-            '先安全，后功能
-            j = Len(ZK.MenuString) / 2 / 2048
-            ' Same page rule as above, with j in place of K.
-            If Len(ZK.MenuString) / 2 Mod 2048 = 0 Then '因为写的时候不是2k的整数倍的时候先擦除包括这个2k的段，所以要要加1
-                If Not ReadWriteZiKu(0, 9, &H8038000, 0, "0") Then  '解锁
-                    WorkNum = 0
-                    Exit Sub
-                End If
-                For i = 0 To j - 1
-                    If Not ReadWriteZiKu(0, 9, &H8038000 + i * 2048, 1, "0") Then  '擦除
-                        WorkNum = 0
-                        Exit Sub
-                    End If
-                Next i
-            Else
-                If Not ReadWriteZiKu(0, 9, &H8038000, 0, "0") Then  '解锁
-                    WorkNum = 0
-                    Exit Sub
-                End If
-                For K = 0 To j - 1 '只要不是2k的整数倍，必须擦除最后1个
-                    If Not ReadWriteZiKu(0, 9, &H8038000 + K * 2048, 1, "0") Then  '擦除
-                        WorkNum = 0
-                        Exit Sub
-                    End If
-                Next K
-                If Not ReadWriteZiKu(0, 9, &H8038000 + (j - 0) * 2048, 1, "0") Then  '擦除
-                    WorkNum = 0
-                    Exit Sub
-                End If
-            End If
-
-
-            If Not ReadWriteZiKu(0, 10, &H8038000, Len(ZK.MenuString) / 2, ZK.MenuString) Then  '写入
-                MsgBox(Common_881.Info(ParaSet_881.info_Text.写入数据失败))
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff@@@@@@@@@@@@@@@@@@@@@@@@").ToString + "WriteFlashString写入数据失败")
+            If Not ReadWriteZiKu(0, 9, &H8038000, 0, "0") Then  '解锁
                 WorkNum = 0
                 Exit Sub
             End If
-            ZK.ByteNum = ""
+            For K = 0 To j - 1 '只要不是2k的整数倍，必须擦除最后1个
+                If Not ReadWriteZiKu(0, 9, &H8038000 + K * 2048, 1, "0") Then  '擦除
+                    WorkNum = 0
+                    Exit Sub
+                End If
+            Next K
+            If Not ReadWriteZiKu(0, 9, &H8038000 + (j - 0) * 2048, 1, "0") Then  '擦除
+                WorkNum = 0
+                Exit Sub
+            End If
         End If
+
+
+        If Not ReadWriteZiKu(0, 10, &H8038000, Len(ZK.MenuString) / 2, ZK.MenuString) Then  '写入
+            MsgBox(Common_881.Info(ParaSet_881.info_Text.写入数据失败))
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff@@@@@@@@@@@@@@@@@@@@@@@@").ToString + "WriteFlashString写入数据失败")
+            WorkNum = 0
+            Exit Sub
+        End If
+        ZK.ByteNum = ""
     End Sub
 
     'YSRH860系列的控制器保留30个字节，前20个字节作为描述1，后20个字节作为描述2
     Sub Config_string_Conversion_A() '写描述1
         ' WriteZiKu runs first with LabelStr True, only to register new characters.
         ' string_Conversion_A then packs each description into ten registers, 15 to 24 and 25 to
-        ' 34. On version 19 and later, a character not yet registered would be stored as two
-        ' spaces.
+        ' 34.
         WriteZiKu(Define_881.Config_string.控制器描述1, True)
         string_Conversion_A(Define_881.Config_string.控制器描述1, Define_881.BigConfig_3400, 15)
         WriteZiKu(Define_881.Config_string.控制器描述2, True)
@@ -381,20 +333,13 @@ Module Mod_RWWord
         Dim ReadHZResult As String
         Dim Currentchar As String
         Dim ParaDlistrLen As Integer
-        Dim ConfigLenNum As Integer '配置文件一个变量的长度
-        Dim PreviousByte As Integer '前面已占用的字节数
         Dim i As Integer
         Dim DebugNum As Integer
-        If ContrMonitorSofVersionNum >= 19 Then
-            ReadHZResult = ""
-            PreviousByte = 0
-            ' Length is counted in bytes of Encoding.Default, the system ANSI code page.
-            ParaDlistrLen = Text.Encoding.Default.GetBytes(DataGridstr).Length '按字节，1汉字2字节
+        ReadHZResult = ""
+        If Len(DataGridstr) > 0 Then
+            ParaDlistrLen = Text.Encoding.Default.GetBytes(DataGridstr).Length
+            debugPrint("字符长度是" + CStr(ParaDlistrLen), False)
             If ParaDlistrLen > 20 Then
-                ' Cuts to the longest prefix that fits in 20 bytes, trying from 10 characters up.
-                ' Example: 12 two-byte characters (24 bytes) keep 10. "a" plus 11 two-byte
-                ' characters reach 21 bytes at 11 characters, so 10 characters (19 bytes) are
-                ' kept.
                 For i = 10 To 20
                     ParaDlistrLen = Text.Encoding.Default.GetBytes(Microsoft.VisualBasic.Left(DataGridstr, i)).Length
                     If ParaDlistrLen = 20 Then
@@ -407,127 +352,48 @@ Module Mod_RWWord
                 Next
             Else
                 If LabelStr = False Then
-                    ' Text is padded to 20 bytes only when it is not a label.
                     For i = ParaDlistrLen To 19 '不足20字节的用空格补齐
                         DataGridstr = DataGridstr & " "
                     Next i
                 End If
             End If
-            If Len(DataGridstr) > 0 Then
-                DebugNum = 1
-                ' Walks 20 byte slots. Past the end of the text each slot gets a space.
-                For ConfigLenNum = 1 To 20
-                    If Len(DataGridstr) < DebugNum Then
-                        Currentchar = " "
-                    Else
-                        Currentchar = Mid(DataGridstr, DebugNum, 1)
-                        DebugNum = DebugNum + 1
-                    End If
-                    If Asc(Currentchar) < 0 Or AscW(Currentchar) >= 128 Then '一个字
+            For DebugNum = 1 To Len(DataGridstr) '一次循环只有1个字符
+                Currentchar = Mid(DataGridstr, DebugNum, 1)
+                If Asc(Currentchar) < 0 Or AscW(Currentchar) >= 128 Then
+                    If Asc(Currentchar) = &H80 Or AscW(Currentchar) < &HF7 Then
                         '有可能是由于128当负数解析
-                        If Asc(Currentchar) = &H80 Or AscW(Currentchar) < &HF0 Then
-                            PreviousByte = PreviousByte + 1
-                        Else
-
-                            ' Changing the For variable makes a wide character take two of the 20
-                            ' slots, matching the four hex digits it adds to MenuString.
-                            ConfigLenNum = ConfigLenNum + 1
-                            If PreviousByte = 21 Then '奇数，最后1个字节用空格
-                                Currentchar = " "
-                                PreviousByte = PreviousByte + 1
-                            Else
-                                PreviousByte = PreviousByte + 2
-                                If InStr(NewReadWriteFont.CommonStr, Currentchar, vbBinaryCompare) = 0 And InStr(NewReadWriteFont.AddFontStr, Currentchar, vbBinaryCompare) = 0 Then '即不是标准字符，也不是已扩展的字符，写字库
-                                    NewReadWriteFont.AddFontStr = NewReadWriteFont.AddFontStr + Currentchar
-                                    ' Adding 65536 forces five hex digits, so Mid keeps four with
-                                    ' leading zeros. Example: &HF1 -> "100F1" -> "00F1".
-                                    NewReadWriteFont.AddFontUcode += Mid(Hex(AscW(Currentchar) + 65536), 2, 4) '4位不够补0
-                                    ZK.ByteNum += Currentchar
-                                End If
-                                ZK.WriteNewChinese = True
-                            End If
+                    Else
+                        ' vbTextCompare decides duplicates, so characters that compare equal
+                        ' as text share one StrWord entry.
+                        If InStr(ZK.StrWord, Currentchar, vbTextCompare) = 0 Then
+                            ZK.StrWord = ZK.StrWord & Currentchar
+                            ZK.WriteNewChinese = True
                         End If
-                    Else '一个英文字符
-                        PreviousByte = PreviousByte + 1
-                    End If
-
-                    '##########################################################################################################################
-                    If LabelStr = False Then
-                        If InStr(NewReadWriteFont.CommonStr, Currentchar, vbBinaryCompare) > 0 Then
-                            ' Standard characters are coded from &HFA00 (64000) and added
-                            ' characters from &HF000 (61440), by 1-based position. Example: the
-                            ' third CommonStr character gives &HFA02, the first AddFontStr
-                            ' character &HF000.
-                            ZK.MenuString = ZK.MenuString & Hex(InStr(NewReadWriteFont.CommonStr, Currentchar, vbBinaryCompare) + 64000 - 1)
-                        ElseIf InStr(NewReadWriteFont.AddFontStr, Currentchar, vbBinaryCompare) > 0 Then
-                            ZK.MenuString = ZK.MenuString & Hex(InStr(NewReadWriteFont.AddFontStr, Currentchar, vbBinaryCompare) + 61440 - 1)
-                        Else
-                            ZK.MenuString = ZK.MenuString & Hex(Asc(Currentchar))
-                        End If
-                    End If
-                Next
-            End If
-        Else
-            ReadHZResult = ""
-            If Len(DataGridstr) > 0 Then
-                ParaDlistrLen = Text.Encoding.Default.GetBytes(DataGridstr).Length
-                debugPrint("字符长度是" + CStr(ParaDlistrLen), False)
-                If ParaDlistrLen > 20 Then
-                    For i = 10 To 20
-                        ParaDlistrLen = Text.Encoding.Default.GetBytes(Microsoft.VisualBasic.Left(DataGridstr, i)).Length
-                        If ParaDlistrLen = 20 Then
-                            DataGridstr = Microsoft.VisualBasic.Left(DataGridstr, i)
-                            Exit For
-                        ElseIf ParaDlistrLen > 20 Then
-                            DataGridstr = Microsoft.VisualBasic.Left(DataGridstr, i - 1) '不超过20字节
-                            Exit For
-                        End If
-                    Next
-                Else
-                    If LabelStr = False Then
-                        For i = ParaDlistrLen To 19 '不足20字节的用空格补齐
-                            DataGridstr = DataGridstr & " "
-                        Next i
                     End If
                 End If
-                For DebugNum = 1 To Len(DataGridstr) '一次循环只有1个字符
-                    Currentchar = Mid(DataGridstr, DebugNum, 1)
-                    If Asc(Currentchar) < 0 Or AscW(Currentchar) >= 128 Then
-                        If Asc(Currentchar) = &H80 Or AscW(Currentchar) < &HF7 Then
-                            '有可能是由于128当负数解析
-                        Else
-                            ' vbTextCompare decides duplicates, so characters that compare equal
-                            ' as text share one StrWord entry.
-                            If InStr(ZK.StrWord, Currentchar, vbTextCompare) = 0 Then
-                                ZK.StrWord = ZK.StrWord & Currentchar
-                                ZK.WriteNewChinese = True
-                            End If
-                        End If
-                    End If
 
-                    If LabelStr = False Then '标签不能用汉字在文本中显示
-                        If InStr(ZK.StrWord, Currentchar, vbTextCompare) > 0 Then
-                            '如果找不到string2返回 0。如果找到string2，InStr返回string2在string1中的位置。
-                            ReadHZResult = ReadHZResult & Hex(InStr(ZK.StrWord, Currentchar, vbTextCompare) + 64000 - 1)
-                        Else
-                            ReadHZResult = ReadHZResult & Microsoft.VisualBasic.Right("0" & Hex$(Asc(Currentchar)), 2) ' hex 左边补0
-                        End If
+                If LabelStr = False Then '标签不能用汉字在文本中显示
+                    If InStr(ZK.StrWord, Currentchar, vbTextCompare) > 0 Then
+                        '如果找不到string2返回 0。如果找到string2，InStr返回string2在string1中的位置。
+                        ReadHZResult = ReadHZResult & Hex(InStr(ZK.StrWord, Currentchar, vbTextCompare) + 64000 - 1)
+                    Else
+                        ReadHZResult = ReadHZResult & Microsoft.VisualBasic.Right("0" & Hex$(Asc(Currentchar)), 2) ' hex 左边补0
                     End If
-                Next
-            Else '当读取字符串为空的时候用空格填充
-                If LabelStr = False Then
-                    ' Empty non-label text becomes 20 spaces (&H20).
-                    For DebugNum = 1 To 20
-                        ReadHZResult = ReadHZResult & "20"
-                    Next
                 End If
-            End If
+            Next
+        Else '当读取字符串为空的时候用空格填充
             If LabelStr = False Then
-                ' 40 hex characters = 20 bytes, the register space of one description.
-                If ReadHZResult.Length > 40 Then ReadHZResult = Microsoft.VisualBasic.Left(ReadHZResult, 40)
-                debugPrint(ReadHZResult)
-                ZK.MenuString = ZK.MenuString & ReadHZResult
+                ' Empty non-label text becomes 20 spaces (&H20).
+                For DebugNum = 1 To 20
+                    ReadHZResult = ReadHZResult & "20"
+                Next
             End If
+        End If
+        If LabelStr = False Then
+            ' 40 hex characters = 20 bytes, the register space of one description.
+            If ReadHZResult.Length > 40 Then ReadHZResult = Microsoft.VisualBasic.Left(ReadHZResult, 40)
+            debugPrint(ReadHZResult)
+            ZK.MenuString = ZK.MenuString & ReadHZResult
         End If
     End Sub
     '40位16进制字符转为20字节16进制内容，自动补空格
@@ -538,97 +404,41 @@ Module Mod_RWWord
         Dim CharStr As String
         Dim i As Integer
         Dim j As Integer
-        If ContrMonitorSofVersionNum >= 19 Then
-            UcodeString = ""
-            If Len(inString) > 0 Then
-                Dim Mylist As List(Of Byte)
-                Mylist = New List(Of Byte)
-                For i = 1 To Len(inString)
-                    CharStr = Mid(inString, i, 1)
-                    ' Each character becomes one byte, or two bytes high first for a wide
-                    ' character: &HFA00 + index for CommonStr, &HF000 + index for AddFontStr, and
-                    ' two spaces if it is in neither.
-                    If AscW(CharStr) >= &HFA Or Asc(CharStr) < 0 Then
-                        Charnum = InStr(NewReadWriteFont.CommonStr, CharStr, vbBinaryCompare)
-                        If Charnum > 0 Then '标准
-                            UcodeString = CStr(64000 + Charnum - 1)
-                            Mylist.Add(CLng(UcodeString) >> 8)
-                            Mylist.Add(CLng(UcodeString) And &HFF)
-                        Else
-                            Charnum = InStr(NewReadWriteFont.AddFontStr, CharStr, vbBinaryCompare)
-                            If Charnum > 0 Then
-                                UcodeString = CStr(61440 + Charnum - 1)
-                                Mylist.Add(CLng(UcodeString) >> 8)
-                                Mylist.Add(CLng(UcodeString) And &HFF)
-                            Else
-                                Mylist.Add(32)
-                                Mylist.Add(32)
-                            End If
-                        End If
+        UcodeString = ""
+        If Len(inString) > 0 Then
+            For i = 1 To Len(inString) '按照显示的从左到右的顺序得到16进制数值，不足2位补0
+                CharStr = Mid(inString, i, 1)
+                If AscW(CharStr) >= &HFA Or Asc(CharStr) < 0 Then
+                    ' Here an unknown wide character is appended to StrWord and
+                    ' WriteNewChinese is set, so encoding also grows the table.
+                    Charnum = InStr(ZK.StrWord, CharStr, vbTextCompare) '如果已经有了，直接从字库中获取顺序号，不用再写
+                    If Charnum > 0 Then
+                        UcodeString = UcodeString & Hex(64000 + Charnum - 1)
                     Else
-                        Mylist.Add(Asc(CharStr))
+                        '写字库，每个字符的点阵都固定写入
+                        ZK.StrWord = ZK.StrWord + CharStr
+                        Charnum = InStr(ZK.StrWord, CharStr, vbTextCompare)
+                        UcodeString = UcodeString & Hex(64000 + Charnum - 1)
+                        ZK.WriteNewChinese = True
                     End If
-                Next
-                If Mylist.Count = 0 Then
-                    For j = 0 To 9
-                        config.ConfigList(N + j).IndataValue = &H2020 '填充为空格
-                    Next
                 Else
-                    If Mylist.Count < 20 Then
-                        For j = Mylist.Count To 19
-                            Mylist.Add(32)
-                        Next
-                    End If
-                    For j = 0 To 9 '往控制器的只有10个字，超过的不设置
-                        ' Two bytes go into each register, the first byte in the low half.
-                        ' Example: "AB" gives &H42 * 256 + &H41 = &H4241. Bytes past 20 are
-                        ' dropped, and a wide code may straddle two registers.
-                        config.ConfigList(N + j).IndataValue = Mylist((2 * j)) + Mylist(2 * j + 1) * 256
-                    Next
+                    UcodeString = UcodeString + Microsoft.VisualBasic.Right("0" + Hex$(Asc(CharStr)), 2)
                 End If
-            Else
-                For j = 0 To 9   '空白的用空格填充
-                    config.ConfigList(N + j).IndataValue = &H2020
+            Next
+            If Len(UcodeString) / 2 < 20 Then '凑齐20个字节，10个位置
+                For i = (Len(UcodeString) / 2 + 1) To 20 '最小是1
+                    UcodeString = UcodeString & "20"
                 Next
             End If
+            For i = 0 To 9 '往控制器的只有10个字，超过的不设置  一个数是2字节
+                ' Same register layout: the second hex byte of each four-digit group becomes
+                ' the high half. Padding to 40 hex digits above keeps every Mid in range.
+                config.ConfigList(N + i).IndataValue = Val("&H" + Mid(UcodeString, i * 4 + 1 + 2, 2)) * 256 + Val("&H" + Mid(UcodeString, i * 4 + 1, 2))
+            Next
         Else
-
-            UcodeString = ""
-            If Len(inString) > 0 Then
-                For i = 1 To Len(inString) '按照显示的从左到右的顺序得到16进制数值，不足2位补0
-                    CharStr = Mid(inString, i, 1)
-                    If AscW(CharStr) >= &HFA Or Asc(CharStr) < 0 Then
-                        ' Here an unknown wide character is appended to StrWord and
-                        ' WriteNewChinese is set, so encoding also grows the table.
-                        Charnum = InStr(ZK.StrWord, CharStr, vbTextCompare) '如果已经有了，直接从字库中获取顺序号，不用再写
-                        If Charnum > 0 Then
-                            UcodeString = UcodeString & Hex(64000 + Charnum - 1)
-                        Else
-                            '写字库，每个字符的点阵都固定写入
-                            ZK.StrWord = ZK.StrWord + CharStr
-                            Charnum = InStr(ZK.StrWord, CharStr, vbTextCompare)
-                            UcodeString = UcodeString & Hex(64000 + Charnum - 1)
-                            ZK.WriteNewChinese = True
-                        End If
-                    Else
-                        UcodeString = UcodeString + Microsoft.VisualBasic.Right("0" + Hex$(Asc(CharStr)), 2)
-                    End If
-                Next
-                If Len(UcodeString) / 2 < 20 Then '凑齐20个字节，10个位置
-                    For i = (Len(UcodeString) / 2 + 1) To 20 '最小是1
-                        UcodeString = UcodeString & "20"
-                    Next
-                End If
-                For i = 0 To 9 '往控制器的只有10个字，超过的不设置  一个数是2字节
-                    ' Same register layout: the second hex byte of each four-digit group becomes
-                    ' the high half. Padding to 40 hex digits above keeps every Mid in range.
-                    config.ConfigList(N + i).IndataValue = Val("&H" + Mid(UcodeString, i * 4 + 1 + 2, 2)) * 256 + Val("&H" + Mid(UcodeString, i * 4 + 1, 2))
-                Next
-            Else
-                For i = 0 To 9   '空白的用空格填充
-                    config.ConfigList(N + i).IndataValue = &H2020
-                Next
-            End If
+            For i = 0 To 9   '空白的用空格填充
+                config.ConfigList(N + i).IndataValue = &H2020
+            Next
         End If
     End Sub
     Sub Config_string_Conversion_B()
@@ -636,113 +446,36 @@ Module Mod_RWWord
         Define_881.Config_string.控制器描述2 = string_Conversion_B(Define_881.BigConfig_3400, 25)
     End Sub
     ''' <summary>
-    ''' Reverses string_Conversion_A, but reads ModValue rather than IndataValue.
+    ''' Reverses string_Conversion_A.
     ''' </summary>
     Function string_Conversion_B(ByRef config As BigConfig, N As Int16) As String '从配置文件反解成字符串
-        Dim CharNum As Byte
-        Dim Temp1 As UInt16
-        Dim Temp2 As UInt16
-        Dim i As UInt16
-        Dim Uc As UInt16
-        Dim Indata As String
-        If ContrMonitorSofVersionNum >= 19 Then
-            CharNum = 0
-            Temp1 = 0
-            Temp2 = 0
-            Uc = 0
-            Indata = ""
-            For CharNum = 0 To 9
-                Uc = config.ConfigList(N + CharNum).ModValue
-                ' Swaps the halves so the first stored byte becomes the high byte. Example: &H4241
-                ' -> &H4142, giving "A" then "B".
-                Temp1 = ((Uc And 255) * 256 + (Uc >> 8))
-                If Temp2 = 0 Then
-                    If (Temp1 >= &HF000) Then
-                        If Temp1 >= &HFA00 Then
-                            Uc = ((Temp1 >> 8) - &HFA) * 256 + (Temp1 And 255)
-                            If (Uc >= Len(NewReadWriteFont.CommonStr)) Then '超出标准字符范围
-                                ' An index past the table yields two spaces.
-                                Indata = Indata + "  "
-                            Else
-                                Indata = Indata + Mid(NewReadWriteFont.CommonStr, Uc + 1, 1)
-                            End If
-                        Else
-                            Uc = ((Temp1 >> 8) - &HF0) * 256 + (Temp1 And 255)
-                            If (Uc >= Len(NewReadWriteFont.AddFontStr)) Then '超出扩展字符范围
-                                Indata = Indata + "  "
-                            Else
-                                Indata = Indata + Mid(NewReadWriteFont.AddFontStr, Uc + 1, 1)
-                            End If
-                        End If
-                    Else
-                        Indata = Indata + (Microsoft.VisualBasic.Chr(Temp1 >> 8))
-                        ' A second byte of &HF0 or more is the first byte of a code that continues
-                        ' in the next register. Temp2 carries it over.
-                        If ((Temp1 And 255) >= &HF0) Then
-                            Temp2 = Temp1 And 255
-                        Else
-                            Indata = Indata + (Microsoft.VisualBasic.Chr(Temp1 And 255))
-                            Temp2 = 0
-                        End If
-                    End If
+        ' The layout needs StrWord to resolve codes, so "***" is returned when it is empty.
+        If ZK.StrWord = "" Then Return "***"
+        Dim Readstr() As Byte
+        ReDim Readstr(19)
+        Dim TempN As Integer
+        For TempN = 0 To 9
+            Readstr(TempN * 2) = config.ConfigList(N + TempN).IndataValue And 255
+            Readstr(TempN * 2 + 1) = config.ConfigList(N + TempN).IndataValue >> 8
+        Next
+        Dim Con_str As String = ""
+        Dim Con_Num As Integer
+        For TempN = 0 To 19
+            If Readstr(TempN) >= &HFA Then
+                ' A byte of &HFA or more starts a two-byte position into StrWord, and the loop
+                ' skips its second byte.
+                Con_Num = ((Readstr(TempN) - &HFA) * 256 + Readstr(TempN + 1)) + 1  '得到字符串的位置
+                If Con_Num <= Len(ZK.StrWord) Then
+                    Con_str = Con_str + Mid(ZK.StrWord, Con_Num, 1)
                 Else
-                    If Temp2 >= &HFA Then
-                        ' Example: Temp2 = &HFA and a next first byte of &H02 give index 2, the
-                        ' third CommonStr character.
-                        Uc = (Temp2 - &HFA) * 256 + (Temp1 >> 8)
-                        If (Uc >= Len(NewReadWriteFont.CommonStr)) Then '超出标准字符范围
-                            Indata = Indata + "  "
-                        Else
-                            Indata = Indata + Mid(NewReadWriteFont.CommonStr, Uc + 1, 1)
-                        End If
-                    Else
-                        Uc = (Temp2 - &HF0) * 256 + (Temp1 >> 8) '扩展字符
-                        If (Uc >= Len(NewReadWriteFont.AddFontStr)) Then '超出扩展字符范围
-                            Indata = Indata + "  "
-                        Else
-                            Indata = Indata + Mid(NewReadWriteFont.AddFontStr, Uc + 1, 1)
-                        End If
-                    End If
-                    If ((Temp1 And 255) >= &HF0) Then
-                        Temp2 = Temp1 And 255
-                    Else
-                        Indata = Indata + (Microsoft.VisualBasic.Chr(Temp1 And 255))
-                        Temp2 = 0
-                    End If
+                    Con_str = Con_str + " "
                 End If
-            Next
-            ' Trim removes the padding spaces at both ends.
-            Return Trim(Indata)
-        Else
-            ' The older layout needs StrWord to resolve codes, so "***" is returned when it is
-            ' empty.
-            If ZK.StrWord = "" Then Return "***"
-            Dim Readstr() As Byte
-            ReDim Readstr(19)
-            Dim TempN As Integer
-            For TempN = 0 To 9
-                Readstr(TempN * 2) = config.ConfigList(N + TempN).IndataValue And 255
-                Readstr(TempN * 2 + 1) = config.ConfigList(N + TempN).IndataValue >> 8
-            Next
-            Dim Con_str As String = ""
-            Dim Con_Num As Integer
-            For TempN = 0 To 19
-                If Readstr(TempN) >= &HFA Then
-                    ' A byte of &HFA or more starts a two-byte position into StrWord, and the loop
-                    ' skips its second byte.
-                    Con_Num = ((Readstr(TempN) - &HFA) * 256 + Readstr(TempN + 1)) + 1  '得到字符串的位置
-                    If Con_Num <= Len(ZK.StrWord) Then
-                        Con_str = Con_str + Mid(ZK.StrWord, Con_Num, 1)
-                    Else
-                        Con_str = Con_str + " "
-                    End If
-                    TempN = TempN + 1
-                Else
-                    Con_str = Con_str + CStr(Chr(Readstr(TempN)))
-                End If
-            Next
-            Return Trim(Con_str)
-        End If
+                TempN = TempN + 1
+            Else
+                Con_str = Con_str + CStr(Chr(Readstr(TempN)))
+            End If
+        Next
+        Return Trim(Con_str)
     End Function
     '通信 返回False是校验失败或没有回数据
     Function ReadWriteZiKu(Addr As Byte, FunNum As Byte, StartAddr As UInt64, ByteLen As Integer, Optional ByVal ByteStr As String = "0") As Boolean

@@ -387,4 +387,37 @@ Public Class Hat881Tests
             Assert.Equal({4500, 4593, 4686}, Frames(peer, 3).Select(AddressOf AddrOf_).ToArray())
         End Using
     End Sub
+
+    ''' <summary>
+    ''' 固件 30：描述中有字库已有的字（中）和新字（发），字库只重写一次，重新读字库和配置后原样读回
+    ''' </summary>
+    <Fact>
+    Public Sub Description_WithANewCharacter_IsWrittenOnceAndReadBack()
+        Ui.Init()
+        Using link As New StandInLink("HAT881", usb:=True)
+            Common.ContrMonitorSofVersionNum = 30
+            Common.OperatePower = 1
+            ZK.StrWord = ""
+            Common.WorkNum = 1
+            Common.ComCmd.RConfig = True
+            Assert.True(Cycle(Function() Not Common.ComCmd.RConfig))
+            Define_881.Config_string.控制器描述1 = "Gen 中发"
+            Common.ComCmd.WConfig = True
+            Assert.True(Cycle(Function() Not Common.ComCmd.WConfig))
+            ZK.StrWord = ""
+            Define_881.Config_string.控制器描述1 = ""
+            Common.ComCmd.RConfig = True
+            Assert.True(Cycle(Function() Not Common.ComCmd.RConfig))
+            Common.ContrMonitorSofVersionNum = 0
+            Assert.Equal("Gen 中发", Define_881.Config_string.控制器描述1)
+        End Using
+    End Sub
+
+    Private Shared Function Cycle(ByVal done As Func(Of Boolean)) As Boolean
+        For i = 1 To 300
+            If done() Then Return True
+            Ui.Model.Main_Cycle()
+        Next
+        Return False
+    End Function
 End Class

@@ -4,7 +4,8 @@
 ' 5 coil writes (remote commands at 15000+) and 1 coil reads, and the flash frames of the font
 ' and picture writes (9 clear/lock, 10 write, 11 read). Requests come on stdin and replies go to
 ' stdout; socat links stdin/stdout to a pseudo-terminal where the program opens its serial port.
-' Flash frames are answered in the form the model's code reads (see FlashForm).
+' Flash frames are answered in the form the model's code reads (see FlashForm); the font code
+' tables the program writes are kept where its code reads them back (see KeepCode and Case 6).
 ' With --usb each frame travels in a 256-byte report (byte 0 the frame length), as USB_HID sends.
 ' Usage: mono ControllerStandIn.exe MODEL [--usb] [--fw N]
 Imports System.IO
@@ -50,8 +51,9 @@ Public Module StandIn
     ''' <summary>
     ''' The words the program reads at start: module info at 9900 (word 16 the model code, word 5
     ''' the firmware), live data at 1000, the font table at 20000 (fixed count, added count 0,
-    ''' capacity, codes) and at 14000 (count, codes; firmware ≥ 27 of HAT820/HAT880), and the
-    ''' module block's description words as spaces, as the program writes a blank description.
+    ''' capacity, codes) and at 14000 / 15000 (count, codes; HAT820/HAT880 from firmware 27,
+    ''' HAT860/HAT860S from 19), and the module block's description words as spaces, as the
+    ''' program writes a blank description.
     ''' </summary>
     Public Sub Init(ByVal model As String)
         Dim code As UShort = 0
@@ -67,9 +69,11 @@ Public Module StandIn
         Regs(20003) = 100
         Regs(20004) = &H4E2D
         Regs(20005) = &H6587
-        Regs(14000) = 2
-        Regs(14001) = &H4E2D
-        Regs(14002) = &H6587
+        For Each t In {14000, 15000}
+            Regs(t) = 2
+            Regs(t + 1) = &H4E2D
+            Regs(t + 2) = &H6587
+        Next
         ' description 1 and 2, ten words each, where each model's string_Conversion_B reads them
         Dim desc As Integer = If(code >= 100 And code <= 121, 3410, If(code = 130 Or code = 131, 3414, 3415))
         For k = 0 To 19
@@ -89,17 +93,39 @@ Public Module StandIn
 
     ''' <summary>
     ''' The reply form the model's code reads for a flash frame at this address: the PLC area of
-    ''' HAT835/HAT835S, the new form at firmware ≥ 19 for pictures, for the language strings of
-    ''' HAT860/HAT860S/HAT860-S01/HAT881 and (firmware ≥ 27) the added font of HAT820/HAT880.
+    ''' HAT835/HAT835S, the new form at firmware ≥ 19 for pictures, for the language strings and
+    ''' the added font of HAT860/HAT860S, and (firmware ≥ 27) for the added font of HAT820/HAT880.
     ''' </summary>
     Public Function FlashForm(ByVal fa As Long) As Reply
         If (Model = "HAT835" Or Model = "HAT835S") And fa >= &H8042000 And fa < &H8046000 Then Return Reply.PLC
         If Firmware < 19 Then Return Reply.OldForm
         If fa >= &H8040000 And fa < &H8041000 Then Return Reply.NewForm
-        If {"HAT860", "HAT860S", "HAT860-S01", "HAT881"}.Contains(Model) And fa >= &H8038000 And fa < &H803C000 Then Return Reply.NewForm
-        If {"HAT820", "HAT820S", "HAT880", "HAT880S"}.Contains(Model) And Firmware >= 27 And ((fa >= &H803C800 And fa < &H803E800) Or fa < &H10000) Then Return Reply.NewForm
+        If {"HAT860", "HAT860S"}.Contains(Model) And fa >= &H8038000 And fa < &H803C000 Then Return Reply.NewForm
+        If ({"HAT860", "HAT860S"}.Contains(Model) Or ({"HAT820", "HAT820S", "HAT880", "HAT880S"}.Contains(Model) And Firmware >= 27)) And ((fa >= &H803C800 And fa < &H803E800) Or fa < &H10000) Then Return Reply.NewForm
         Return Reply.OldForm
     End Function
+
+    ''' <summary>
+    ''' A byte of a font code table the program writes as flash, kept in the registers where the
+    ''' model's code reads the table back from 20004: the old table at &amp;H803C000 (codes low
+    ''' byte first), and the added codes of the new form at 20008.. (high byte first, 20000 + 2n
+    ''' being register 20000 + n).
+    ''' </summary>
+    Private Sub KeepCode(ByVal fa As Long, ByVal b As Byte)
+        Dim r As Integer, high As Boolean
+        If fa >= &H803C000 And fa < &H803C800 Then
+            r = CInt(20004 + (fa - &H803C000) \ 2)
+            high = fa Mod 2 = 1
+        ElseIf fa >= 20008 And fa < &H10000 Then
+            r = CInt(20000 + (fa - 20000) \ 2)
+            high = fa Mod 2 = 0
+        Else
+            Exit Sub
+        End If
+        Dim v As UShort = 0
+        Regs.TryGetValue(r, v)
+        Regs(r) = If(high, CUShort((v And &HFF) Or (CInt(b) << 8)), CUShort((v And &HFF00) Or b))
+    End Sub
 
     Private Function ReadExact(ByVal s As Stream, ByVal n As Integer) As Byte()
         Dim buf(n - 1) As Byte, got As Integer = 0
@@ -202,7 +228,13 @@ Public Module StandIn
                 Coils(addr) = (cnt = &HFF00)
                 body.AddRange(req.Skip(2).Take(4))
             Case 6
-                Regs(addr) = CUShort(cnt)
+                If {"HAT828", "HMAT821", "HMAT821S"}.Contains(Model) And (addr = 20001 Or (addr >= 20004 And addr < 20004 + Regs(20003))) Then
+                    ' these models' device appends the codes written from 20004 after its fixed
+                    ' characters, and counts them with the fixed ones at 20001
+                    If addr = 20001 Then Regs(addr) = CUShort(Regs(20000) + cnt) Else Regs(addr + Regs(20000)) = CUShort(cnt)
+                Else
+                    Regs(addr) = CUShort(cnt)
+                End If
                 body.AddRange(req.Skip(2).Take(4))
             Case 16
                 For k = 0 To cnt - 1
@@ -214,6 +246,7 @@ Public Module StandIn
                 If fn = 10 Then
                     For k = 0 To req(6) - 1
                         Flash(fa + k) = req(7 + k)
+                        KeepCode(fa + k, req(7 + k))
                     Next
                 ElseIf req(7) = 1 Then
                     Flash.Clear()
