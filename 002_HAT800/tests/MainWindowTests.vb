@@ -82,6 +82,19 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    ''' <summary>.ci/run makes CUPS's PDF printer the default printer.</summary>
+    <Fact>
+    Public Sub Print_OnAnOpenScreen_SendsOneJobToTheDefaultPrinter()
+        Dim jobs As Func(Of String()) = Function() Process.Start(New ProcessStartInfo("lpstat", "-W all -o") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd().Split(vbLf).Select(Function(l) l.Split(" "c)(0)).ToArray()
+        Dim before = jobs()
+        RatedVoltRow()
+        Using d As New Dialogs(DialogResult.OK)
+            Main.打印PToolStripMenuItem.PerformClick()
+            Assert.Contains(Info(Parameter.info_Text.打印完毕), d.Messages)
+        End Using
+        Assert.Single(jobs().Except(before))
+    End Sub
+
     <Fact>
     Public Sub Write_WithoutPermission_IsRefused()
         Common.OperatePower = 0
