@@ -359,25 +359,25 @@ Partial Public Class FrmMain
             Exit Sub
         End If
         Try
-            Dim bmp As New Bitmap(fr.ClientSize.Width, fr.ClientSize.Height)
-            Dim g As Graphics = Graphics.FromImage(bmp)
-            g.Clear(fr.BackColor)
-            ' Mono 的 DrawToBitmap 只画控件自身，不画子控件：逐个子控件画好，放在它在画面中的位置
-            Dim draw As Action(Of Control) = Nothing
-            draw = Sub(c)
-                       For Each k As Control In c.Controls
-                           If Not k.Visible OrElse k.Width = 0 OrElse k.Height = 0 Then Continue For
-                           Using b As New Bitmap(k.Width, k.Height)
-                               k.DrawToBitmap(b, New Rectangle(0, 0, k.Width, k.Height))
-                               g.DrawImage(b, fr.PointToClient(c.PointToScreen(k.Location)))
-                           End Using
-                           draw(k)
-                       Next
-                   End Sub
-            draw(fr)
-            Using doc As New Drawing.Printing.PrintDocument
-                AddHandler doc.PrintPage, Sub(s, pe) pe.Graphics.DrawImage(bmp, pe.MarginBounds.X, pe.MarginBounds.Y, pe.MarginBounds.Width, pe.MarginBounds.Width * bmp.Height \ bmp.Width)
-                doc.Print()
+            Using bmp As New Bitmap(fr.ClientSize.Width, fr.ClientSize.Height), g As Graphics = Graphics.FromImage(bmp)
+                g.Clear(fr.BackColor)
+                ' Mono 的 DrawToBitmap 只画控件自身，不画子控件：逐个子控件画好，放在它在画面中的位置
+                Dim draw As Action(Of Control) = Nothing
+                draw = Sub(c)
+                           For Each k As Control In c.Controls
+                               If Not k.Visible OrElse k.Width = 0 OrElse k.Height = 0 Then Continue For
+                               Using b As New Bitmap(k.Width, k.Height)
+                                   k.DrawToBitmap(b, New Rectangle(0, 0, k.Width, k.Height))
+                                   g.DrawImage(b, fr.PointToClient(c.PointToScreen(k.Location)))
+                               End Using
+                               draw(k)
+                           Next
+                       End Sub
+                draw(fr)
+                Using doc As New Drawing.Printing.PrintDocument
+                    AddHandler doc.PrintPage, Sub(s, pe) pe.Graphics.DrawImage(bmp, pe.MarginBounds.X, pe.MarginBounds.Y, pe.MarginBounds.Width, pe.MarginBounds.Width * bmp.Height \ bmp.Width)
+                    doc.Print()
+                End Using
             End Using
             MsgBox(Info(Parameter.info_Text.打印完毕), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         Catch ex As Exception
