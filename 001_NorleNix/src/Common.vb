@@ -366,7 +366,8 @@ Public Class Common
         If exceptionFlag And debugException Then
             Debug.Print(msg)
             Try
-                If FileLen(LogExceptFilePath) > 524288 Then
+                LogExceptFilePath = My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData & "\LogException.txt"
+                If File.Exists(LogExceptFilePath) AndAlso FileLen(LogExceptFilePath) > 524288 Then
                     FileCopy(LogExceptFilePath, LogExceptFilePath & Format(Now(), "yyyyMMddHHmmss").ToString & ".txt")
                     File.Create(LogExceptFilePath).Close()
                 End If
