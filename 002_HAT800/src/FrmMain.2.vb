@@ -424,7 +424,7 @@ Partial Public Class FrmMain
 
             Me.TmrAlarm.Start()
         Catch ex As Exception
-            MsgBox("HAT880", MsgBoxStyle.Exclamation, ex.Message)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, "HAT880")
         End Try
     End Sub
 
