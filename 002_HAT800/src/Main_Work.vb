@@ -118,6 +118,7 @@ Module Main_Work
                             Thread.Sleep(50)
                         Else
                             RaiseEvent Ev_MsgboxShow(Info(info_Text.密码错误或无权操作))
+                            WriteModaddr = 0
 
                         End If
                     End If
