@@ -149,7 +149,7 @@ Module Parameter
     ''' </summary>
     Public Str_Day_C() As String = New String(30) {"1号", "2号", "3号", "4号", "5号", "6号", "7号", "8号", "9号", "10号", "11号", "12号", "13号", "14号", "15号", "16号", "17号", "18号", "19号", "20号", "21号", "22号", "23号", "24号", "25号", "26号", "27号", "28号", "29号", "30号", "31号"}
     Public Str_Day_TW() As String = New String(30) {"1號", "2號", "3號", "4號", "5號", "6號", "7號", "8號", "9號", "10號", "11號", "12號", "13號", "14號", "15號", "16號", "17號", "18號", "19號", "20號", "21號", "22號", "23號", "24號", "25號", "26號", "27號", "28號", "29號", "30號", "31號"}
-    Public Str_Day_E() As String = New String(30) {"1st", "2nd", "3rd", "4th", "5th", "6th", "7th", "8th", "9th", "10th", "11th", "12st", "13nd", "14rd", "15th", "16th", "17th", "18th", "19th", "20th", "21st", "22nd", "23rd", "24th", "25th", "26th", "27th", "28th", "29th", "30th", "31st"}
+    Public Str_Day_E() As String = New String(30) {"1st", "2nd", "3rd", "4th", "5th", "6th", "7th", "8th", "9th", "10th", "11th", "12th", "13th", "14th", "15th", "16th", "17th", "18th", "19th", "20th", "21st", "22nd", "23rd", "24th", "25th", "26th", "27th", "28th", "29th", "30th", "31st"}
 
     ''' <summary>
     ''' Index 0 is off load and index 1 is on load.
@@ -343,8 +343,8 @@ Module Parameter
       "44 QS3 Closed Input", "45 QS1 Closed Input", "46 QS2 Closed Input", "47 S1 Genset Start", "48 S2 Genset Start", "49 S1S2S3ATS PowerL1", "50 Reserved", "51 Reserved", _
       "52 S1S2S3ATS Power N", "53 Remote Control", "54 Input 1 Status", "55 Input 2 Status", "56 Input 3 Status", "57 Input 4 Status", "58 Input 5 Status", "59 Input 6 Status", "60 Input 7 Status", "61 Input 8 Status", "62 Reserved", "63 Reserved", "64 S1 Blackout", _
     "65 S1 Over Volt", "66 S1 Under Volt", "67 S1 Over Freq ", "68 S1 Under Freq", "69 S1 Loss Of Phase", "70 S1 PhaseSeqWrong", "71 Reserved", "72 Reserved", "73 S2 Blackout", "74 S2 Over Volt", _
-    "75 S2 Under Volt", "76 S2 Over Freq ", "77 S2 Under Freq", "78 S2 Loss Of Phase", "79 S2 PhaseSeqWrong", "80 Reserved", "81 Reserved", "82 Sync Fail", "83 Sync Waiting", "84 Switching", _
-    "85 Battery UnderVolt", "86 Battery OverVolt", "87 Gen Inhibit Work", "88 SchedulerGenStart", "89 Reserved", "90 QS12 Closed Input", "34 QS12 CloseControl", "35 QS12 Open Control", _
+    "75 S2 Under Volt", "76 S2 Over Freq ", "77 S2 Under Freq", "78 S2 Loss Of Phase", "79 S2 PhaseSeqWrong", "80 Reserved", "81 Reserved", "82 Reserved", "83 Reserved", "84 Switching", _
+    "85 Battery UnderVolt", "86 Battery OverVolt", "87 Gen Inhibit Work", "88 SchedulerGenStart", "89 Reserved", "90 QS12 Closed Input", "91 QS12 CloseControl", "92 QS12 Open Control", _
     "93 Reserved", "94 Reserved", "95 Reserved", "96 Reserved", "97 Reserved", "98 S3 Blackout", "99 S3 Over Volt", "100 S3 Under Volt", "101 S3 Over Freq ", "102 S3 Under Freq", "103 S3 Loss Of Phase", _
     "104 S3 PhaseSeqWrong", "105 Reserved", "106 Reserved", "107 S3 Genset Start", "108 Reserved", "109 Reserved", "110 Reserved", "111 Reserved", "112 Reserved", "113 Reserved"}
 
@@ -821,7 +821,7 @@ Module Parameter
   "Warn", "Error", "The data reads to complete", "The data writes in to complete", "COM Err", "COM OK", "This time operation will from delete all " & vbCrLf & "clearance logs thoroughly in the module, " & vbCrLf & "do you make sure to do like this?", _
     "Character does not exist, please choose other characters!", "The error is too big, can not write!", " Fault Alarm ", " Warn Alarm ", " ELRCTRICAL TRIP ", "About", _
     "The options already exist.", "You make sure config to write in the module? " & vbCrLf & "The not professional personnel pleases not the operation!", "Two input anticoincidence!", "Application is running ", _
-  "Do you make sure to exit the HAT800?", "The password err or no power to operate!", "Save completely!", "Save failure", "Save", "This operation will create new file. Are you sure to do like this?", "Print completely!", "Print fail!", "Read eventlog completely.", "Read eventlog Fail!", "Clear eventlog failed!", "Clear eventlog completely!", "Nothing to save!", "Save eventlog completely!", _
+  "Do you make sure to exit the HAT800?", "The password err or no power to operate!", "Save completely!", "Save failure", "Save", "This operation will create new file. Are you sure to do like this?", "Print fail!", "Print completely!", "Read eventlog completely.", "Read eventlog Fail!", "Clear eventlog failed!", "Clear eventlog completely!", "Nothing to save!", "Save eventlog completely!", _
   "Communication has been connected." & vbCrLf & "Read the configuration or not?", "The GB document doesn't exist,please contact the manufacturer!", "Controller Description", "Please select the suitable model"}
 
     ''' <summary>
