@@ -20,7 +20,7 @@ Partial Public Class frmAdjust
         ' New factor = measured value × current factor ÷ live reading. Example: 230 entered,
         ' JZCSData(5) = 1000 and RealTimeData(21) = 225 give about 1022, which is inside the band,
         ' so it is sent.
-        JZDataBuf(0) = (NumericUpDown9.Value * JZCSData(5)) / RealTimeData(21)
+        JZDataBuf(0) = Math.Min((NumericUpDown9.Value * JZCSData(5)) / RealTimeData(21), 65535)
         ' 1000 is what the restore buttons write, so 700 to 1300 allows a correction of at most
         ' 30% either way. Outside the band nothing is requested, and the technician only gets a
         ' message box.
@@ -46,7 +46,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(11) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = (NumericUpDown21.Value * JZCSData(38)) / RealTimeData(11)
+        JZDataBuf(0) = Math.Min((NumericUpDown21.Value * JZCSData(38)) / RealTimeData(11), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = &H234E
             Err.SetError(NumericUpDown21, "")
@@ -65,7 +65,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(22) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = (NumericUpDown8.Value * JZCSData(6)) / RealTimeData(22)
+        JZDataBuf(0) = Math.Min((NumericUpDown8.Value * JZCSData(6)) / RealTimeData(22), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = &H232E
             Err.SetError(NumericUpDown8, "")
@@ -84,7 +84,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(12) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = (NumericUpDown20.Value * JZCSData(39)) / RealTimeData(12)
+        JZDataBuf(0) = Math.Min((NumericUpDown20.Value * JZCSData(39)) / RealTimeData(12), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = &H234F
             Err.SetError(NumericUpDown20, "")
@@ -106,7 +106,7 @@ Partial Public Class frmAdjust
         If RealTimeData(23) = 0 Then
             JZDataBuf(6) = 65535
         Else
-            JZDataBuf(6) = (NumericUpDown7.Value * JZCSData(10)) / RealTimeData(23)
+            JZDataBuf(6) = Math.Min((NumericUpDown7.Value * JZCSData(10)) / RealTimeData(23), 65535)
             If JZDataBuf(6) >= 700 And JZDataBuf(6) <= 1300 Then
                 Err.SetError(NumericUpDown7, "")
             Else
@@ -118,7 +118,7 @@ Partial Public Class frmAdjust
         If RealTimeData(24) = 0 Then
             JZDataBuf(7) = 65535
         Else
-            JZDataBuf(7) = (NumericUpDown12.Value * JZCSData(11)) / RealTimeData(24)
+            JZDataBuf(7) = Math.Min((NumericUpDown12.Value * JZCSData(11)) / RealTimeData(24), 65535)
             If JZDataBuf(7) >= 700 And JZDataBuf(7) <= 1300 Then
                 Err.SetError(NumericUpDown12, "")
             Else
@@ -130,7 +130,7 @@ Partial Public Class frmAdjust
         If RealTimeData(25) = 0 Then
             JZDataBuf(8) = 65535
         Else
-            JZDataBuf(8) = (NumericUpDown11.Value * JZCSData(12)) / RealTimeData(25)
+            JZDataBuf(8) = Math.Min((NumericUpDown11.Value * JZCSData(12)) / RealTimeData(25), 65535)
             If JZDataBuf(8) >= 700 And JZDataBuf(8) <= 1300 Then
                 Err.SetError(NumericUpDown11, "")
             Else
@@ -147,7 +147,7 @@ Partial Public Class frmAdjust
         If RealTimeData(20) = 0 Then
             JZDataBuf(0) = 65535
         Else
-            JZDataBuf(0) = (NumericUpDown10.Value * JZCSData(4)) / RealTimeData(20)
+            JZDataBuf(0) = Math.Min((NumericUpDown10.Value * JZCSData(4)) / RealTimeData(20), 65535)
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown10, "")
             Else
@@ -159,7 +159,7 @@ Partial Public Class frmAdjust
         If RealTimeData(21) = 0 Then
             JZDataBuf(1) = 65535
         Else
-            JZDataBuf(1) = (NumericUpDown9.Value * JZCSData(5)) / RealTimeData(21)
+            JZDataBuf(1) = Math.Min((NumericUpDown9.Value * JZCSData(5)) / RealTimeData(21), 65535)
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown9, "")
             Else
@@ -171,7 +171,7 @@ Partial Public Class frmAdjust
         If RealTimeData(22) = 0 Then
             JZDataBuf(2) = 65535
         Else
-            JZDataBuf(2) = (NumericUpDown8.Value * JZCSData(6)) / RealTimeData(22)
+            JZDataBuf(2) = Math.Min((NumericUpDown8.Value * JZCSData(6)) / RealTimeData(22), 65535)
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown8, "")
             Else
@@ -403,7 +403,7 @@ Partial Public Class frmAdjust
         ' The entered current is multiplied by 10 before scaling, so it is compared with the
         ' reading at ten times its unit. Example: 5.0 entered, factor 1000 and reading 48 give 50
         ' × 1000 ÷ 48 ≈ 1042.
-        JZDataBuf(0) = ((NumericUpDown13.Value * 10 * JZCSData(13))) / RealTimeData(40)
+        JZDataBuf(0) = Math.Min(((NumericUpDown13.Value * 10 * JZCSData(13))) / RealTimeData(40), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ' Addresses &H2335 to &H2338 match slots 0 to 3 of the current Set All buffer, using
             ' the same inputs.
@@ -424,7 +424,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(41) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = ((NumericUpDown18.Value * 10 * JZCSData(14))) / RealTimeData(41)
+        JZDataBuf(0) = Math.Min(((NumericUpDown18.Value * 10 * JZCSData(14))) / RealTimeData(41), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = &H2336
             Err.SetError(NumericUpDown18, "")
@@ -443,7 +443,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(42) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = ((NumericUpDown17.Value * 10 * JZCSData(15))) / RealTimeData(42)
+        JZDataBuf(0) = Math.Min(((NumericUpDown17.Value * 10 * JZCSData(15))) / RealTimeData(42), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = &H2337
             Err.SetError(NumericUpDown17, "")
@@ -462,7 +462,7 @@ Partial Public Class frmAdjust
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If RealTimeData(43) = 0 Or JZCSFlag = False Then Exit Sub
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = ((NumericUpDown16.Value * 10 * JZCSData(16))) / RealTimeData(43)
+        JZDataBuf(0) = Math.Min(((NumericUpDown16.Value * 10 * JZCSData(16))) / RealTimeData(43), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = &H2338
             Err.SetError(NumericUpDown16, "")
@@ -480,10 +480,11 @@ Partial Public Class frmAdjust
     Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         If ComCmd.WriteJZData <> 0 Then Exit Sub
         If JZCSFlag = False Then Exit Sub
-        ReDim JZDataBuf(2)
+        ReDim JZDataBuf(3)
         JZDataBuf(0) = 1000
         JZDataBuf(1) = 1000
         JZDataBuf(2) = 1000
+        JZDataBuf(3) = 1000
         ComCmd.WriteJZData = &H2335
         Err.Clear()
     End Sub
@@ -503,7 +504,7 @@ Partial Public Class frmAdjust
         If RealTimeData(40) = 0 Then
             JZDataBuf(0) = 65535
         Else
-            JZDataBuf(0) = ((NumericUpDown13.Value * 10 * JZCSData(13))) / RealTimeData(40)
+            JZDataBuf(0) = Math.Min(((NumericUpDown13.Value * 10 * JZCSData(13))) / RealTimeData(40), 65535)
             If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown13, "")
             Else
@@ -516,7 +517,7 @@ Partial Public Class frmAdjust
         If RealTimeData(41) = 0 Then
             JZDataBuf(1) = 65535
         Else
-            JZDataBuf(1) = ((NumericUpDown18.Value * 10 * JZCSData(14))) / RealTimeData(41)
+            JZDataBuf(1) = Math.Min(((NumericUpDown18.Value * 10 * JZCSData(14))) / RealTimeData(41), 65535)
             If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown18, "")
             Else
@@ -529,7 +530,7 @@ Partial Public Class frmAdjust
         If RealTimeData(42) = 0 Then
             JZDataBuf(2) = 65535
         Else
-            JZDataBuf(2) = ((NumericUpDown17.Value * 10 * JZCSData(15))) / RealTimeData(42)
+            JZDataBuf(2) = Math.Min(((NumericUpDown17.Value * 10 * JZCSData(15))) / RealTimeData(42), 65535)
             If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown17, "")
             Else
@@ -542,7 +543,7 @@ Partial Public Class frmAdjust
         If RealTimeData(43) = 0 Then
             JZDataBuf(3) = 65535
         Else
-            JZDataBuf(3) = ((NumericUpDown16.Value * 10 * JZCSData(16))) / RealTimeData(43)
+            JZDataBuf(3) = Math.Min(((NumericUpDown16.Value * 10 * JZCSData(16))) / RealTimeData(43), 65535)
             If JZDataBuf(3) >= 700 And JZDataBuf(3) <= 1300 Then
                 Err.SetError(NumericUpDown16, "")
             Else
@@ -566,7 +567,7 @@ Partial Public Class frmAdjust
         ReDim JZDataBuf(0)
         ' Battery voltage uses the same × 10 scaling. Example: 24.0 entered, factor 1000 and
         ' reading 236 give 240 × 1000 ÷ 236 ≈ 1017.
-        JZDataBuf(0) = ((NumericUpDown14.Value * 10 * JZCSData(17))) / RealTimeData(80)
+        JZDataBuf(0) = Math.Min(((NumericUpDown14.Value * 10 * JZCSData(17))) / RealTimeData(80), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = &H2339
             Err.SetError(NumericUpDown14, "")
@@ -602,7 +603,7 @@ Partial Public Class frmAdjust
         ReDim JZDataBuf(0)
         ' Same calculation, band and address as the battery Set button, but it leaves any error
         ' mark on NumericUpDown14 as it is.
-        JZDataBuf(0) = ((NumericUpDown14.Value * 10 * JZCSData(17))) / RealTimeData(80)
+        JZDataBuf(0) = Math.Min(((NumericUpDown14.Value * 10 * JZCSData(17))) / RealTimeData(80), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = &H2339
         Else
