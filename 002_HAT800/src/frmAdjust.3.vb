@@ -99,6 +99,14 @@ Partial Public Class frmAdjust
         Gen_U2 = Me.NumericUpDown12.Value
         Gen_U3 = Me.NumericUpDown11.Value
 
+        S3_U12 = Me.NumericUpDown22.Value
+        S3_U23 = Me.NumericUpDown21.Value
+        S3_U31 = Me.NumericUpDown20.Value
+
+        S3_U1 = Me.NumericUpDown19.Value
+        S3_U2 = Me.NumericUpDown24.Value
+        S3_U3 = Me.NumericUpDown23.Value
+
         Load_I1 = Me.NumericUpDown13.Value
         Load_I2 = Me.NumericUpDown18.Value
         Load_I3 = Me.NumericUpDown17.Value
@@ -127,6 +135,14 @@ Partial Public Class frmAdjust
         Gen_U1 = 220
         Gen_U2 = 220
         Gen_U3 = 220
+
+        S3_U12 = 380
+        S3_U23 = 380
+        S3_U31 = 380
+
+        S3_U1 = 220
+        S3_U2 = 220
+        S3_U3 = 220
 
         Load_I1 = 500
         Load_I2 = 500
@@ -191,7 +207,7 @@ Partial Public Class frmAdjust
             ' Factor = entered reference * JZCSData entry / live reading, rounded when it is
             ' stored in the UShort. For example, 220 * 1000 / 210 = 1047.6, which is stored as
             ' 1048.
-            Define.JZDataBuf(3) = NumericUpDown19.Value * Define.JZCSData(40) / Define.RealTimeData(13)
+            Define.JZDataBuf(3) = Math.Min(NumericUpDown19.Value * Define.JZCSData(40) / Define.RealTimeData(13), 65535)
             ' The rounded value is tested, so the accepted band is 700 to 1300 inclusive.
             If Define.JZDataBuf(3) >= 700 And Define.JZDataBuf(3) <= 1300 Then
                 Err.SetError(NumericUpDown19, "")
@@ -206,7 +222,7 @@ Partial Public Class frmAdjust
         If Define.RealTimeData(14) = 0 Then
             Define.JZDataBuf(4) = 65535
         Else
-            Define.JZDataBuf(4) = NumericUpDown24.Value * Define.JZCSData(41) / Define.RealTimeData(14)
+            Define.JZDataBuf(4) = Math.Min(NumericUpDown24.Value * Define.JZCSData(41) / Define.RealTimeData(14), 65535)
             If Define.JZDataBuf(4) >= 700 And Define.JZDataBuf(4) <= 1300 Then
                 Err.SetError(NumericUpDown24, "")
             Else
@@ -218,7 +234,7 @@ Partial Public Class frmAdjust
         If Define.RealTimeData(15) = 0 Then
             Define.JZDataBuf(5) = 65535
         Else
-            Define.JZDataBuf(5) = NumericUpDown23.Value * Define.JZCSData(42) / Define.RealTimeData(15)
+            Define.JZDataBuf(5) = Math.Min(NumericUpDown23.Value * Define.JZCSData(42) / Define.RealTimeData(15), 65535)
             If Define.JZDataBuf(5) >= 700 And Define.JZDataBuf(5) <= 1300 Then
                 Err.SetError(NumericUpDown23, "")
             Else
@@ -232,7 +248,7 @@ Partial Public Class frmAdjust
         If Define.RealTimeData(10) = 0 Then
             Define.JZDataBuf(0) = 65535
         Else
-            Define.JZDataBuf(0) = NumericUpDown22.Value * Define.JZCSData(37) / Define.RealTimeData(10)
+            Define.JZDataBuf(0) = Math.Min(NumericUpDown22.Value * Define.JZCSData(37) / Define.RealTimeData(10), 65535)
             If Define.JZDataBuf(0) >= 700 And Define.JZDataBuf(0) <= 1300 Then
                 Err.SetError(NumericUpDown22, "")
             Else
@@ -244,7 +260,7 @@ Partial Public Class frmAdjust
         If Define.RealTimeData(11) = 0 Then
             Define.JZDataBuf(1) = 65535
         Else
-            Define.JZDataBuf(1) = NumericUpDown21.Value * Define.JZCSData(38) / Define.RealTimeData(11)
+            Define.JZDataBuf(1) = Math.Min(NumericUpDown21.Value * Define.JZCSData(38) / Define.RealTimeData(11), 65535)
             If Define.JZDataBuf(1) >= 700 And Define.JZDataBuf(1) <= 1300 Then
                 Err.SetError(NumericUpDown21, "")
             Else
@@ -256,7 +272,7 @@ Partial Public Class frmAdjust
         If Define.RealTimeData(12) = 0 Then
             Define.JZDataBuf(2) = 65535
         Else
-            Define.JZDataBuf(2) = NumericUpDown20.Value * Define.JZCSData(39) / Define.RealTimeData(12)
+            Define.JZDataBuf(2) = Math.Min(NumericUpDown20.Value * Define.JZCSData(39) / Define.RealTimeData(12), 65535)
             If Define.JZDataBuf(2) >= 700 And Define.JZDataBuf(2) <= 1300 Then
                 Err.SetError(NumericUpDown20, "")
             Else
