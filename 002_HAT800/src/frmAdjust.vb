@@ -84,6 +84,11 @@ Partial Public Class frmAdjust
             Label69.Text = "---"
             Label68.Text = "---"
             Label67.Text = "---"
+            Label42.Text = "---"
+            Label44.Text = "---"
+            Label46.Text = "---"
+            Label50.Text = "---"
+            Label53.Text = "---"
 
             
             Button1.Enabled = False
@@ -225,7 +230,7 @@ Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.Event
     ' New factor = entered reference × current factor ÷ live reading, so 1000 means no correction.
     ' Example: reference 230, current factor 1000 and reading 220 give about 1045, which is inside
     ' the window and accepted.
-    JZDataBuf(0) = NumericUpDown1.Value * JZCSData(7) / RealTimeData(3)
+    JZDataBuf(0) = Math.Min(NumericUpDown1.Value * JZCSData(7) / RealTimeData(3), 65535)
     ' 700 to 1300 is the ±30% window around 1000; a result outside it is refused with a message
     ' and nothing is sent.
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
@@ -253,7 +258,7 @@ Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.Event
         Exit Sub
     End If
     ReDim JZDataBuf(0)
-    JZDataBuf(0) = NumericUpDown2.Value * JZCSData(8) / RealTimeData(4)
+    JZDataBuf(0) = Math.Min(NumericUpDown2.Value * JZCSData(8) / RealTimeData(4), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
         ComCmd.WriteJZData = 9008
         Err.SetError(NumericUpDown2, "")
@@ -269,7 +274,7 @@ Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.Event
         Exit Sub
     End If
     ReDim JZDataBuf(0)
-    JZDataBuf(0) = NumericUpDown3.Value * JZCSData(9) / RealTimeData(5)
+    JZDataBuf(0) = Math.Min(NumericUpDown3.Value * JZCSData(9) / RealTimeData(5), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
         ComCmd.WriteJZData = 9009
         Err.SetError(NumericUpDown3, "")
@@ -315,7 +320,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
         ' computed factor, so the other channels still go out in the same write.
         JZDataBuf(6) = 65535
     Else
-        JZDataBuf(6) = NumericUpDown1.Value * JZCSData(7) / RealTimeData(3)
+        JZDataBuf(6) = Math.Min(NumericUpDown1.Value * JZCSData(7) / RealTimeData(3), 65535)
         If JZDataBuf(6) >= 700 And JZDataBuf(6) <= 1300 Then
             Err.SetError(NumericUpDown1, "")
         Else
@@ -329,7 +334,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
     If RealTimeData(4) = 0 Then
         JZDataBuf(7) = 65535
     Else
-        JZDataBuf(7) = NumericUpDown2.Value * JZCSData(8) / RealTimeData(4)
+        JZDataBuf(7) = Math.Min(NumericUpDown2.Value * JZCSData(8) / RealTimeData(4), 65535)
         If JZDataBuf(7) >= 700 And JZDataBuf(7) <= 1300 Then
             Err.SetError(NumericUpDown2, "")
         Else
@@ -341,7 +346,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
     If RealTimeData(5) = 0 Then
         JZDataBuf(8) = 65535
     Else
-        JZDataBuf(8) = NumericUpDown3.Value * JZCSData(9) / RealTimeData(5)
+        JZDataBuf(8) = Math.Min(NumericUpDown3.Value * JZCSData(9) / RealTimeData(5), 65535)
         If JZDataBuf(8) >= 700 And JZDataBuf(8) <= 1300 Then
             Err.SetError(NumericUpDown3, "")
         Else
@@ -357,7 +362,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
     If RealTimeData(0) = 0 Then
         JZDataBuf(0) = 65535
     Else
-        JZDataBuf(0) = NumericUpDown4.Value * JZCSData(1) / RealTimeData(0)
+        JZDataBuf(0) = Math.Min(NumericUpDown4.Value * JZCSData(1) / RealTimeData(0), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             Err.SetError(NumericUpDown4, "")
         Else
@@ -369,7 +374,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
     If RealTimeData(1) = 0 Then
         JZDataBuf(1) = 65535
     Else
-        JZDataBuf(1) = NumericUpDown5.Value * JZCSData(2) / RealTimeData(1)
+        JZDataBuf(1) = Math.Min(NumericUpDown5.Value * JZCSData(2) / RealTimeData(1), 65535)
         If JZDataBuf(1) >= 700 And JZDataBuf(1) <= 1300 Then
             Err.SetError(NumericUpDown5, "")
         Else
@@ -381,7 +386,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
     If RealTimeData(2) = 0 Then
         JZDataBuf(2) = 65535
     Else
-        JZDataBuf(2) = NumericUpDown6.Value * JZCSData(3) / RealTimeData(2)
+        JZDataBuf(2) = Math.Min(NumericUpDown6.Value * JZCSData(3) / RealTimeData(2), 65535)
         If JZDataBuf(2) >= 700 And JZDataBuf(2) <= 1300 Then
             Err.SetError(NumericUpDown6, "")
         Else
@@ -399,7 +404,7 @@ Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.Event
         Exit Sub
     End If
     ReDim JZDataBuf(0)
-    JZDataBuf(0) = NumericUpDown4.Value * JZCSData(1) / RealTimeData(0)
+    JZDataBuf(0) = Math.Min(NumericUpDown4.Value * JZCSData(1) / RealTimeData(0), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
         ComCmd.WriteJZData = 9001
         Err.SetError(NumericUpDown4, "")
@@ -415,7 +420,7 @@ Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.Eve
         Exit Sub
     End If
     ReDim JZDataBuf(0)
-    JZDataBuf(0) = NumericUpDown5.Value * JZCSData(2) / RealTimeData(1)
+    JZDataBuf(0) = Math.Min(NumericUpDown5.Value * JZCSData(2) / RealTimeData(1), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
         ComCmd.WriteJZData = 9002
         Err.SetError(NumericUpDown5, "")
@@ -430,7 +435,7 @@ Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.Eve
         Exit Sub
     End If
     ReDim JZDataBuf(0)
-    JZDataBuf(0) = NumericUpDown6.Value * JZCSData(3) / RealTimeData(2)
+    JZDataBuf(0) = Math.Min(NumericUpDown6.Value * JZCSData(3) / RealTimeData(2), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
         ComCmd.WriteJZData = 9003
         Err.SetError(NumericUpDown6, "")
@@ -445,7 +450,7 @@ End Sub
             Exit Sub
         End If
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = NumericUpDown7.Value * JZCSData(10) / RealTimeData(23)
+        JZDataBuf(0) = Math.Min(NumericUpDown7.Value * JZCSData(10) / RealTimeData(23), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9010
             Err.SetError(NumericUpDown7, "")
@@ -460,7 +465,7 @@ End Sub
             Exit Sub
         End If
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = NumericUpDown19.Value * JZCSData(40) / RealTimeData(13)
+        JZDataBuf(0) = Math.Min(NumericUpDown19.Value * JZCSData(40) / RealTimeData(13), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9040
             Err.SetError(NumericUpDown19, "")
@@ -475,7 +480,7 @@ End Sub
             Exit Sub
         End If
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = NumericUpDown12.Value * JZCSData(11) / RealTimeData(24)
+        JZDataBuf(0) = Math.Min(NumericUpDown12.Value * JZCSData(11) / RealTimeData(24), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9011
             Err.SetError(NumericUpDown12, "")
@@ -490,7 +495,7 @@ End Sub
             Exit Sub
         End If
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = NumericUpDown24.Value * JZCSData(41) / RealTimeData(14)
+        JZDataBuf(0) = Math.Min(NumericUpDown24.Value * JZCSData(41) / RealTimeData(14), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9041
             Err.SetError(NumericUpDown24, "")
@@ -505,7 +510,7 @@ End Sub
             Exit Sub
         End If
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = NumericUpDown11.Value * JZCSData(12) / RealTimeData(25)
+        JZDataBuf(0) = Math.Min(NumericUpDown11.Value * JZCSData(12) / RealTimeData(25), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9012
             Err.SetError(NumericUpDown11, "")
@@ -519,7 +524,7 @@ End Sub
             Exit Sub
         End If
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = NumericUpDown23.Value * JZCSData(42) / RealTimeData(15)
+        JZDataBuf(0) = Math.Min(NumericUpDown23.Value * JZCSData(42) / RealTimeData(15), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9042
             Err.SetError(NumericUpDown23, "")
@@ -529,11 +534,12 @@ End Sub
     End Sub
 
 Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+    If ComCmd.WriteJZData Then Exit Sub
     If RealTimeData(20) = 0 Or JZCSFlag = False Then
         Exit Sub
     End If
     ReDim JZDataBuf(0)
-    JZDataBuf(0) = NumericUpDown10.Value * JZCSData(4) / RealTimeData(20)
+    JZDataBuf(0) = Math.Min(NumericUpDown10.Value * JZCSData(4) / RealTimeData(20), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
         ComCmd.WriteJZData = 9004
         Err.SetError(NumericUpDown10, "")
@@ -548,7 +554,7 @@ End Sub
             Exit Sub
         End If
         ReDim JZDataBuf(0)
-        JZDataBuf(0) = NumericUpDown22.Value * JZCSData(37) / RealTimeData(10)
+        JZDataBuf(0) = Math.Min(NumericUpDown22.Value * JZCSData(37) / RealTimeData(10), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ComCmd.WriteJZData = 9037
             Err.SetError(NumericUpDown22, "")
