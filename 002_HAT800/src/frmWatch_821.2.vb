@@ -31,6 +31,7 @@ Partial Public Class frmWatch_821
             lbl_Status_S1.Text = "  - - -"
             lbl_Status_S2.Text = "  - - -"
             lbl_Status_Gen.Text = "  - - -"
+            lbl_Status_ATS.Text = "  - - -"
 
             Label65.Text = GetStr(UseStr.可编程输入口1)
             Label64.Text = GetStr(UseStr.可编程输入口2)
@@ -78,6 +79,8 @@ Partial Public Class frmWatch_821
             ' warning or fault is present, and rebuilds the list.
             ListBox1.Items.Clear()
             ListBox2.Items.Clear()
+            Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+            Label10.Text = GetStr(UseStr.故障报警) & "(0)"
 
         Else
 
