@@ -38,12 +38,12 @@ Partial Public Class frmWatch_821
     Dim UseStr_E() As String = {"Master", "Slave", "Warn Alarm", "S1 Voltage Status", "QS1 Close Indication", "S2 Voltage Status", "QS2 Close Indication", "Mains", "AC Gen", "DC Gen", _
                                 "1# Gen Abnormal", "2# Gen Abnormal", "ATS Transfer Fail", "Input 1 Critical Failure", "Input 2 Critical Failure", "Input 3 Critical Failure", "1# Voltage Imbalance ", "1# Voltage Abnormal", "2# Voltage Imbalance ", _
                                 "2# Voltage Abnormal", "1# Gen Fault", "2# Gen Fault", "1# Gen Fail to Stop", "2# Gen Fail to Stop", "Input 1 Warning", "Input 2 Warning", "Input 3 Warning", "Digital Input 1", "Digital Input 2", "Digital Input 3", _
-                                "Relay Output 1", "Trip", "Fault Alarm", "QS1 Over Current Warn", "QS2 Over Current Warn", "Forced Open Fault", "Over Load Warn", "Over Volt Alarm", "Sync Fail Warn", "QS1 Failed to Close", "QS1 Failed to Open ", _
+                                "Relay Output 1", "Trip", "Fault Alarm", "QS1 Over Current Warn", "QS2 Over Current Warn", "Forced Open Warn", "Over Load Warn", "Over Volt Alarm", "Sync Fail Warn", "QS1 Failed to Close", "QS1 Failed to Open ", _
                                 "QS2 Failed to Close ", "QS2 Failed to Open ", "QS1 Over Current Trip", "QS2 Over Current Trip", "Forced Open Fault", "S1 Genset Fault", "S2 Genset Fault", "Switch Trip Fault", "Sync Fail Fault", "Digital Input 4", _
                                 "QS1 Close Status", "QS2 Close Status", "Relay Output 2", "Relay Output 3", "Relay Output 4", "Relay Output 5", "Relay Output 6", "QS1 Close Control", _
                                 "QS2 Close Control", "Manual", "Auto", "QS1 Close", "QS1 Open", "S1 Master", "Alarm Reset", "Genset Start", "Genset Stop", "QS2 Close", "QS2 Open", "S2 Master", "Relay Output 7", _
                                 "Relay Output 8", "Relay Output 9", "Relay Output 10", "Relay Output 11", "Relay Output 12", "Digital Input 5", "Digital Input 6", "Digital Input 7", "Digital Input 8", "QTIE Close Status", "QTIE Close Control", "L Supply  Output", "N Supply  Output", "QTIE Failed to Close ", _
-                                "QTIE Failed to Open ", "AutoTrans./Res.", "AutoTrans/NonRes", "QTIE Trip Fault", "QS1 Trip Fault", "QS2 Trip Fault", "QS1 EF&OC Fault", "QS2 EF&OC Fault", "Switch Parallel Time", "S1 Arc Protect Trip", "S2 Arc Protect Trip"}
+                                "QTIE Failed to Open ", "AutoTrans./Res.", "AutoTrans/NonRes", "QTIE Trip Fault", "QS1 Trip Fault", "QS2 Trip Fault", "QS1 EF&OC Fault", "QS2 EF&OC Fault", "Switch Parallel Alarm", "S1 Arc Protect Trip", "S2 Arc Protect Trip"}
 
     ''' <summary>
     ''' InitializeComponent must run before any control on the form is used, because it creates and
