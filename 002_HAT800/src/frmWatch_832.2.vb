@@ -98,6 +98,8 @@ Partial Public Class frmWatch_832
             ListBox1.Items.Clear()
 
             ListBox2.Items.Clear()
+            Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+            Label10.Text = GetStr(UseStr.故障报警) & "(0)"
         Else
 
             S1Master.Text = GetStr(UseStr.S1主用)
@@ -343,7 +345,7 @@ Partial Public Class frmWatch_832
             If BitState(BitData(3), 7) = True Then strList.Add(GetStr(UseStr.S3分闸失败))
 
             If BitState(BitData(3), 10) = True Then strList.Add(GetStr(UseStr.S12合闸失败))
-            If BitState(BitData(3), 11) = True Then strList.Add(GetStr(UseStr.S12合闸失败))
+            If BitState(BitData(3), 11) = True Then strList.Add(GetStr(UseStr.S12分闸失败))
 
             If BitState(BitData(3), 8) = True Then strList.Add(GetStr(UseStr.S1负载过流跳闸))
             If BitState(BitData(3), 9) = True Then strList.Add(GetStr(UseStr.S2负载过流跳闸))
