@@ -54,7 +54,7 @@ Partial Public Class frmWatch_832
                                      "L供電輸出口", "N供電輸出口", "自投自復", "自投不自復", "QS12合閘失敗", _
                                  "QS12切離失敗", "QS3合閘失敗", "QS3切離失敗", _
                                     "S3負載過流跳閘", "S3發電機組故障", "S3主用", _
-                                  "S1機租開機", "S1機租停機", "S2機租開機", "S2機租停機", "S3機租開機", "S3機租停機"}
+                                  "S1機組開機", "S1機組停機", "S2機組開機", "S2機組停機", "S3機組開機", "S3機組停機"}
     ''' <summary>
     ''' English labels, kept at the same positions as UseStr_C. Some entries keep trailing spaces,
     ''' so change them only together with whatever displays or compares the text.
@@ -67,7 +67,7 @@ Partial Public Class frmWatch_832
                                  "1# Gen Fail to Stop", "2# Gen Fail to Stop", "Input 1 Warning", "Input 2 Warning", _
                                  "Input 3 Warning", "Digital Input 1", "Digital Input 2", "Digital Input 3", "Relay Output 1", _
                                  "Trip", "Fault Alarm", "S1 Over Current Warn", "S2 Over Current Warn", "S3 Over Current Warn", _
-                                 "Forced Open Fault", "Under Volt Alarm", "Over Volt Alarm", "Sync Fail Warn", "QS1 Failed to Close ", "QS1 Failed to Open ", _
+                                 "Forced Open Warn", "Under Volt Alarm", "Over Volt Alarm", "Sync Fail Warn", "QS1 Failed to Close ", "QS1 Failed to Open ", _
                                  "QS2 Failed to Close ", "QS2 Failed to Open ", "S1 Over Current Trip", "S2 Over Current Trip", "Forced Open Fault", _
                                  "S1 Genset Fault", "S2 Genset Fault", "Switch Trip Alarm", "Sync Fail Fault", "Digital Input 4", "QS1 Close Status", "QS2 Close Status", "Relay Output 2", _
                                       "Relay Output 3", "Relay Output 4", "Relay Output 5", "Relay Output 6", "QS1 Close Control", "QS2 Close Control", _
