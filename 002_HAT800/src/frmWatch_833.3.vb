@@ -151,21 +151,18 @@ Partial Public Class frmWatch_833
 
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectionChangeCommitted
         debugPrint("ComboBox1_SelectedIndexChanged   " & CStr(ComboBox1.SelectedIndex), False)
-        ' Tag is True only while the pointer is over the box, so index changes made by code do not
-        ' send a command.
-        If ComboBox1.Tag = False Then
-        Else
-            RemoteContorlFlag = -1
-            ' The selected index is sent as the raw value, so list order must match the device's
-            ' mode codes.
-            RemoteContorlValue = CShort(ComboBox1.SelectedIndex)
-            ComCmd.RemoteControl = 1099
-            ' WorkNum 8 is set after the command fields so the whole command is in place when it
-            ' is picked up.
-            WorkNum = 8
-        End If
+        ' SelectionChangeCommitted is raised only for changes made by the user, so index changes
+        ' made by code do not send a command.
+        RemoteContorlFlag = -1
+        ' The selected index is sent as the raw value, so list order must match the device's
+        ' mode codes.
+        RemoteContorlValue = CShort(ComboBox1.SelectedIndex)
+        ComCmd.RemoteControl = 1099
+        ' WorkNum 8 is set after the command fields so the whole command is in place when it
+        ' is picked up.
+        WorkNum = 8
     End Sub
 
     Private Sub ComboBox1_MouseEnter(sender As System.Object, e As System.EventArgs) Handles ComboBox1.MouseEnter
