@@ -31,7 +31,7 @@ Public Class BigConfig
         If Common.SofVersion < 21 And Addr = Addr_Config_2200 Then
             c = 27      '如版本低于21的，2200参数组仅27个
         End If
-        If Common.SofVersion < 28 And Addr = Addr_Config_2200 Then
+        If Common.SofVersion >= 21 And Common.SofVersion < 28 And Addr = Addr_Config_2200 Then
             c = 32
         End If
         If Common.SofVersion < 28 And Addr = Addr_Config_2600 Then
@@ -58,7 +58,7 @@ Public Class BigConfig
         If Common.SofVersion < 21 And Addr = Addr_Config_2200 Then
             c = 27      '如版本低于21的，2200参数组仅27个
         End If
-        If Common.SofVersion < 28 And Addr = Addr_Config_2200 Then
+        If Common.SofVersion >= 21 And Common.SofVersion < 28 And Addr = Addr_Config_2200 Then
             c = 32
         End If
         If Common.SofVersion < 28 And Addr = Addr_Config_2600 Then
@@ -103,7 +103,7 @@ Public Class BigConfig
                         '新增检定后备电池电量低停机参数及报警参数，如不支持，暂时跳过。
                         Continue For
                     End If
-                    If Common.SofVersion < 28 And ConfigList(i).Address > Addr_Config_2600 + 23 And ConfigList(i).Address < Addr_Config_2600 + 78 Then
+                    If Common.SofVersion < 28 And ConfigList(i).Address >= Addr_Config_2600 + 23 And ConfigList(i).Address < Addr_Config_2600 + 78 Then
                         '新增插值点
                         Continue For
                     End If

@@ -45,7 +45,7 @@ Public Class LoopTests
             Common.SofVersion = 20
             Assert.True(WorkMain_820.ReadModConfig())
             Dim reads = Frames(peer, 3)
-            Assert.Equal(32, Word(reads.First(Function(r) Addr(r) = 2200)))
+            Assert.Equal(27, Word(reads.First(Function(r) Addr(r) = 2200)))
             Assert.Equal(23, Word(reads.First(Function(r) Addr(r) = 2600)))
         End Using
     End Sub
