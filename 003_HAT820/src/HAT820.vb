@@ -483,9 +483,11 @@ Public Class HAT820
             LoadBigConfig(BigConfig_3600, xmlDoc)
 
             'Load control unit description
+            Config_string.控制器描述1 = ""
+            Config_string.控制器描述2 = ""
             Try
-                ' Failures here are swallowed, so a file without descriptions keeps whatever
-                ' values were set before.
+                ' Failures here are swallowed, so a file without descriptions leaves them
+                ' empty.
                 Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes("Value").Value
                 Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes("Value").Value
             Catch ex As Exception
@@ -535,10 +537,15 @@ Public Class HAT820
                             Next
                         Next
                     Next
+                    Dim oldPic As Image = TryCast(userPagePic, Image)
+                    Dim oldDefPic As Image = TryCast(PicDefine.userPagePic, Image)
                     userPagePic = Bmp
                     PicDefine.userPagePic = Bmp
                     isLoadPicture = True
+                    If oldPic IsNot Nothing AndAlso oldPic IsNot Bmp Then oldPic.Dispose()
+                    If oldDefPic IsNot Nothing AndAlso oldDefPic IsNot Bmp AndAlso oldDefPic IsNot oldPic Then oldDefPic.Dispose()
                 Catch ex As Exception
+                    If Not isLoadPicture Then Bmp.Dispose()
                 End Try
             End If
 
