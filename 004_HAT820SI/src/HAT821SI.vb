@@ -593,6 +593,7 @@ Public Class HAT821SI
             writer.WriteEndElement()
             writer.WriteStartElement("Description2")
             writer.WriteAttributeString("Value", Config_string.控制器描述2)
+            writer.WriteEndElement()
 
             writer.WriteStartElement("FuZai1_1")
             writer.WriteAttributeString("Value", Config_string.负载1描述1)
@@ -732,10 +733,12 @@ Public Class HAT821SI
             LoadBigConfig(BigConfig_4800, xmlDoc)
             LoadBigConfig(BigConfig_5000, xmlDoc)
 
+            Config_string.控制器描述1 = ""
+            Config_string.控制器描述2 = ""
             Try
                 ' A missing element or attribute throws here. The catch then abandons the rest of
-                ' this list, so the descriptions already read are kept and the later ones keep
-                ' their previous values.
+                ' this list, so the descriptions already read are kept, the controller descriptions
+                ' not read stay empty and the load descriptions keep their previous values.
                 Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes("Value").Value
                 Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes("Value").Value
                 Config_string.负载1描述1 = xmlDoc.SelectSingleNode("//FuZai1_1").Attributes("Value").Value
@@ -819,11 +822,15 @@ Public Class HAT821SI
                             Next
                         Next
                     Next
+                    Dim oldPic As Image = userPagePic, oldDefPic As Image = PicDefine.userPagePic
                     userPagePic = PicTemp1
                     PicDefine.userPagePic = PicTemp1
                     ' isLoadPicture becomes True only after every pixel has been drawn.
                     isLoadPicture = True
+                    If oldPic IsNot Nothing Then oldPic.Dispose()
+                    If oldDefPic IsNot Nothing AndAlso oldDefPic IsNot oldPic Then oldDefPic.Dispose()
                 Catch ex As Exception
+                    If Not isLoadPicture Then PicTemp1.Dispose()
                 End Try
             End If
             ' This toggle repeats the one in SaveFile, now with ReadValueFlag True.
