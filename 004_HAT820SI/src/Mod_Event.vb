@@ -222,7 +222,7 @@ Module Mod_Event
          "Sync Closing QTIE",
          "Closing QTIE",
          "Opening QTIE",
-         "Closing QS1",
+         "Opening QS1",
          "Opening QS2",
          "L1-1 UnLoad",
          "L1-2 UnLoad",
