@@ -8,6 +8,7 @@ Public Class Frm_ReadLog
     Private MinY As Integer
     Private MaxY As Integer
     Private DisplayData(,) As Double
+    Private Restoring As Boolean
 
     Public Structure Item_Info
         Dim ListviewItem_ID As Byte
@@ -42,8 +43,9 @@ Public Class Frm_ReadLog
             My.Settings.Series2 = -1
         End If
 
-        ' Any failure here, such as a saved index past the end of the item list, resets the saved
-        ' choice to items 0, 1 and 2.
+        ' Any failure here, such as a saved index past the end of the item list, clears the saved
+        ' choice.
+        Restoring = True
         Try
 
             If My.Settings.Series0 <> -1 Then
@@ -77,10 +79,17 @@ Public Class Frm_ReadLog
             End If
 
         Catch ex As Exception
-            My.Settings.Series0 = 0
-            My.Settings.Series1 = 1
-            My.Settings.Series2 = 2
+            My.Settings.Series0 = -1
+            My.Settings.Series1 = -1
+            My.Settings.Series2 = -1
+            For Each lvi As ListViewItem In Me.ListView1.Items
+                lvi.Checked = False
+            Next
+            AxTChart1.Series(1).Active = False
+            AxTChart1.Series(2).Active = False
         End Try
+        Restoring = False
+        SetTChart_MaxMin()
 
         ' With nothing chosen, series 0 stays active but empty, so the chart still shows fixed
         ' axes (0 to 3000, 0 to 100) and no legend.
@@ -95,6 +104,8 @@ Public Class Frm_ReadLog
     End Sub
 
     Private Sub ListView1_ItemChecked(ByVal sender As System.Object, ByVal e As Windows.Forms.ItemCheckedEventArgs) Handles ListView1.ItemChecked
+
+        If Restoring Then Exit Sub
 
         Me.ListView1.SelectedItems.Clear()
         e.Item.Selected = True
@@ -199,6 +210,8 @@ Public Class Frm_ReadLog
         If DisplayData Is Nothing Then
             Exit Sub
         ElseIf DisplayData.Length = 0 Then
+            Exit Sub
+        ElseIf Restoring Then
             Exit Sub
         End If
 
