@@ -112,6 +112,8 @@ Partial Public Class frmWatch828
             ' returns.
             ListBox1.Items.Clear()
             ListBox2.Items.Clear()
+            Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+            Label10.Text = GetStr(UseStr.故障报警) & "(0)"
         Else
             ' The buttons are enabled again on the first tick after communication recovers.
             Button11.Enabled = True
