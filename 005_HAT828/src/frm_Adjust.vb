@@ -28,6 +28,9 @@ Partial Public Class frm_Adjust
             Label53.Text = "---"
             Label55.Text = "---"
             Label58.Text = "---"
+            Label42.Text = "---"
+            Label44.Text = "---"
+            Label46.Text = "---"
             Button1.Enabled = False
             Button2.Enabled = False
             Button3.Enabled = False
@@ -515,6 +518,8 @@ Partial Public Class frm_Adjust
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
         Dim ok As Boolean
         ShowPassWordInPutAdjust()
+        If ComCmd.WriteJZData <> 0 Then Exit Sub
+
         If RealTimeData(20) = 0 Or JZCSFlag = False Then Exit Sub
 
         ReDim JZDataBuf(0)
