@@ -183,7 +183,7 @@ Public Module Mod_PLCReadWrite
             Return True
         End If
         '读逻辑条件
-        If Not ReadWriteData(ModAddr, 3, addr + 1 + 120, PLC_Count * 16, 0, num1, num2) Then
+        If Not ReadWriteData(ModAddr, 3, addr + 1 + 120, PLC_Count * 8, 0, num1, num2) Then
             WorkNum = 0
             Exit Function
         End If
@@ -193,7 +193,7 @@ Public Module Mod_PLCReadWrite
             tempPLCData(i * 2 + 1) = InData(i) >> 8
         Next
 
-        ' Only 16 bytes per row are copied, taken from tempPLCData(i * 16) onward.
+        ' Each row is 16 bytes (8 registers), taken from tempPLCData(i * 16) onward.
         For i As Integer = 0 To PLC_Count - 1
             For j As UShort = 0 To 15
                 PLC_Logic_Data(i, j) = tempPLCData(i * 16 + j)
