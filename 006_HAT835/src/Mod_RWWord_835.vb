@@ -56,9 +56,9 @@ Public Module Mod_RWWord_835
             ' These are 2048-byte pages 0 to 4 from ChinesePoint_Addr. Page 4 starts at
             ' ChinesePoint_Addr + 8192, which equals OtherChar_Addr.
             For i = 0 To 4
-                ' With more than 256 default glyphs the first three pages are kept: 256 glyphs ×
+                ' With 256 or more default glyphs the first three pages are kept: 256 glyphs ×
                 ' 24 bytes = 6144 bytes, exactly three 2048-byte pages.
-                If ZK.StrDefaultNum > 256 And i < 3 Then
+                If ZK.StrDefaultNum >= 256 And i < 3 Then
                 Else
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除", False)
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除&H803C800 + " & i & " 后2k ", False)
@@ -114,16 +114,18 @@ Public Module Mod_RWWord_835
             ' is in bytes, half the hex length.
             If ReadWriteZiKu(0, 10, IIf(ZK.StrDefaultNum >= 256, ZK.ChinesePoint_Addr + 6 * 1024, ZK.ChinesePoint_Addr), Len(ZK.ByteNum) / 2, ZK.ByteNum) = False Then
                 WorkNum = 0
+                ZK.NowWriteZK = False
                 Exit Sub
             End If
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写汉字加锁", False)
             ' The lock covers the same page set as the erase in ClrFlashZK.
             For i = 0 To 4
-                If ZK.StrDefaultNum > 256 And i < 3 Then
+                If ZK.StrDefaultNum >= 256 And i < 3 Then
                 Else
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除", False)
                     If ReadWriteZiKu(0, 9, ZK.ChinesePoint_Addr + 2048 * i, 2) = False Then
                         WorkNum = 0
+                        ZK.NowWriteZK = False
                         Exit Sub
                     End If
                 End If
@@ -133,11 +135,13 @@ Public Module Mod_RWWord_835
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符", False)
                 If ReadWriteZiKu(0, 10, ZK.OtherChar_Addr, Len(ZK.ByteNum), ZK.ByteNum) = False Then
                     WorkNum = 0
+                    ZK.NowWriteZK = False
                     Exit Sub
                 End If
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "WriteFlashZK写字符加锁", False)
                 If ReadWriteZiKu(0, 9, ZK.OtherChar_Addr, 2) = False Then
                     WorkNum = 0
+                    ZK.NowWriteZK = False
                     Exit Sub
                 End If
             End If
@@ -390,22 +394,22 @@ Public Module Mod_RWWord_835
                     ' 247 keep a single-byte code; all others become glyphs.
                     If (Asc(TmpStr) = 128 Or AscW(TmpStr) < 247) = True Then
                     Else
-                        ' Text comparison ignores case, so characters that compare equal share one
-                        ' glyph slot.
-                        If InStr(ZK.StrWord, TmpStr, CompareMethod.Text) = 0 Then
+                        ' Binary comparison keeps characters that differ only in case or width in
+                        ' separate glyph slots.
+                        If InStr(ZK.StrWord, TmpStr, CompareMethod.Binary) = 0 Then
                             ZK.StrWord = ZK.StrWord & TmpStr
                             ZK.WriteNewChinese = True
                         End If
                     End If
                 End If
                 If LabelStr = False Then
-                    If InStr(ZK.StrWord, TmpStr, CompareMethod.Text) > 0 Then
+                    If InStr(ZK.StrWord, TmpStr, CompareMethod.Binary) > 0 Then
                         ' A glyph character is coded as its 1-based position in ZK.StrWord plus
                         ' 63999. 64000 is &HFA00, so the third character gives "FA02" and the high
                         ' byte is always 250 or more, which is how string_Conversion_B tells glyph
                         ' codes from single bytes. Positions above 1536 no longer fit in four hex
                         ' digits.
-                        ConverStr = ConverStr & Hex(InStr(ZK.StrWord, TmpStr, CompareMethod.Text) + 64000 - 1)
+                        ConverStr = ConverStr & Hex(InStr(ZK.StrWord, TmpStr, CompareMethod.Binary) + 64000 - 1)
                     ElseIf InStr(Russian_Str, TmpStr, CompareMethod.Text) > 0 Then
                         ' Characters from Russian_Str become single bytes counting up from 130, so
                         ' the first character gives "82". Russian_Str must stay below 120
@@ -451,12 +455,12 @@ Public Module Mod_RWWord_835
                     EN_ZH = 130 + InStr(Russian_Str, tmpZiFu, CompareMethod.Binary) - 1
                     ConverStr = ConverStr & Hex(EN_ZH)
                 ElseIf AscW(tmpZiFu) >= 250 Or Asc(tmpZiFu) < 0 Then
-                    NumWordChar = InStr(ZK.StrWord, tmpZiFu, CompareMethod.Text)
+                    NumWordChar = InStr(ZK.StrWord, tmpZiFu, CompareMethod.Binary)
                     If NumWordChar > 0 Then
                         ConverStr = ConverStr & Hex(64000 + NumWordChar - 1)
                     Else
                         ZK.StrWord = ZK.StrWord & tmpZiFu
-                        NumWordChar = InStr(ZK.StrWord, tmpZiFu, CompareMethod.Text)
+                        NumWordChar = InStr(ZK.StrWord, tmpZiFu, CompareMethod.Binary)
                         ConverStr = ConverStr & Hex(64000 + NumWordChar - 1)
                         ZK.WriteNewChinese = True
                     End If
@@ -511,7 +515,7 @@ Public Module Mod_RWWord_835
                 If (TmpByte(i) >= 250) Then
                     ' This reverses the glyph code: the byte pair FA 02 gives (250 - 250) * 256 +
                     ' 2 + 1 = 3, the third character of ZK.StrWord.
-                    NumWord = ((TmpByte(i) - 250) * 256 + TmpByte(i + 1)) + 1
+                    NumWord = If(i < 19, ((TmpByte(i) - 250) * 256 + TmpByte(i + 1)) + 1, Microsoft.VisualBasic.Len(ZK.StrWord) + 1)
                     If NumWord <= Microsoft.VisualBasic.Len(ZK.StrWord) Then
                         tmpStr = tmpStr & Microsoft.VisualBasic.Mid(ZK.StrWord, NumWord, 1)
                     Else
@@ -655,7 +659,9 @@ SendAgain:
                     ' Ticks are 100 ns each, so 20000 * 1000 ticks is 2 seconds.
                     If (Now.Ticks - Commu_StartTimeTick > 20000 * 1000) Then
                         debugPrint("接收超时", False)
-                        Exit While
+                        ReTimes = ReTimes - 1
+                        If ReTimes > 0 Then GoTo SendAgain
+                        GoTo ErrExitReWriteOK
                     End If
                     Application.DoEvents()
                 End While
