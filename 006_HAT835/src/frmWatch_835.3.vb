@@ -125,6 +125,8 @@ Partial Public Class frmWatch_835
             ' change and refills them from scratch.
             ListBox1.Items.Clear()
             ListBox2.Items.Clear()
+            Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+            Label10.Text = GetStr(UseStr.故障报警) & "(0)"
 
 
         Else
