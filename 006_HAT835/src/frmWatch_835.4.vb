@@ -139,7 +139,7 @@ Partial Public Class frmWatch_835
                 ' those positions.
                 lbl_Status_S1.Text = ParaSet_835.Status_S1_C(2)
                 lbl_Status_S2.Text = ParaSet_835.Status_S2_C(2)
-                lbl_Status_S3.Text = ParaSet_835.Status_S2_C(2)
+                lbl_Status_S3.Text = ParaSet_835.Status_S3_C(2)
                 lbl_Status_Gen.Text = ParaSet_835.Status_Gen_C(8)
                 lbl_Status_ATS.Text = "开关状态"
                 Label36.Text = "自投自复"
