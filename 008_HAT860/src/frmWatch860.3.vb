@@ -119,6 +119,8 @@ Partial Public Class frmWatch860
             ' because a non-empty new list will differ in count.
             ListBox1.Items.Clear()
             ListBox2.Items.Clear()
+            Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+            Label10.Text = GetStr(UseStr.故障报警) & "(0)"
 
 
         Else
@@ -139,6 +141,7 @@ Partial Public Class frmWatch860
                 timer = Now.AddSeconds(10)
                 confirm = New frmConfirm
                 confirm.ShowDialog(Me)
+                confirm.Dispose()
                 Me.Timer1.Enabled = True
             End If
 
