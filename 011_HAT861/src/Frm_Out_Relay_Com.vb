@@ -7,6 +7,7 @@ Imports NorleNix.Common
 ''' SW3 in turn.
 ''' </summary>
 Public Class Frm_Out_Relay_Com
+    Private ReadValueFailed As Boolean = False
 #Region "Private Methods"
     ''' <summary>
     ''' EnabledChanged fires on both enabling and disabling. ReadValueFlag alone decides whether
@@ -21,7 +22,7 @@ Public Class Frm_Out_Relay_Com
     End Sub
 
     ''' <summary>
-    ''' Closing always saves, whatever ReadValueFlag holds.
+    ''' Closing saves whatever ReadValueFlag holds, unless the last ReadValue failed.
     ''' </summary>
     Private Sub Frm_Out_Relay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Call WriteValue()
@@ -80,6 +81,7 @@ Public Class Frm_Out_Relay_Com
     ''' output, SW2 source (ComboBox9) is 38 + 9 = 47.
     ''' </summary>
     Private Sub ReadValue()
+        ReadValueFailed = False
         Try
             Dim strtag As String = CType(Me.Tag, String)
             ' A Tag other than the three keys, including no Tag, matches no case. Nothing is
@@ -136,6 +138,7 @@ Public Class Frm_Out_Relay_Com
             End Select
         Catch ex As Exception
             ' The error is only reported. The form stays open with partly loaded values.
+            ReadValueFailed = True
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
     End Sub
@@ -144,12 +147,13 @@ Public Class Frm_Out_Relay_Com
     ''' will land in the wrong entries.
     ''' </summary>
     Private Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Try
             Dim strtag As String = CType(Me.Tag, String)
             Select Case strtag
                 Case "1-2"
-                    ' SelectedIndex is -1 when a list has no selection, and -1 is stored as is.
-                    ' This happens, for example, after a first ReadValue that stopped partway.
+                    ' After a failed ReadValue nothing is written (see ReadValueFailed), so boxes
+                    ' left with a stale or no selection never reach the table.
                     Define_861.BigConfig_3200.ConfigList(27).IndataValue = Me.ComboBox1.SelectedIndex
                     Define_861.BigConfig_3200.ConfigList(29).IndataValue = Me.ComboBox3.SelectedIndex
                     Define_861.BigConfig_3200.ConfigList(31).IndataValue = Me.ComboBox5.SelectedIndex
