@@ -275,6 +275,8 @@ Public Module WorkMain_861
                                     FE.ClearDatagridView()
                                 End If
                             End If
+                        Else
+                            ComCmd.ClrEventLog = False
                         End If
                     End If
 
