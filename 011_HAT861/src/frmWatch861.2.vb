@@ -110,6 +110,8 @@ Partial Public Class frmWatch861
             ' Emptying both lists means the count check refills them once data returns.
             ListBox1.Items.Clear()
             ListBox2.Items.Clear()
+            Label57.Text = GetStr(UseStr.警告报警) + "(0)"
+            Label10.Text = GetStr(UseStr.故障报警) + "(0)"
             Label41.Visible = False     '故障报警
             Exit Sub
         Else
