@@ -52,7 +52,7 @@ Partial Public Class frmWatch880
                     "BPS2开关合闸状态", "旁路S1合闸控制输出", "旁路S2合闸控制输出", "分閘", "主旁路開關選擇", "自投自復", "自投不自復", _
                     "溫度傳感器開路警告", "S1 PT斷線", "S2 PT斷線", _
                     "輸入1通信失敗警告", "輸入2通信失敗警告", "輸入3通信失敗警告", "輸入4通信失敗警告", "輸入5通信失敗警告", "輸入6通信失敗警告", "輸出1通信失敗警告", "輸出2通信失敗警告", "輸出3通信失敗警告", _
-                 "負載開關投切失敗警告", "接地故障警告", "負載開關跳脫警報", "綜保1通信失敗警告", "綜保2通信失敗警告", "發電機組1開機", "發電機組1待機"}
+                 "負載開關投切失敗警告", "接地故障警告", "負載開關跳脫警報", "綜保1通信失敗警告", "綜保2通信失敗警告", "發電機組開機", "發電機組待機"}
 
     ''' <summary>
     ''' English labels, in the same order and with the same 134-slot bound as UseStr_C. Some entries
@@ -63,7 +63,7 @@ Partial Public Class frmWatch880
                       "Input 3 Critical Failure", "1# Voltage Imbalance ", "1# Voltage Abnormal", "2# Voltage Imbalance ", "2# Voltage Abnormal", "1# Gen Fault", "2# Gen Fault", _
                       "1# Gen Fail to Stop", "2# Gen Fail to Stop", "Input 1 Warning", "Input 2 Warning", "Input 3 Warning", "Digital Input 1", "Digital Input 2", _
                       "Digital Input 3", "Digital Input 4", "Digital Input 5", "Digital Input 6", "Digital Input 7", "Digital Input 8", "Digital Input 9", _
-                      "Digital Input 10", "Digital Input 11", "Digital Input 12", "Trip", "Fault Alarm", "S1 Over Current Alarm", "S2 Over Current Alarm", " Forced Open Fault", _
+                      "Digital Input 10", "Digital Input 11", "Digital Input 12", "Trip", "Fault Alarm", "S1 Over Current Alarm", "S2 Over Current Alarm", " Forced Open Warn", _
                       "Under Volt Alarm", "Over Volt Alarm", "Sync Fail Warn", "S1 Failed to Close ", "S1 Failed to Open ", "S2 Failed to Close ", "S2 Failed to Open ", _
                       "S1 Over Current Trip", "S2 Over Current Trip", "Forced Open Fault", "S1 Genset Fault", "S2 Genset Fault", "Switch Trip Alarm", _
                       "S1 Trip Alarm", "Sync Fail Fault", "S1 Load End Dead", "S2 Load End Dead", "S2 BreakerTrip Alarm", "In 1 Com. Fault", "In 2 Com. Fault", _
