@@ -103,6 +103,8 @@ Partial Public Class frmWatch880
             ' count and is rebuilt.
             ListBox1.Items.Clear()
             ListBox2.Items.Clear()
+            Label57.Text = GetStr(UseStr.警告报警) + "(0)"
+            Label10.Text = GetStr(UseStr.故障报警) + "(0)"
 
 
             ' Everything below reads live data and is reached only when communication is good.
@@ -118,6 +120,7 @@ Partial Public Class frmWatch880
             timer = Now.AddSeconds(10)
             confirm = New frmConfirm
             confirm.ShowDialog(Me)
+            confirm.Dispose()
             Timer1.Enabled = True
         End If
         ' These are disabled in the error branch, so they must be re-enabled on every good tick.
