@@ -113,6 +113,8 @@ Partial Public Class frmWatch_833
             ' them.
             ListBox1.Items.Clear()
             ListBox2.Items.Clear()
+            Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+            Label10.Text = GetStr(UseStr.故障报警) & "(0)"
             Exit Sub
         End If
 
