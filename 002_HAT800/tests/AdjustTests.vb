@@ -32,6 +32,21 @@ Public Class AdjustTests
                 Assert.Contains(Info(Parameter.info_Text.误差太大_不能写入), d.Messages)
             End Using
             Assert.Equal(0UI, ComCmd.WriteJZData)
+
+            ' a small live reading gives a factor past the register's range: refused the same way
+            f.NumericUpDown1.Value = 230
+            RealTimeData(3) = 1
+            Using d As New Dialogs(DialogResult.OK)
+                f.Button1.PerformClick()
+                Assert.Contains(Info(Parameter.info_Text.误差太大_不能写入), d.Messages)
+            End Using
+            Assert.Equal(0UI, ComCmd.WriteJZData)
+
+            ' the current Default puts all four current factors back to 1000
+            f.Button18.Enabled = True
+            f.Button18.PerformClick()
+            Assert.Equal(&H2335UI, ComCmd.WriteJZData)
+            Assert.Equal(New UShort() {1000, 1000, 1000, 1000}, JZDataBuf)
         End Using
     End Sub
 End Class
