@@ -141,4 +141,13 @@ Public Class LoopTests
             Assert.False(ReadWriteData(1, 6, 2000, 5, 0, -1, 100))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub FontWrite_FailsWhenTheControllerDoesNotAnswer()
+        Using peer As New LinkPeer
+            Assert.False(ReadWriteZiKu(0, 10, ZK.ChinesePoint_Addr, 2, "0102"))
+            Assert.True(Common.ComData_Err)
+            Assert.Equal(3, Ui.Frames(peer, 10).Count)
+        End Using
+    End Sub
 End Class

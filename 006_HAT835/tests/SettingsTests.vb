@@ -96,6 +96,15 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub Description_WithItsLastGlyphCutOff_ReadsBackWithoutIt()
+        Config_string.控制器描述1 = "ABCDEFGHIJKLMNOPQRS中"
+        Config_string_Conversion_A()
+        Assert.Equal(&HFA53, CInt(BigConfig_3400.ConfigList(23).IndataValue))
+        Config_string_Conversion_B()
+        Assert.Equal("ABCDEFGHIJKLMNOPQRS", Config_string.控制器描述1)
+    End Sub
+
+    <Fact>
     Public Sub SaveFileAndLoadFile_RefuseWrongNameAndForeignFile()
         Ui.OpenNode("延时")
         Assert.False(Ui.Model.SaveFile(IO.Path.Combine(IO.Path.GetTempPath(), "x.txt")))
