@@ -56,4 +56,36 @@ Public Class BlackBoxTests
             f.Close()
         End Using
     End Sub
+
+    <Fact>
+    Public Sub CurveWindow_ReopenedWithTwoCurvesChosen_DrawsEachOnItsOwnSeries()
+        Dim settings = Global.HAT828.My.MySettingsProperty.Settings
+        Dim data(7, 59) As Double
+        For i = 0 To 59
+            data(0, i) = 200 + i        ' UA1
+            data(6, i) = 50             ' Fre.1
+        Next
+        settings.Series0 = 0
+        settings.Series1 = 6
+        settings.Series2 = -1
+        Try
+            Dim curve As New Frm_ReadLog With {.Tag = data}
+            curve.Show()
+            Assert.Equal({0, 6, -1}, {settings.Series0, settings.Series1, settings.Series2})
+            Assert.Equal({"UA1", "Fre.1"}, curve.ListView1.CheckedItems.Cast(Of ListViewItem).Select(Function(it) it.Text).ToArray())
+            Dim chart = curve.AxTChart1
+            Assert.True(chart.Series(0).Active)
+            Assert.Equal("UA1", chart.Series(0).Title)
+            Assert.Equal(259.0, chart.Series(0).PointValue(59))
+            Assert.True(chart.Series(1).Active)
+            Assert.Equal("Fre.1", chart.Series(1).Title)
+            Assert.Equal(50.0, chart.Series(1).PointValue(59))
+            Assert.False(chart.Series(2).Active)
+            curve.Close()
+        Finally
+            settings.Series0 = -1
+            settings.Series1 = -1
+            settings.Series2 = -1
+        End Try
+    End Sub
 End Class

@@ -31,6 +31,25 @@ Public Class LoopTests
     End Sub
 
     <Fact>
+    Public Sub ReadConfigStep_DescriptionEndingInHalfAPair_IsReadBack()
+        Using peer As New LinkPeer
+            ' "a" and ten "中" packed as the program packs them (FA00 per 中), cut at 20 bytes, so
+            ' the last byte is the first half of a pair
+            string_Conversion_A("a" & StrDup(10, "中"c), BigConfig_3400, 15)
+            For Each b In Blocks()
+                For Each c In b.ConfigList
+                    peer.Registers(c.Address) = c.IndataValue
+                Next
+            Next
+            Assert.Equal(&HFA00US, peer.Registers(BigConfig_3400.ConfigList(24).Address))
+            Common.ComCmd.RConfig = True
+            Ui.RunStep(3)
+            Assert.True(Common.ReadValueFlag)
+            Assert.Equal("a" & StrDup(9, "中"c), Config_string.控制器描述1)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReadConfigStep_FirstReadsTheFontWhenItIsNotKnown()
         Using peer As New LinkPeer
             peer.Registers(20000) = 1
