@@ -53,7 +53,7 @@ Public Module Mod_RWWord
             For I = 0 To 4 Step 1
                 ' Skipping pages 0 to 2 keeps the 6 KB that holds the first 256 glyphs. Page 3 is
                 ' &H803E000 and page 4 is &H803E800, the same page the WriteOther branch uses.
-                If ZK.StrDefaultNum > 256 And I < 3 Then Continue For
+                If ZK.StrDefaultNum >= 256 And I < 3 Then Continue For
                 debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK" & "擦除")
                 debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK擦除&H803C800" & " + " & I & " 后2k ")
                 If Not ReadWriteZiKu(0, 9, &H803C800 + I * 2048, 1) Then Common.WorkNum = 0 : Exit Sub
@@ -100,7 +100,7 @@ Public Module Mod_RWWord
 
             ' Locks the pages erased by ClrFlashZK, with the same skip for the first three.
             For I = 0 To 4 Step 1
-                If ZK.StrDefaultNum > 256 And I < 3 Then Continue For
+                If ZK.StrDefaultNum >= 256 And I < 3 Then Continue For
                 debugPrint(Format(Now(), "yyyy-MM-dd HH:mm:ss.fff").ToString & "ClrFlashZK" & "擦除")
                 If Not ReadWriteZiKu(0, 9, &H803C800 + I * 2048, 2) Then Common.WorkNum = 0 : Exit Sub
             Next I
@@ -455,18 +455,18 @@ Public Module Mod_RWWord
                     If Not (Asc(StrTemp) = &H80 Or AscW(StrTemp) < &HF7) Then
                         '如果发现新字，添加新字
                         '比如测量仪，不存在的值
-                        If InStr(ZK.StrWord, StrTemp) = 0 Then
+                        If InStr(ZK.StrWord, StrTemp, vbBinaryCompare) = 0 Then
                             ZK.StrWord = ZK.StrWord & StrTemp
                             ZK.WriteNewChinese = True
                         End If
                     End If
                 End If
                 If Not LabelStr Then
-                    If InStr(ZK.StrWord, StrTemp) > 0 Then
+                    If InStr(ZK.StrWord, StrTemp, vbBinaryCompare) > 0 Then
                         ' A table character is sent as &HFA00 plus its 0-based position, lead byte
                         ' first. The first character gives FA00 and the 257th gives FB00. The six
                         ' lead values FA to FF allow 1536 positions.
-                        StrChar = StrChar & Hex(InStr(ZK.StrWord, StrTemp) + &HFA00 - 1)
+                        StrChar = StrChar & Hex(InStr(ZK.StrWord, StrTemp, vbBinaryCompare) + &HFA00 - 1)
                     Else
                         StrChar = StrChar & Right("0" & Hex(Asc(StrTemp)), 2)
                     End If
@@ -557,12 +557,12 @@ Public Module Mod_RWWord
                 ' Here a character counts as table text when its UTF-16 code is &HFA or above or
                 ' its ANSI code is negative. Missing characters are appended to ZK.StrWord.
                 If AscW(strTemp) >= &HFA Or Asc(strTemp) < 0 Then
-                    T_Return = InStr(ZK.StrWord, strTemp)
+                    T_Return = InStr(ZK.StrWord, strTemp, vbBinaryCompare)
                     If T_Return > 0 Then
                         temp_string = temp_string & Hex(&HFA00 + T_Return - 1)
                     Else
                         ZK.StrWord = ZK.StrWord & strTemp
-                        T_Return = InStr(ZK.StrWord, strTemp)
+                        T_Return = InStr(ZK.StrWord, strTemp, vbBinaryCompare)
                         temp_string = temp_string & Hex(&HFA00 + T_Return - 1)
                         ZK.WriteNewChinese = True
                     End If
@@ -694,7 +694,7 @@ Public Module Mod_RWWord
             If temp_byte(WorkTimes) >= &HFA Then
                 ' A lead byte of &HFA or more starts a two-byte table code. For example, bytes FA
                 ' 05 give position 6 and FB 00 give 257, counting from 1 in ZK.StrWord.
-                temp_string = (CInt(temp_byte(WorkTimes)) - &HFA) * 256 + temp_byte(WorkTimes + 1) + 1
+                temp_string = If(WorkTimes < 19, (CInt(temp_byte(WorkTimes)) - &HFA) * 256 + temp_byte(WorkTimes + 1) + 1, Len(ZK.StrWord) + 1)
                 ' A position past the end of ZK.StrWord shows as a space.
                 If CInt(temp_string) <= Len(ZK.StrWord) Then
                     string_Conversion_B = string_Conversion_B & Mid(ZK.StrWord, CInt(temp_string), 1)
@@ -886,9 +886,8 @@ Start1:     ReadWriteZiKu_Result = False
         For J = 0 To TempData.Length - 3
             Calc_CRC(TempData(J))
         Next
-        ' For function 10 the reply counts as success once it arrives. The CRC is compared only
-        ' for function 9.
-        If FunNum = &HA Then
+        ' A reply counts as success only when its CRC matches, for both functions.
+        If FunNum = &HA And TempData(TempData.Length - 2) = CRCL And TempData(TempData.Length - 1) = CRCH Then
             ReadWriteZiKu_Result = True
         Else
             If TempData(TempData.Length - 2) = CRCL And TempData(TempData.Length - 1) = CRCH Then
