@@ -472,9 +472,11 @@ No_Create:
             LoadBigConfig(BigConfig_3200, xmlDoc)
             LoadBigConfig(BigConfig_3400, xmlDoc)
 
+            Config_string.控制器描述1 = ""
+            Config_string.控制器描述2 = ""
             Try
-                ' If Description1 is missing, Description2 is not read either, and both keep their
-                ' previous values.
+                ' If Description1 is missing, Description2 is not read either, and both stay
+                ' empty.
                 Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes("Value").Value
                 Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes("Value").Value
             Catch ex As Exception
@@ -528,11 +530,14 @@ No_Create:
                             Next z
                         Next
                     Next
+                    Dim oldPic As Image = userPagePic, oldDefPic As Image = PicDefine.userPagePic
                     userPagePic = bmp1
                     PicDefine.userPagePic = bmp1
                     isLoadPicture = True
+                    If oldPic IsNot Nothing Then oldPic.Dispose()
+                    If oldDefPic IsNot Nothing AndAlso oldDefPic IsNot oldPic Then oldDefPic.Dispose()
                 Catch ex As Exception
-
+                    If Not isLoadPicture Then bmp1.Dispose()
                 End Try
             End If
 
