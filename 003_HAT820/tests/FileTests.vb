@@ -53,4 +53,18 @@ Public Class FileTests
         Assert.False(m.LoadFile(bad))
         Assert.Equal(10US, BigConfig_2000.ConfigList(0).IndataValue)
     End Sub
+
+    <Fact>
+    Public Sub LoadingAFileWithoutDescriptions_DoesNotKeepTheEarlierOnes()
+        Dim m = NewModel()
+        Config_string.控制器描述1 = "Gen A"            ' from the file loaded before
+        Config_string.控制器描述2 = "Site B"
+        Dim file = TempFile("d.hgm")
+        IO.File.WriteAllText(file, "<Controller><Info><IFWriteContrPassword>0</IFWriteContrPassword></Info><Config>" &
+                             "<Config_2000><N0001 Value=""9""/></Config_2000></Config></Controller>")
+        Assert.True(m.LoadFile(file))
+        Assert.Equal(9US, BigConfig_2000.ConfigList(0).IndataValue)
+        Assert.Equal("", Config_string.控制器描述1)
+        Assert.Equal("", Config_string.控制器描述2)
+    End Sub
 End Class

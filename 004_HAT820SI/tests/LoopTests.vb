@@ -26,6 +26,23 @@ Public Class LoopTests
     End Sub
 
     <Fact>
+    Public Sub ReadConfigStep_DescriptionEndingInALeadByte_StillReadsTheLabels()
+        Using peer As New LinkPeer
+            For k = 0 To 9
+                peer.Registers(3415 + k) = &H2020
+                peer.Registers(4030 + k) = &H2020          ' the first load description, read after it
+            Next
+            peer.Registers(3424) = &HFA41                  ' bytes 18, 19: "A", then a lead byte with no second byte
+            Config_string.负载1描述1 = "old"
+            Common.ComCmd.RConfig = True
+            Ui.RunStep(3)
+            Assert.Equal("A", Config_string.控制器描述1)
+            Assert.Equal("", Config_string.负载1描述1)
+            Assert.True(Common.ReadValueFlag)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReadConfigStep_NoAnswer_GoesBackToStepOne()
         Using peer As New LinkPeer
             peer.Silent = True
