@@ -118,6 +118,8 @@ Partial Public Class frmWatch820
             ' Emptied lists have a count of 0, so on the first good tick with any active alarm the
             ' count differs and the list is refilled.
             ListBox2.Items.Clear()
+            Label57.Text = GetStr(UseStr.警告报警) & "(0)"
+            Label10.Text = GetStr(UseStr.故障报警) & "(0)"
 
             PictureBoxIn1.Tag = False
             PictureBoxIn2.Tag = False
@@ -174,6 +176,7 @@ Partial Public Class frmWatch820
                 timer = Now.AddSeconds(15)
                 confirm = New frmConfirm
                 confirm.ShowDialog(Me)
+                confirm.Dispose()
                 Timer1.Enabled = True
             End If
             Button11.Enabled = True
