@@ -5,6 +5,7 @@ Imports NorleNix.Common
 ''' three inputs (SW1 to SW3), and each input has a source box and an active-condition box.
 ''' </summary>
 Public Class Frm_Out_Relay_Com
+    Private ReadValueFailed As Boolean = False
 
     ''' <summary>
     ''' ReadValueFlag decides which way data moves each time the form is enabled or disabled: table
@@ -20,7 +21,8 @@ Public Class Frm_Out_Relay_Com
         End If
     End Sub
     ''' <summary>
-    ''' Closing the page always writes the current choices back, whatever ReadValueFlag is.
+    ''' Closing the page writes the current choices back, whatever ReadValueFlag is, unless the last
+    ''' ReadValue failed.
     ''' </summary>
     Private Sub Frm_Out_Relay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
@@ -80,7 +82,7 @@ Public Class Frm_Out_Relay_Com
     ''' use the same table entries for each box, or values will move between fields.
     ''' </summary>
     Private Sub ReadValue()
-
+        ReadValueFailed = False
         Try
             ' A Tag that matches none of the cases reads nothing, and the labels keep their
             ' designer text "1" and "2".
@@ -147,7 +149,8 @@ Public Class Frm_Out_Relay_Com
 
         Catch ex As Exception
             ' A stored value outside a box's item range throws here. The boxes after it in the
-            ' case keep their old selection, and only a message is shown.
+            ' case keep their old selection, so WriteValue is skipped until a ReadValue succeeds.
+            ReadValueFailed = True
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
 
@@ -156,6 +159,7 @@ Public Class Frm_Out_Relay_Com
     ''' Mirror of ReadValue. Each box writes back to the same table entry it was loaded from.
     ''' </summary>
     Private Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Try
 
             Dim str As String = Me.Tag
@@ -163,8 +167,8 @@ Public Class Frm_Out_Relay_Com
                 Case "1-2"
 
 
-                    ' A box with no selection has SelectedIndex −1, and that −1 is what gets
-                    ' stored.
+                    ' After a failed ReadValue nothing is written (see ReadValueFailed), so boxes
+                    ' left with a stale or no selection never reach the table.
                     BigConfig_3200.ConfigList(27).IndataValue = ComboBox1.SelectedIndex
                     BigConfig_3200.ConfigList(29).IndataValue = ComboBox3.SelectedIndex
                     BigConfig_3200.ConfigList(31).IndataValue = ComboBox5.SelectedIndex
