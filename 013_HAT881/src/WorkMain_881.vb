@@ -286,7 +286,7 @@ Public Module WorkMain_881
                     '------------------------------------------------------------------------
                 Case 8  '清历史记录
                     If ComCmd.ClrEventLog Then
-                        ' Outside rights 1 to 5, ClrEventLog stays set and nothing is shown.
+                        ' Outside rights 1 to 5, the request is dropped and nothing is shown.
                         If OperatePower = 1 Or OperatePower = 2 Or OperatePower = 3 Or OperatePower = 4 Or OperatePower = 5 Then
                             If ClearEvent() = False Then
                                 tempstr = Info(ParaSet_881.info_Text.清除历史记录失败)
@@ -301,6 +301,8 @@ Public Module WorkMain_881
                                     frmEvent = fr : frmEvent.ClearDatagridView()
                                 End If
                             End If
+                        Else
+                            ComCmd.ClrEventLog = False
                         End If
 
                     End If
