@@ -60,6 +60,27 @@ Public Class ModelTests
     End Sub
 
     <Fact>
+    Public Sub CombinedOutputs_FailedReloadWritesNoStaleChoicesBack()
+        Ui.Start()
+        Common.ReadValueFlag = False
+        For i = 26 To 37
+            Define_861.BigConfig_3200.ConfigList(i).IndataValue = 0
+        Next
+        Dim f As New Frm_Out_Relay_Com With {.Tag = "1-2"}
+        f.Show()
+        ' A reload stops at the out-of-range entry 29, so the boxes after it keep the old choices.
+        ' (ReadValue is called directly: under Mono the message box re-raises EnabledChanged.)
+        Define_861.BigConfig_3200.ConfigList(29).IndataValue = 999
+        Define_861.BigConfig_3200.ConfigList(31).IndataValue = 1
+        Dim read = GetType(Frm_Out_Relay_Com).GetMethod("ReadValue", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Assert.Equal(1, Ui.WithMsgBoxes(Sub() read.Invoke(f, Nothing)))
+        f.Close()
+        Assert.Equal(999US, Define_861.BigConfig_3200.ConfigList(29).IndataValue)
+        Assert.Equal(1US, Define_861.BigConfig_3200.ConfigList(31).IndataValue)
+        Define_861.BigConfig_3200.ConfigList(29).IndataValue = 0
+    End Sub
+
+    <Fact>
     Public Sub SaveThenLoad_GivesBlocksBackAndRefreshesOpenScreen()
         Ui.Start()
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "h861" & Guid.NewGuid().ToString("N"))

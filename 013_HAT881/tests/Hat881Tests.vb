@@ -251,6 +251,39 @@ Public Class Hat881Tests
         Assert.False(Common.ComCmd.RMonitorConfig)
     End Sub
 
+    <Fact>
+    Public Sub Monitor_AnsweredLoadTransferPromptSendsNoLaterCancel()
+        Ui.Init()
+        Array.Clear(RealTimeByteData, 0, RealTimeByteData.Length)
+        Dim w = CType(Ui.Open("实时监控"), frmWatch880)
+        w.Timer1.Stop()
+        '最大化的子窗体在 Mono 下使 DoEvents 不返回
+        w.WindowState = FormWindowState.Normal
+        RealTimeByteData(11) = 1 << 13
+        Dim answer As New Timer With {.Interval = 100}
+        AddHandler answer.Tick, Sub()
+                                    For Each c In Application.OpenForms.OfType(Of frmConfirm)().ToList()
+                                        c.OKButton.PerformClick()
+                                    Next
+                                End Sub
+        answer.Start()
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        GetType(frmWatch880).GetMethod("Timer1_Tick", flags).Invoke(w, {w, EventArgs.Empty})
+        answer.Dispose()
+        Assert.Equal(27UI, Common.ComCmd.RemoteControl)
+        Common.ComCmd.RemoteControl = 0
+        ' The prompt's own 10 s timeout passes; a prompt left alive would now send Cancel (28).
+        Dim prompt = GetType(frmWatch880).GetField("confirm", flags).GetValue(w)
+        GetType(frmConfirm).GetField("timer", flags).SetValue(prompt, Date.MinValue)
+        Dim until = Now.AddMilliseconds(500)
+        While Now < until
+            Application.DoEvents()
+        End While
+        Assert.Equal(0UI, Common.ComCmd.RemoteControl)
+        RealTimeByteData(11) = 0
+        Ui.Open("模块设置")
+    End Sub
+
     ''' <summary>Clicks a monitor button, closes the screen and runs one loop step.</summary>
     Private Shared Function ClickAndRun(ByVal peer As LinkPeer, ByVal pick As Func(Of frmWatch880, Button)) As Byte()
         Dim w = CType(Ui.Open("实时监控"), frmWatch880)
