@@ -186,6 +186,8 @@ Namespace Global.HAT833
                         IndataConfig(blk.Start + k) = CUShort(node.ChildNodes(k).Attributes("Value").Value)
                     Next
                 Next
+                Config_string.控制器描述1 = ""
+                Config_string.控制器描述2 = ""
                 Try
                     Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes("Value").Value
                     Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes("Value").Value
