@@ -525,11 +525,14 @@ Public Class HAT828
                     Next
                     ' Both picture references are replaced only after every pixel is set. On
                     ' failure, isLoadPicture stays False and the earlier pictures remain.
+                    Dim oldPic As Image = userPagePic, oldDefPic As Image = PicDefine.userPagePic
                     userPagePic = pImage
                     PicDefine.userPagePic = pImage
                     isLoadPicture = True
+                    If oldPic IsNot Nothing Then oldPic.Dispose()
+                    If oldDefPic IsNot Nothing AndAlso oldDefPic IsNot oldPic Then oldDefPic.Dispose()
                 Catch ex As Exception
-
+                    If Not isLoadPicture Then pImage.Dispose()
                 End Try
 
             End If
