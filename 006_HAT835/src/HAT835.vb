@@ -719,8 +719,10 @@ Public Class HAT835
             LoadBigConfig(BigConfig_4300, xmlDoc)
             LoadBigConfig(BigConfig_4400, xmlDoc)
             LoadBigConfig(BigConfig_4500, xmlDoc)
-            ' Missing descriptions are skipped and keep their previous text, instead of failing
-            ' the whole load.
+            ' Missing descriptions are skipped and left empty, instead of failing the whole
+            ' load.
+            Config_string.控制器描述1 = ""
+            Config_string.控制器描述2 = ""
             Try
                 Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes("Value").Value
                 Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes("Value").Value
@@ -777,11 +779,14 @@ Public Class HAT835
                     Next
                     ' isLoadPicture becomes True only after every pixel is set. If this fails, the
                     ' list stays filled but no picture is marked as loaded.
+                    Dim oldPic As Image = userPagePic, oldDefPic As Image = PicDefine.userPagePic
                     userPagePic = myBitmap
                     PicDefine.userPagePic = userPagePic
                     isLoadPicture = True
+                    If oldPic IsNot Nothing Then oldPic.Dispose()
+                    If oldDefPic IsNot Nothing AndAlso oldDefPic IsNot oldPic Then oldDefPic.Dispose()
                 Catch ex As Exception
-
+                    If Not isLoadPicture Then myBitmap.Dispose()
                 End Try
             End If
 
