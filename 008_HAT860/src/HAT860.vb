@@ -632,7 +632,9 @@ Public Class HAT860
 
             Dim ex As Exception
             ' Both descriptions share one Try. If Description1 is missing, Description2 is not
-            ' read either, and both keep their previous values.
+            ' read either, and both stay empty.
+            Config_string.控制器描述1 = ""
+            Config_string.控制器描述2 = ""
             Try
                 Config_string.控制器描述1 = xml.SelectSingleNode("//Description1").Attributes("Value").Value
                 Config_string.控制器描述2 = xml.SelectSingleNode("//Description2").Attributes("Value").Value
@@ -693,12 +695,16 @@ Public Class HAT860
                             Next
                         Next
                     Next
+                    Dim oldPic As Image = userPagePic, oldDefPic As Image = PicDefine.userPagePic
                     userPagePic = bitmap1
                     PicDefine.userPagePic = bitmap1
                     ' Set only after every pixel is drawn, so a failure in the drawing loop leaves
                     ' isLoadPicture False.
                     isLoadPicture = True
+                    If oldPic IsNot Nothing Then oldPic.Dispose()
+                    If oldDefPic IsNot Nothing AndAlso oldDefPic IsNot oldPic Then oldDefPic.Dispose()
                 Catch ex
+                    If Not isLoadPicture Then bitmap1.Dispose()
                 End Try
             End If
             ReadValueFlag = True
