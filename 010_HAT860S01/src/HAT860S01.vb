@@ -290,6 +290,8 @@ Public Class HAT860S01
                 LoadBigConfig(b, xml)
             Next
 
+            Config_string.控制器描述1 = ""
+            Config_string.控制器描述2 = ""
             Try
                 Config_string.控制器描述1 = xml.SelectSingleNode("//Description1").Attributes("Value").Value
                 Config_string.控制器描述2 = xml.SelectSingleNode("//Description2").Attributes("Value").Value
@@ -323,9 +325,12 @@ Public Class HAT860S01
                         Next
                     Next
                 Next
+                Dim oldPic As Image = userPagePic, oldDefPic As Image = PicDefine.userPagePic
                 userPagePic = bitmap1
                 PicDefine.userPagePic = bitmap1
                 isLoadPicture = True
+                If oldPic IsNot Nothing Then oldPic.Dispose()
+                If oldDefPic IsNot Nothing AndAlso oldDefPic IsNot oldPic Then oldDefPic.Dispose()
             End If
             ' 再把参数块的值送到当前页面
             ReadValueFlag = True
