@@ -497,9 +497,11 @@ Public Class HAT861
             LoadBigConfig(BigConfig_3400, xmlDoc) '自定义组合输出3-4
             LoadBigConfig(BigConfig_5000, xmlDoc) '模块设置
             '读取描述信息
+            Config_string.控制器描述1 = ""
+            Config_string.控制器描述2 = ""
             Try
                 ' The inner Try means a missing description does not fail the load. Any
-                ' description not read keeps its current value.
+                ' description not read stays empty.
                 Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes("Value").Value
                 Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes("Value").Value
             Catch ex As Exception
@@ -555,11 +557,14 @@ Public Class HAT861
                     Next
                     ' Both references are set only after every pixel is drawn. A failure in the
                     ' loop leaves the previous picture and isLoadPicture False.
+                    Dim oldPic As Image = userPagePic, oldDefPic As Image = PicDefine.userPagePic
                     userPagePic = picTmp
                     PicDefine.userPagePic = picTmp
                     isLoadPicture = True
+                    If oldPic IsNot Nothing Then oldPic.Dispose()
+                    If oldDefPic IsNot Nothing AndAlso oldDefPic IsNot oldPic Then oldDefPic.Dispose()
                 Catch ex As Exception
-
+                    If Not isLoadPicture Then picTmp.Dispose()
                 End Try
             End If
 
