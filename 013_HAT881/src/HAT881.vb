@@ -641,8 +641,10 @@ Public Class HAT881
             LoadBigConfig(BigConfig_4500, xmlDoc)
             LoadBigConfig(BigConfig_4800, xmlDoc)
             LoadBigConfig(BigConfig_5000, xmlDoc)
-            ' Descriptions are optional and keep their current values when missing; a missing
-            ' Description1 also skips Description2, since both share one Try.
+            ' Descriptions are optional and stay empty when missing; a missing Description1 also
+            ' skips Description2, since both share one Try.
+            Config_string.控制器描述1 = ""
+            Config_string.控制器描述2 = ""
             Try
                 Config_string.控制器描述1 = xmlDoc.SelectSingleNode("//Description1").Attributes("Value").Value
                 Config_string.控制器描述2 = xmlDoc.SelectSingleNode("//Description2").Attributes("Value").Value
@@ -705,11 +707,14 @@ Public Class HAT881
                             Next
                         Next
                     Next
+                    Dim oldPic As Image = userPagePic, oldDefPic As Image = PicDefine.userPagePic
                     userPagePic = tmpPic
                     PicDefine.userPagePic = tmpPic
                     isLoadPicture = True
+                    If oldPic IsNot Nothing Then oldPic.Dispose()
+                    If oldDefPic IsNot Nothing AndAlso oldDefPic IsNot oldPic Then oldDefPic.Dispose()
                 Catch ex As Exception
-
+                    If Not isLoadPicture Then tmpPic.Dispose()
                 End Try
             End If
             ' Reached only after every block, description and picture step finished. fr must be an
