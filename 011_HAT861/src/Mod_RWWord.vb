@@ -370,17 +370,17 @@ Module Mod_RWWord
                         '汉字
                     Else
                         '字符
-                        If InStr(ZK.StrWord, s, CompareMethod.Text) = 0 Then
+                        If InStr(ZK.StrWord, s, CompareMethod.Binary) = 0 Then
                             ZK.StrWord = ZK.StrWord + s
                             ZK.WriteNewChinese = True
                         End If
                     End If
                 End If
                 If Not LabelStr Then
-                    If InStr(ZK.StrWord, s, CompareMethod.Text) > 0 Then
+                    If InStr(ZK.StrWord, s, CompareMethod.Binary) > 0 Then
                         ' A character found in StrWord is sent as &HFA00 plus its zero-based
                         ' position. For example, the fifth character gives "FA04".
-                        ss += Hex(InStr(ZK.StrWord, s, CompareMethod.Text) + &HFA00 - 1)
+                        ss += Hex(InStr(ZK.StrWord, s, CompareMethod.Binary) + &HFA00 - 1)
                     Else
                         ss += Right("0" & Hex(Asc(s)), 2)
                     End If
@@ -418,12 +418,12 @@ Module Mod_RWWord
             For i = 1 To CInt(Len(inString))
                 s = Mid(inString, i, 1)
                 If AscW(s) >= &HFA Or Asc(s) < 0 Then
-                    j = InStr(ZK.StrWord, s, CompareMethod.Text)
+                    j = InStr(ZK.StrWord, s, CompareMethod.Binary)
                     If j > 0 Then
                         outString += Hex(&HFA00 + j - 1)
                     Else
                         ZK.StrWord = ZK.StrWord + s
-                        j = InStr(ZK.StrWord, s, CompareMethod.Text)
+                        j = InStr(ZK.StrWord, s, CompareMethod.Binary)
                         outString += Hex(&HFA00 + j - 1)
                         ZK.WriteNewChinese = True
                     End If
@@ -473,7 +473,7 @@ Module Mod_RWWord
             If StrByte(i) >= &HFA Then
                 ' A byte of &HFA or more opens a two-byte index. For example, FA 04 gives position
                 ' 5 in StrWord. An index past its end becomes a space.
-                j = ((StrByte(i) - &HFA) * 256 + StrByte(i + 1)) + 1
+                j = If(i < 19, ((StrByte(i) - &HFA) * 256 + StrByte(i + 1)) + 1, Len(ZK.StrWord) + 1)
                 If j <= Len(ZK.StrWord) Then
                     string_Conversion_B = string_Conversion_B + Mid(ZK.StrWord, j, 1)
                 Else
@@ -511,6 +511,7 @@ Module Mod_RWWord
         ' Com_Hold stays True for the whole transfer and is cleared only at Out62, which every
         ' exit path reaches.
         Com_Hold = True
+        Try
 LoopSend1:
         ' Each chunk or retry advances the progress bar by 3 or 5 until it reaches 95.
         If ProBarCurrentValue < 95 Then
@@ -647,9 +648,8 @@ LoopSend2:
             Calc_CRC(dataBuf(aaa))
         Next
 
-        ' Only function 9 replies are compared against the CRC; for function A, reaching this
-        ' point counts as success.
-        If FunNum = &HA Then
+        ' Replies to both functions are compared against the CRC.
+        If FunNum = &HA And dataBuf(dataBuf.Length - 2) = CRCL And dataBuf(dataBuf.Length - 1) = CRCH Then
 
             ReadWriteZiKu = True
         Else
@@ -673,6 +673,10 @@ LoopSend2:
             ByteLen -= LenOneMax '还剩多长的没传
             GoTo LoopSend1
         End If
+        Catch ex As Exception
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu" & ex.Message, False)
+            ReadWriteZiKu = False
+        End Try
 Out62:
         If Not ReadWriteZiKu Then ComData_Err = True Else ComData_Err = False
         Com_Hold = False
