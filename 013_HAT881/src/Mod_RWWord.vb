@@ -60,7 +60,7 @@ Module Mod_RWWord
             For DebugNum = 0 To 6 '点阵最多7个
                 ' For an extended library the first three pages, the 256 standard bitmaps, are
                 ' kept.
-                If ZK.StrDefaultNum > 256 And DebugNum < 3 Then Continue For '如果是扩展库，前3个不擦除
+                If ZK.StrDefaultNum >= 256 And DebugNum < 3 Then Continue For '如果是扩展库，前3个不擦除
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "ClrFlashZK擦除")
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "ClrFlashZK擦除&H803C800 + " + CStr(DebugNum) + " 后2k ")
                 ' Page n starts at &H803C800 + 2048 * n, so n = 6 gives &H803F800.
@@ -117,7 +117,7 @@ Module Mod_RWWord
             debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "WriteFlashZK写汉字加锁")
             ' Locks the bitmap pages under the same page test ClrFlashZK uses for erasing.
             For i = 0 To 6
-                If ZK.StrDefaultNum > 256 And i < 3 Then Continue For
+                If ZK.StrDefaultNum >= 256 And i < 3 Then Continue For
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString + "ClrFlashZK擦除")
                 If Not ReadWriteZiKu(0, 9, &H803C800 + 2048 * i, 2, "0") Then   '加锁
                     WorkNum = 0
@@ -363,9 +363,9 @@ Module Mod_RWWord
                     If Asc(Currentchar) = &H80 Or AscW(Currentchar) < &HF7 Then
                         '有可能是由于128当负数解析
                     Else
-                        ' vbTextCompare decides duplicates, so characters that compare equal
-                        ' as text share one StrWord entry.
-                        If InStr(ZK.StrWord, Currentchar, vbTextCompare) = 0 Then
+                        ' vbBinaryCompare decides duplicates, so characters that differ only in case
+                        ' or width get separate StrWord entries.
+                        If InStr(ZK.StrWord, Currentchar, vbBinaryCompare) = 0 Then
                             ZK.StrWord = ZK.StrWord & Currentchar
                             ZK.WriteNewChinese = True
                         End If
@@ -373,9 +373,9 @@ Module Mod_RWWord
                 End If
 
                 If LabelStr = False Then '标签不能用汉字在文本中显示
-                    If InStr(ZK.StrWord, Currentchar, vbTextCompare) > 0 Then
+                    If InStr(ZK.StrWord, Currentchar, vbBinaryCompare) > 0 Then
                         '如果找不到string2返回 0。如果找到string2，InStr返回string2在string1中的位置。
-                        ReadHZResult = ReadHZResult & Hex(InStr(ZK.StrWord, Currentchar, vbTextCompare) + 64000 - 1)
+                        ReadHZResult = ReadHZResult & Hex(InStr(ZK.StrWord, Currentchar, vbBinaryCompare) + 64000 - 1)
                     Else
                         ReadHZResult = ReadHZResult & Microsoft.VisualBasic.Right("0" & Hex$(Asc(Currentchar)), 2) ' hex 左边补0
                     End If
@@ -411,13 +411,13 @@ Module Mod_RWWord
                 If AscW(CharStr) >= &HFA Or Asc(CharStr) < 0 Then
                     ' Here an unknown wide character is appended to StrWord and
                     ' WriteNewChinese is set, so encoding also grows the table.
-                    Charnum = InStr(ZK.StrWord, CharStr, vbTextCompare) '如果已经有了，直接从字库中获取顺序号，不用再写
+                    Charnum = InStr(ZK.StrWord, CharStr, vbBinaryCompare) '如果已经有了，直接从字库中获取顺序号，不用再写
                     If Charnum > 0 Then
                         UcodeString = UcodeString & Hex(64000 + Charnum - 1)
                     Else
                         '写字库，每个字符的点阵都固定写入
                         ZK.StrWord = ZK.StrWord + CharStr
-                        Charnum = InStr(ZK.StrWord, CharStr, vbTextCompare)
+                        Charnum = InStr(ZK.StrWord, CharStr, vbBinaryCompare)
                         UcodeString = UcodeString & Hex(64000 + Charnum - 1)
                         ZK.WriteNewChinese = True
                     End If
@@ -464,7 +464,7 @@ Module Mod_RWWord
             If Readstr(TempN) >= &HFA Then
                 ' A byte of &HFA or more starts a two-byte position into StrWord, and the loop
                 ' skips its second byte.
-                Con_Num = ((Readstr(TempN) - &HFA) * 256 + Readstr(TempN + 1)) + 1  '得到字符串的位置
+                Con_Num = If(TempN < 19, ((Readstr(TempN) - &HFA) * 256 + Readstr(TempN + 1)) + 1, Len(ZK.StrWord) + 1)  '得到字符串的位置
                 If Con_Num <= Len(ZK.StrWord) Then
                     Con_str = Con_str + Mid(ZK.StrWord, Con_Num, 1)
                 Else
@@ -634,9 +634,8 @@ Module Mod_RWWord
                 For i = 0 To SendByte.Length - 3
                     Calc_CRC(SendByte(i))
                 Next
-                ' Only function 9 replies have their CRC compared. A function 10 reply is taken as
-                ' success without a CRC comparison.
-                If FunNum = &HA Then
+                ' Replies to both functions have their CRC compared.
+                If FunNum = &HA And SendByte(SendByte.Length - 2) = CRCL And SendByte(SendByte.Length - 1) = CRCH Then
                     ReadWriteZiKu = True
                 Else
                     If SendByte(SendByte.Length - 2) = CRCL And SendByte(SendByte.Length - 1) = CRCH Then
