@@ -56,15 +56,16 @@ Partial Public Class Frm_DateTime
             Exit Sub
         End If
         ReDim Define_820SI.JZDataBuf(6)
-        ' Uses the PC clock, with Now read again for each field. A click just before midnight can
-        ' pair one day's date with the next day's time.
-        Define_820SI.JZDataBuf(0) = Val(Now.Year.ToString.Substring(2))
-        Define_820SI.JZDataBuf(1) = Now.Month
-        Define_820SI.JZDataBuf(2) = Now.Day
+        ' Uses the PC clock, with Now read once so the date and time fields come from the same
+        ' instant.
+        Dim pcNow As DateTime = Now
+        Define_820SI.JZDataBuf(0) = Val(pcNow.Year.ToString.Substring(2))
+        Define_820SI.JZDataBuf(1) = pcNow.Month
+        Define_820SI.JZDataBuf(2) = pcNow.Day
         Define_820SI.JZDataBuf(3) = &HFFFF
-        Define_820SI.JZDataBuf(4) = Now.Hour
-        Define_820SI.JZDataBuf(5) = Now.Minute
-        Define_820SI.JZDataBuf(6) = Now.Second
+        Define_820SI.JZDataBuf(4) = pcNow.Hour
+        Define_820SI.JZDataBuf(5) = pcNow.Minute
+        Define_820SI.JZDataBuf(6) = pcNow.Second
         Define_820SI.JZFFFFEnable = True
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_821SI.Addr_Monitor + 100
     End Sub
