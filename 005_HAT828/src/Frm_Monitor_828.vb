@@ -129,13 +129,14 @@ Public Class Frm_DateTime : Inherits Frm_LiveWords
             Exit Sub
         End If
         ReDim JZDataBuf(6)
-        JZDataBuf(0) = Val(Now.Year.ToString.Substring(2))
-        JZDataBuf(1) = Now.Month
-        JZDataBuf(2) = Now.Day
+        Dim pcNow As DateTime = Now
+        JZDataBuf(0) = Val(pcNow.Year.ToString.Substring(2))
+        JZDataBuf(1) = pcNow.Month
+        JZDataBuf(2) = pcNow.Day
         JZDataBuf(3) = &HFFFF
-        JZDataBuf(4) = Now.Hour
-        JZDataBuf(5) = Now.Minute
-        JZDataBuf(6) = Now.Second
+        JZDataBuf(4) = pcNow.Hour
+        JZDataBuf(5) = pcNow.Minute
+        JZDataBuf(6) = pcNow.Second
         JZFFFFEnable = True
         ComCmd.WriteJZData = Addr_Monitor + 100
     End Sub
