@@ -406,13 +406,14 @@ Partial Public Class Frm_DateTime
         Else
             ReDim JZDataBuf(6)
             ' The year is reduced the same way as in TimeSet_Command_Click, so 2024 is sent as 24.
-            JZDataBuf(0) = Val(Now.Year.ToString.Substring(2))
-            JZDataBuf(1) = Now.Month
-            JZDataBuf(2) = Now.Day
+            Dim pcNow As DateTime = Now
+            JZDataBuf(0) = Val(pcNow.Year.ToString.Substring(2))
+            JZDataBuf(1) = pcNow.Month
+            JZDataBuf(2) = pcNow.Day
             JZDataBuf(3) = 65535
-            JZDataBuf(4) = Now.Hour
-            JZDataBuf(5) = Now.Minute
-            JZDataBuf(6) = Now.Second
+            JZDataBuf(4) = pcNow.Hour
+            JZDataBuf(5) = pcNow.Minute
+            JZDataBuf(6) = pcNow.Second
             JZFFFFEnable = True
             ComCmd.WriteJZData = 0 + Addr_Monitor + 100
         End If
