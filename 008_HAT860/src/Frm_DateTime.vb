@@ -56,15 +56,16 @@ Partial Public Class Frm_DateTime
             Exit Sub
         End If
         ReDim Define_860.JZDataBuf(6)
-        ' Uses the PC clock, with Now read again for each field. A click just before midnight can
-        ' pair one day's date with the next day's time.
-        Define_860.JZDataBuf(0) = Val(Now.Year.ToString.Substring(2))
-        Define_860.JZDataBuf(1) = Now.Month
-        Define_860.JZDataBuf(2) = Now.Day
+        ' Uses the PC clock, with Now read once so the date and time fields come from the same
+        ' instant.
+        Dim pcNow As DateTime = Now
+        Define_860.JZDataBuf(0) = Val(pcNow.Year.ToString.Substring(2))
+        Define_860.JZDataBuf(1) = pcNow.Month
+        Define_860.JZDataBuf(2) = pcNow.Day
         Define_860.JZDataBuf(3) = &HFFFF
-        Define_860.JZDataBuf(4) = Now.Hour
-        Define_860.JZDataBuf(5) = Now.Minute
-        Define_860.JZDataBuf(6) = Now.Second
+        Define_860.JZDataBuf(4) = pcNow.Hour
+        Define_860.JZDataBuf(5) = pcNow.Minute
+        Define_860.JZDataBuf(6) = pcNow.Second
         Define_860.JZFFFFEnable = True
         NorleNix.Common.ComCmd.WriteJZData = Mod_Enum_860.Addr_Monitor + 100
     End Sub
