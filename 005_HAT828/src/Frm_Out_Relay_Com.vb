@@ -6,6 +6,7 @@ Imports NorleNix
 ''' and an active-state combo (even-numbered).
 ''' </summary>
 Public Class Frm_Out_Relay_Com
+    Private ReadValueFailed As Boolean = False
 
     Private Sub Frm_Out_Relay_Com_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
         ' The same event moves data in either direction. Common.ReadValueFlag decides whether the
@@ -20,7 +21,7 @@ Public Class Frm_Out_Relay_Com
     End Sub
 
     Private Sub Frm_Out_Relay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        ' Closing always saves, whatever ReadValueFlag says.
+        ' Closing saves whatever ReadValueFlag says, unless the last ReadValue failed.
         WriteValue()
     End Sub
 
@@ -82,6 +83,7 @@ Public Class Frm_Out_Relay_Com
     ''' second uses base+6..base+11.
     ''' </summary>
     Private Sub ReadValue()
+        ReadValueFailed = False
         Try
 
             Dim tagStr As String = Me.Tag
@@ -145,6 +147,7 @@ Public Class Frm_Out_Relay_Com
             End Select
         Catch ex As Exception
             ' The error is shown and not rethrown, so callers carry on.
+            ReadValueFailed = True
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
 
@@ -155,12 +158,14 @@ Public Class Frm_Out_Relay_Com
     ''' Tag saves nothing.
     ''' </summary>
     Private Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Try
 
             Dim tagStr As String = Me.Tag
             Select Case tagStr
                 Case "1-2"
-                    ' A combo with no selection stores -1.
+                    ' After a failed ReadValue nothing is written (see ReadValueFailed), so boxes
+                    ' left with a stale or no selection never reach the table.
                     BigConfig_3200.ConfigList(25).IndataValue = ComboBox1.SelectedIndex
                     BigConfig_3200.ConfigList(27).IndataValue = ComboBox3.SelectedIndex
                     BigConfig_3200.ConfigList(29).IndataValue = ComboBox5.SelectedIndex
