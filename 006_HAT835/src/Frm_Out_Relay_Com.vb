@@ -9,6 +9,7 @@ Imports NorleNix
 ''' pair sit in consecutive ConfigList entries, starting at 24, 36 or 48.
 ''' </summary>
 Public Class Frm_Out_Relay_Com
+    Private ReadValueFailed As Boolean = False
     Private Sub Frm_Out_Relay_Com_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs) Handles Me.EnabledChanged
         ' Runs when the form is enabled and also when it is disabled. Common.ReadValueFlag, not
         ' the new Enabled state, decides whether values are loaded or saved.
@@ -16,7 +17,8 @@ Public Class Frm_Out_Relay_Com
     End Sub
 
     Private Sub Frm_Out_Relay_Com_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        ' Closing the form always saves the current selections back to the shared list.
+        ' Closing the form saves the current selections back to the shared list, unless the last
+        ' ReadValue failed.
         Call WriteValue()
     End Sub
 
@@ -83,7 +85,7 @@ Public Class Frm_Out_Relay_Com
     ''' value, nothing is loaded and the labels keep their designer text.
     ''' </summary>
     Private Sub ReadValue()
-
+        ReadValueFailed = False
         Try
             Dim tag As String
             tag = Me.Tag
@@ -152,8 +154,9 @@ Public Class Frm_Out_Relay_Com
             End Select
 
         Catch ex As Exception
-            ' Any failure is only reported in a message box. Nothing is rolled back, and no value
-            ' is retried.
+            ' Any failure is reported in a message box, and WriteValue is skipped until a ReadValue
+            ' succeeds. Nothing is rolled back, and no value is retried.
+            ReadValueFailed = True
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
 
@@ -164,13 +167,15 @@ Public Class Frm_Out_Relay_Com
     ''' to the mapping must be made in both methods.
     ''' </summary>
     Private Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Try
             Dim tag As String
             tag = Me.Tag
             Select Case tag
                 Case "1-2"
-                    ' The item position is stored, not its text. A combo box with no selection
-                    ' stores -1.
+                    ' The item position is stored, not its text. After a failed ReadValue nothing is
+                    ' written (see ReadValueFailed), so boxes left with a stale or no selection
+                    ' never reach the table.
                     Define_835.BigConfig_3200.ConfigList(25).IndataValue = Me.ComboBox1.SelectedIndex
                     Define_835.BigConfig_3200.ConfigList(27).IndataValue = Me.ComboBox3.SelectedIndex
                     Define_835.BigConfig_3200.ConfigList(29).IndataValue = Me.ComboBox5.SelectedIndex
