@@ -5,6 +5,7 @@ Imports NorleNix
 ''' "3-4" or "5-6"); each pair owns 12 consecutive entries of BigConfig_3200.ConfigList.
 ''' </summary>
 Public Class Frm_Out_Relay_Com
+    Private ReadValueFailed As Boolean = False
 
     ''' <summary>
     ''' Any change of Enabled either reloads the boxes from the configuration list or stores them
@@ -19,7 +20,8 @@ Public Class Frm_Out_Relay_Com
     End Sub
 
     ''' <summary>
-    ''' Closing the form always stores the current selections into the configuration list.
+    ''' Closing the form stores the current selections into the configuration list, unless the
+    ''' last ReadValue failed.
     ''' </summary>
     Private Sub Frm_Out_Relay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Call WriteValue()
@@ -90,6 +92,7 @@ Public Class Frm_Out_Relay_Com
     '@Lanuage       :visual Basic 2008
     '=======================================================================
     Private Sub ReadValue()
+        ReadValueFailed = False
         Dim txt As String
         Try
             ' A Tag other than the three cases, or no Tag at all, matches no case. Nothing is read
@@ -154,6 +157,7 @@ Public Class Frm_Out_Relay_Com
             End Select
         Catch ex As Exception
             ' Any failure ends up here, and the read stops at the first bad entry.
+            ReadValueFailed = True
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
     End Sub
@@ -166,13 +170,15 @@ Public Class Frm_Out_Relay_Com
     '@Lanuage       :visual Basic 2008
     '=======================================================================
     Private Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Dim txt As String
         Try
             txt = Me.Tag
             Select Case txt
                 Case "1-2"
-                    ' These indices must stay the mirror of ReadValue. A box with nothing selected
-                    ' writes -1.
+                    ' These indices must stay the mirror of ReadValue. After a failed ReadValue
+                    ' nothing is written (see ReadValueFailed), so boxes left with a stale or no
+                    ' selection never reach the table.
                     BigConfig_3200.ConfigList(27).IndataValue = ComboBox1.SelectedIndex
                     BigConfig_3200.ConfigList(29).IndataValue = ComboBox3.SelectedIndex
                     BigConfig_3200.ConfigList(31).IndataValue = ComboBox5.SelectedIndex
