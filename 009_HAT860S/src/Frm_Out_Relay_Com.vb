@@ -6,6 +6,7 @@ Imports NorleNix
 ''' controls and the table untouched.
 ''' </summary>
 Public Class Frm_Out_Relay_Com
+    Private ReadValueFailed As Boolean = False
 
     ''' <summary>
     ''' Common.ReadValueFlag sets the direction. When it is set, table values are pulled into the
@@ -21,7 +22,7 @@ Public Class Frm_Out_Relay_Com
     End Sub
 
     ''' <summary>
-    ''' Closing always saves, whatever ReadValueFlag holds.
+    ''' Closing saves whatever ReadValueFlag holds, unless the last ReadValue failed.
     ''' </summary>
     Private Sub Frm_Out_Relay_Com_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         WriteValue()
@@ -87,6 +88,7 @@ Public Class Frm_Out_Relay_Com
     ''' "3-4" the base is 38, so ComboBox7 (second output, SW1 source) reads entry 38 + 6 + 1 = 45.
     ''' </summary>
     Private Sub ReadValue()
+        ReadValueFailed = False
         Try
             Dim tagstr As String
             tagstr = CType(Tag, String)
@@ -144,6 +146,7 @@ Public Class Frm_Out_Relay_Com
         Catch ex As Exception
             ' A failure stops at the control being set, and controls after it keep what they
             ' showed before. The user only sees the message.
+            ReadValueFailed = True
             MsgBox(Me.Text + " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
     End Sub
@@ -152,6 +155,7 @@ Public Class Frm_Out_Relay_Com
     ''' when entries move.
     ''' </summary>
     Private Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Try
             Dim tagstr As String
             tagstr = CType(Tag, String)
