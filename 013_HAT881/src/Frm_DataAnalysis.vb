@@ -193,6 +193,7 @@ Public Class Frm_DataAnalysis
         frm.Tag = MoreEventRecord_Small
         frm.ShowDialog()
         frm.Close()
+        frm.Dispose()
     End Sub
     Public Sub UI_ReadLog()
         If DataGridView1.InvokeRequired Then
