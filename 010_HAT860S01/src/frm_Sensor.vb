@@ -142,6 +142,7 @@ Public Class frm_Sensor
       ' The curve editor may change Curve_Index, so the selection is taken back from it.
       ComboBox1.SelectedIndex = Define_860S01.CurveDefine.Curve_Index
       frm_Curve1.Close()
+      frm_Curve1.Dispose()
    End Sub
 
    Private Sub ComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
