@@ -8,12 +8,15 @@ Public Class Frm_ExtendInput
     Private index As UShort = 0    '代表几号输入口
 
     Private Combo_Input(), Combo_Type() As ComboBox
+    ' Set while ReadValue runs: under Mono a message box disables and re-enables this form.
+    Private reading As Boolean
 
     ''' <summary>
     ''' ReadValueFlag sets the direction. When it is True, the controls are refreshed from the
     ''' table. Otherwise, the current control values are pushed into the table.
     ''' </summary>
     Private Sub Frm_ExtendInput_EnabledChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If reading Then Exit Sub
         If NorleNix.Common.ReadValueFlag = True Then
             ReadValue()
         Else
@@ -101,22 +104,27 @@ Public Class Frm_ExtendInput
     End Sub
 
     Private Sub ReadValue()
+        reading = True
         Try
             ' Function boxes are loaded before type boxes. Each function assignment fires
-            ' SelectedIndexChanged and so JC_ITEM, which compares it with boxes already loaded and
-            ' with boxes still showing earlier values. A duplicate in the table therefore raises
+            ' SelectedIndexChanged and so JC_ITEM, which compares it with boxes already loaded;
+            ' the others are set to item 0 first. A duplicate in the table therefore raises
             ' the warning during loading.
             Me.CheckBox1.Checked = IIf(Define_881.BigConfig_4500.ConfigList(0 + index * blockSize).IndataValue = 1, True, False)
             ' This is set directly because CheckedChanged does not fire when the loaded state
             ' equals the current one.
             Me.Panel0.Enabled = IIf(Define_881.BigConfig_4500.ConfigList(0 + index * blockSize).IndataValue = 1, True, False)
             ' SelectedIndex throws if the stored value is below -1 or not less than the item
-            ' count. The catch then leaves this and every later control unchanged.
+            ' count. The catch then skips this and every later control; once the function boxes
+            ' are reset below, those not yet loaded keep item 0.
             Me.ComboBox0.SelectedIndex = Define_881.BigConfig_4500.ConfigList(1 + index * blockSize).IndataValue
             Me.EditConfig_1.CValue = Define_881.BigConfig_4500.ConfigList(2 + index * blockSize).IndataValue
             ' Offsets within the block are: 0 enable, 1 fail action, 2 address, then input n
             ' (1-based) function at 2n+1 and type at 2n+2. For example, input 16 uses 33 and 34,
             ' and 35 to 39 are not touched here.
+            For Each c As ComboBox In Combo_Input
+                c.SelectedIndex = 0
+            Next
             Me.ComboBox1.SelectedIndex = Define_881.BigConfig_4500.ConfigList(3 + index * blockSize).IndataValue : Me.ComboBox3.SelectedIndex = Define_881.BigConfig_4500.ConfigList(5 + index * blockSize).IndataValue
             Me.ComboBox5.SelectedIndex = Define_881.BigConfig_4500.ConfigList(7 + index * blockSize).IndataValue : Me.ComboBox7.SelectedIndex = Define_881.BigConfig_4500.ConfigList(9 + index * blockSize).IndataValue
             Me.ComboBox9.SelectedIndex = Define_881.BigConfig_4500.ConfigList(11 + index * blockSize).IndataValue : Me.ComboBox11.SelectedIndex = Define_881.BigConfig_4500.ConfigList(13 + index * blockSize).IndataValue
@@ -138,6 +146,8 @@ Public Class Frm_ExtendInput
             ' Failure is only reported; the table and the controls stay as far as they got.
             MsgBox(Me.Text & " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
             Exit Sub
+        Finally
+            reading = False
         End Try
     End Sub
 
