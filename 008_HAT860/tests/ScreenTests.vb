@@ -71,4 +71,54 @@ Public Class ScreenTests
         Assert.Equal("S1合闸", Ui.Find(Of Button)(f, "ButtonM1").Text)
         f.Close()
     End Sub
+
+    <Fact>
+    Public Sub ExtendInputScreen_ReloadWithSwappedFunctions_ShowsThemWithoutWarning()
+        BigConfig_4500.ConfigList(3).IndataValue = 5
+        BigConfig_4500.ConfigList(5).IndataValue = 7
+        Dim f = Ui.OpenNode("扩展输入控制1")
+        f.AutoSize = False ' as FrmMain does after a node click (Mono loops laying out a self-sizing child)
+        BigConfig_4500.ConfigList(3).IndataValue = 7
+        BigConfig_4500.ConfigList(5).IndataValue = 5
+        Dim shown = Ui.Closed
+        Common.ReadValueFlag = True
+        f.Enabled = False : f.Enabled = True
+        Assert.Equal(shown, Ui.Closed)
+        Assert.Equal(7, Ui.Find(Of ComboBox)(f, "ComboBox1").SelectedIndex)
+        Assert.Equal(5, Ui.Find(Of ComboBox)(f, "ComboBox3").SelectedIndex)
+        f.Close()
+        Assert.Equal(7, BigConfig_4500.ConfigList(3).IndataValue)
+        Assert.Equal(5, BigConfig_4500.ConfigList(5).IndataValue)
+    End Sub
+
+    <Fact>
+    Public Sub ExtendInputScreen_ReloadWithRealDuplicate_WarnsAndFallsBackToItemZero()
+        BigConfig_4500.ConfigList(3).IndataValue = 5
+        BigConfig_4500.ConfigList(5).IndataValue = 7
+        Dim f = Ui.OpenNode("扩展输入控制1")
+        f.AutoSize = False ' as FrmMain does after a node click (Mono loops laying out a self-sizing child)
+        BigConfig_4500.ConfigList(5).IndataValue = 5
+        Dim shown = Ui.Closed
+        Common.ReadValueFlag = True
+        f.Visible = False : f.Visible = True
+        Assert.True(Ui.Closed > shown)
+        Assert.Equal(5, Ui.Find(Of ComboBox)(f, "ComboBox1").SelectedIndex)
+        Assert.Equal(0, Ui.Find(Of ComboBox)(f, "ComboBox3").SelectedIndex)
+        f.Close()
+        Assert.Equal(0, BigConfig_4500.ConfigList(5).IndataValue)
+    End Sub
+
+    <Fact>
+    Public Sub MonitorScreen_ClosedLoadConfirmation_LeavesNoTimerToSendCancelLater()
+        Dim f = Ui.OpenNode("实时监控")
+        f.AutoSize = False ' as FrmMain does after a node click (Mono loops laying out a self-sizing child)
+        RealTimeByteData(11) = 1 << 13
+        Dim tick = f.GetType().GetMethod("Timer1_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        tick.Invoke(f, {f, EventArgs.Empty})
+        RealTimeByteData(11) = 0
+        Dim confirm = CType(f.GetType().GetField("confirm", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), frmConfirm)
+        ' a timer still running sends the cancel code 28 once the dialog's ten seconds are over
+        Assert.False(confirm.Timer1.Enabled)
+        f.Close()
+    End Sub
 End Class

@@ -9,6 +9,8 @@ Imports System.Windows.Forms
 Module Ui
     Public Model As Global.HAT860.HAT860
     Private Closer As Timer
+    ''' <summary>关闭的提示框个数</summary>
+    Public Closed As Integer
 
     Public Sub Setup()
         If Closer IsNot Nothing Then Closer.Dispose()
@@ -36,7 +38,7 @@ Module Ui
         Closer = New Timer With {.Interval = 100}
         AddHandler Closer.Tick, Sub()
                                     For Each f In Application.OpenForms.Cast(Of Form).ToList()
-                                        If f.Modal Then f.Close()
+                                        If f.Modal Then f.Close() : Closed += 1
                                     Next
                                 End Sub
         Closer.Start()
