@@ -1,4 +1,0 @@
-Partial Public Class frm_Adjust
-    Inherits System.Windows.Forms.Form
-
-End Class
