@@ -1,5 +1,5 @@
 Imports NorleNix.Norlenix.PC.PCCommHt800Single
-Partial Public Class frmMain
+Partial Public Class FrmMain
 #Region "串口操作"
     ''' <summary>
     ''' Class-level Dim makes this Private to frmMain, so only the form's own partial files can
