@@ -151,8 +151,8 @@ Partial Public Class frmWatch_833
 
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectionChangeCommitted
-        debugPrint("ComboBox1_SelectedIndexChanged   " & CStr(ComboBox1.SelectedIndex), False)
+    Private Sub ComboBox1_SelectionChangeCommitted(sender As System.Object, e As System.EventArgs) Handles ComboBox1.SelectionChangeCommitted
+        debugPrint("ComboBox1_SelectionChangeCommitted   " & CStr(ComboBox1.SelectedIndex), False)
         ' SelectionChangeCommitted is raised only for changes made by the user, so index changes
         ' made by code do not send a command.
         RemoteContorlFlag = -1
@@ -173,7 +173,7 @@ Partial Public Class frmWatch_833
         ComboBox1.Tag = False
     End Sub
 
-    Private Sub frmWatch_832_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub frmWatch_833_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         ' Focus is moved to CheckBox1 whenever visibility changes, so ComboBox1 never keeps it.
         CheckBox1.Focus()
     End Sub
