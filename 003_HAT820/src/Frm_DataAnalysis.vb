@@ -26,7 +26,7 @@ Public Class Frm_DataAnalysis
 
     End Sub
 
-    Private Sub Frm_DataAnlysis_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_DataAnalysis_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         DataGridView1.AutoGenerateColumns = False
         DataGridView1.Rows.Clear()
@@ -264,7 +264,7 @@ Public Class Frm_DataAnalysis
         End If
     End Sub
 
-    Private Sub Frm_DataAnlysis_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Frm_DataAnalysis_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' These must match the AddHandler calls in Load. Otherwise the events would still call
         ' into this closed form.
         RemoveHandler ReadMoreOverEvent_Big, AddressOf UI_ReadLog

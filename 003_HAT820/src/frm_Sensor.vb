@@ -5,7 +5,7 @@ Imports NorleNix.Common
 
 Public Class frm_Sensor
 
-   Private Sub Frm_StartStop_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
+   Private Sub frm_Sensor_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.EnabledChanged
       If ReadValueFlag = True Then
          ReadValue()
       Else
@@ -13,13 +13,13 @@ Public Class frm_Sensor
       End If
 
    End Sub
-   Private Sub Frm_StartStop_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+   Private Sub frm_Sensor_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
       ' Edits are always written back on close, whatever ReadValueFlag is.
       WriteValue()
 
    End Sub
 
-   Private Sub Frm_StartStop_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
+   Private Sub frm_Sensor_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.VisibleChanged
       If Me.Visible = True Then
          If ReadValueFlag = True Then
             ReadValue()
@@ -31,7 +31,7 @@ Public Class frm_Sensor
 
    End Sub
 
-   Private Sub Frm_StartStop_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+   Private Sub frm_Sensor_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
       Linguister()
       ' Linguister must run first because it fills ComboBox1. Setting SelectedIndex on an empty
       ' list throws.

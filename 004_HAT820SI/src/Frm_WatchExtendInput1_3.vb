@@ -7,7 +7,7 @@ Partial Public Class Frm_WatchExtendInput1_3
     ''' The Handles clause binds this method to this form's FormClosed event, whatever its name
     ''' says. Renaming it changes nothing.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendInput1_3_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Remote monitoring is ended when the window closes, so it does not outlive the form.
         ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
@@ -17,7 +17,7 @@ Partial Public Class Frm_WatchExtendInput1_3
     ''' <summary>
     ''' The Handles clause binds this method to this form's Load event, whatever its name says.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendInput1_3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both flags are set before the first tick runs, so the initial read already sees them.
         ComCmd.RMonitorConfigOnce = True
         ComCmd.OnCommunicationSet = False

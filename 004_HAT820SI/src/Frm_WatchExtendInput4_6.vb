@@ -6,7 +6,7 @@ Partial Public Class Frm_WatchExtendInput4_6
     ''' <summary>
     ''' Clears the monitoring request and stops polling once the window has closed.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendInput4_6_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         ComCmd.RMonitorConfig = False
 
@@ -14,7 +14,7 @@ Partial Public Class Frm_WatchExtendInput4_6
 
     End Sub
 
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendInput4_6_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Asks the device for its monitoring setup a single time, not on every poll.
         ComCmd.RMonitorConfigOnce = True

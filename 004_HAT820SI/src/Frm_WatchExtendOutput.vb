@@ -6,7 +6,7 @@ Partial Public Class Frm_WatchExtendOutput
     ''' The Handles clause, not the method name, ties this to the form's Load event, so the name
     ''' need not match the class.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both flags are set before the timer starts and before the direct tick below, so that
         ' first tick already sees them.
         ComCmd.RMonitorConfigOnce = True
@@ -26,7 +26,7 @@ Partial Public Class Frm_WatchExtendOutput
     ''' <summary>
     ''' Also tied to its event by the Handles clause rather than by its name.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendOutput_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
         ' Disabling the timer stops further ticks from running against a form that has already
         ' closed.

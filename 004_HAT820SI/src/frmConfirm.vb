@@ -6,7 +6,7 @@ Public Class frmConfirm
     ''' </summary>
     Private timer As DateTime
 
-    Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmConfirm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         timer = Now
         timer = timer.AddSeconds(10)
         Timer1.Start()

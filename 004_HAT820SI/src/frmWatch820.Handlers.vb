@@ -39,11 +39,11 @@ Partial Public Class frmWatch820
     ''' Clears the flag that Load sets to True, so RMonitorConfig goes back to False whenever this
     ''' form closes.
     ''' </summary>
-    Private Sub frmWatch_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmWatch820_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
     End Sub
 
-    Private Sub frmWatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWatch820_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Every input and output picture carries a Boolean in Tag. Seeding all of them with False
         ' gives each one a defined starting state before the first status update.
         PictureBoxIn1.Tag = False

@@ -3,7 +3,7 @@ Imports NorleNix
 Public Class Frm_ACVolt
 
 
-    Private Sub Frm_Gen2_Volt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_ACVolt_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
         ' Common.ReadValueFlag sets the direction: true loads the controls from the shared table,
         ' false stores them back. This runs on both enabling and disabling.
         If Common.ReadValueFlag = True Then
@@ -24,12 +24,12 @@ Public Class Frm_ACVolt
         End If
     End Sub
 
-    Private Sub Frm_Gen2_Volt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_ACVolt_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Closing always writes back, whatever Common.ReadValueFlag says.
         WriteValue()
     End Sub
 
-    Private Sub Frm_Gen2_Volt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_ACVolt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The designer labels are replaced by the selected language before the values are loaded.
         Linguister()
         ReadValue()

@@ -174,7 +174,7 @@ Partial Public Class frm_Adjust
     ''' <summary>
     ''' Reading of calibration data stops when the form closes.
     ''' </summary>
-    Private Sub frmAdjust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frm_Adjust_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ComCmd.ReadJZData = False
         SaveXSValue()
     End Sub

@@ -15,7 +15,7 @@ Public Class Frm_Event_835
         Common.WorkNum = 6
         Common.ComCmd.ReadEventLog = True
     End Sub
-    Private Sub Frm_Event_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_Event_835_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' These wrappers marshal the module's events onto this form's thread.
         AddHandler Mod_Event_835.ReadOverEvent, AddressOf UI_ReadLog
         AddHandler Mod_Event_835.Clear_Event, AddressOf UI_ClearDatagridView

@@ -203,11 +203,11 @@ Partial Public Class Frm_Power_835
         End Try
     End Sub
 
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Power_835_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
     End Sub
 
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Power_835_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComCmd.RMonitorConfig = True
         ComCmd.OnCommunicationSet = False
         Timer1.Enabled = True

@@ -3,10 +3,10 @@ Imports NorleNix.Common.ComCmd
 Imports NorleNix.SharedFun
 
 Public Class Frm_Power_835_2
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Power_835_2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
     End Sub
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Power_835_2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This is set on load and cleared in FormClosed. Keep the two in step.
         ComCmd.RMonitorConfig = True
         ComCmd.OnCommunicationSet = False

@@ -8,7 +8,7 @@ Partial Public Class Frm_WatchExtendOutput_835
     ''' remote monitoring back off and stops the timer, so no refresh ticks run after the window is
     ''' gone.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendOutput_835_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
     End Sub
@@ -17,7 +17,7 @@ Partial Public Class Frm_WatchExtendOutput_835
     ''' Bound to this form's Load event by the Handles clause. Monitoring is switched on before the
     ''' timer starts, so every tick runs with it set.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendOutput_835_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ComCmd.RMonitorConfig = True
         ComCmd.OnCommunicationSet = False
         Timer1.Enabled = True

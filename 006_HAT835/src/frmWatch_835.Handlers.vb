@@ -30,14 +30,14 @@ Partial Public Class frmWatch_835
     ''' <summary>
     ''' Clears the flag that Load sets, so RMonitorConfig is True only while this form is open.
     ''' </summary>
-    Private Sub frmWatch_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmWatch_835_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Common.ComCmd.RMonitorConfig = False
     End Sub
     ''' <summary>
     ''' Each load resets OnCommunicationSet to False and times to 0, so a reopened form starts from
     ''' the same state as a fresh one.
     ''' </summary>
-    Private Sub frmWatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWatch_835_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
         Common.ComCmd.RMonitorConfig = True
         Common.ComCmd.OnCommunicationSet = False

@@ -15,7 +15,7 @@ Public Class Frm_Event_835S
         Common.WorkNum = 6
         Common.ComCmd.ReadEventLog = True
     End Sub
-    Private Sub Frm_Event_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_Event_835S_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' These wrappers marshal the module's events onto this form's thread.
         AddHandler Mod_Event_835S.ReadOverEvent, AddressOf UI_ReadLog
         AddHandler Mod_Event_835S.Clear_Event, AddressOf UI_ClearDatagridView

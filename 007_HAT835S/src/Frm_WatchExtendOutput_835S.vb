@@ -7,12 +7,12 @@ Partial Public Class Frm_WatchExtendOutput_835S
     ''' Closing reverses what Load turned on, so monitoring and refresh stop together when this
     ''' window goes away.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendOutput_835S_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendOutput_835S_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The monitoring flag is set before the timer starts, so every tick, including the
         ' immediate one below, runs with monitoring already on.
         ComCmd.RMonitorConfig = True

@@ -368,7 +368,7 @@ Public Class Frm_Load_n
     ''' Runs only when the page is shown, not when it is hidden. It follows the same read/write rule
     ''' as EnabledChanged.
     ''' </summary>
-    Private Sub Frm_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    Private Sub Frm_Load_n_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Me.Visible = True Then
             If NorleNix.Common.ReadValueFlag = True Then ReadValue() Else WriteValue()
         End If

@@ -78,7 +78,7 @@ Partial Public Class Frm_Power_860
     Friend WithEvents Label47 As System.Windows.Forms.Label
     Friend WithEvents Label46 As System.Windows.Forms.Label
 
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_Power_860_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Live monitoring is turned off on close so it does not stay on after this screen is gone.
         ' This undoes the flag set in the Load handler.
         Common.ComCmd.RMonitorConfig = False
@@ -88,7 +88,7 @@ Partial Public Class Frm_Power_860
     ''' The order matters: set the monitoring flags, reset the counters, start the timer, refresh
     ''' once, then apply the language.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_Power_860_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Common.ComCmd.RMonitorConfig = True '允许显示数据
         ' The communication flag and counter are reset before the timer is enabled and ticked, so
         ' the first refresh starts from cleared values.

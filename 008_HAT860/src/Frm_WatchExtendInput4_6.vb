@@ -7,12 +7,12 @@ Partial Public Class Frm_WatchExtendInput4_6
     ''' Clears the monitoring flag and disables the timer so that no further ticks run once the
     ''' window is closed.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendInput4_6_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Frm_ModuleInfo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendInput4_6_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Both flags are set before the timer starts and before the direct tick call, so the very
         ' first tick already sees them.
         ComCmd.RMonitorConfigOnce = True

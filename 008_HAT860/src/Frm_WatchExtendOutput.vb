@@ -9,7 +9,7 @@ Partial Public Class Frm_WatchExtendOutput
     ''' <summary>
     ''' Runs once the form has closed, however it was closed.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendOutput_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
         ' Stops polling so no further ticks reach the closed form.
         Timer1.Enabled = False
@@ -17,7 +17,7 @@ Partial Public Class Frm_WatchExtendOutput
 #End Region
 
 #Region "Form Load"
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' These two flags are set before the timer starts so they are in place for the first tick.
         ComCmd.RMonitorConfigOnce = True
         ComCmd.OnCommunicationSet = False

@@ -158,7 +158,7 @@ Partial Public Class frmWatch860
     End Function
 
 #Region "Form事件--初始化窗体"
-    Private Sub frmWatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWatch860_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
         Common.ComCmd.RMonitorConfig = True
         Common.ComCmd.OnCommunicationSet = False
@@ -172,7 +172,7 @@ Partial Public Class frmWatch860
         CheckBox1.Focus()
     End Sub
 
-    Private Sub frmWatch_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmWatch860_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Common.ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
     End Sub

@@ -7,12 +7,12 @@ Partial Public Class Frm_WatchExtendInput1_3
     ''' Stops monitoring and polling when the window closes. Disabling the timer keeps Tick from
     ''' running again after close.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendInput1_3_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendInput1_3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Both flags are set before the timer starts, so the first tick already sees them.
         ComCmd.RMonitorConfigOnce = True
         ComCmd.OnCommunicationSet = False

@@ -5,14 +5,14 @@ Partial Public Class Frm_WatchExtendInput4_6
     ''' <summary>
     ''' The Handles clause, not the method name, binds this to this form's close.
     ''' </summary>
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendInput4_6_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
         ' Stops further refresh ticks once the window is closed.
         Timer1.Enabled = False
     End Sub
 
 
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendInput4_6_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' These flags are set before the timer starts and before the direct tick call, so the
         ' first refresh already sees them.
         ComCmd.RMonitorConfigOnce = True

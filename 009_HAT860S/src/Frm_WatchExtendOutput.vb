@@ -2,7 +2,7 @@ Imports NorleNix.Common
 Partial Class Frm_WatchExtendOutput
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendOutput_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Clears the monitor flag so that no configuration reading stays requested after the
         ' window closes.
         ComCmd.RMonitorConfig = False
@@ -10,7 +10,7 @@ Partial Class Frm_WatchExtendOutput
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendOutput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Asks for the single configuration read that opening this window triggers.
         ComCmd.RMonitorConfigOnce = True
         ComCmd.OnCommunicationSet = False

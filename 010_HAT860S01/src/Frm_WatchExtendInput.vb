@@ -1,12 +1,12 @@
 Imports NorleNix.Common
 Imports NorleNix
 Public Class Frm_WatchExtendInput
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendInput_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' The flag is cleared and the timer stopped on close, matching what Load turned on.
         ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
     End Sub
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_WatchExtendInput_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' Load sets this flag and FormClosed clears it, so the two must stay paired.
         ComCmd.RMonitorConfig = True
         ComCmd.OnCommunicationSet = False

@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Partial Public Class Frm_WatchExtendInput1_3
     Inherits System.Windows.Forms.Form
 
-    Private Sub Frm_ModuleInfo_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Frm_WatchExtendInput1_3_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Takes the controller link out of monitoring mode, so the window stops monitoring once it
         ' is closed.
         NorleNix.Common.ComCmd.RMonitorConfig = False
@@ -11,7 +11,7 @@ Partial Public Class Frm_WatchExtendInput1_3
         Timer1.Enabled = False
     End Sub
 
-    Private Sub Frm_ModuleInfo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Frm_WatchExtendInput1_3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Switches the controller link into monitoring mode before the timer starts, so every
         ' refresh runs while monitoring is on.
         NorleNix.Common.ComCmd.RMonitorConfig = True

@@ -173,12 +173,12 @@ Partial Public Class frmWatch880
     End Enum
 
 #Region "Form事件--初始化窗体"
-    Private Sub frmWatch_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmWatch880_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ComCmd.RMonitorConfig = False
         Timer1.Enabled = False
     End Sub
 
-    Private Sub frmWatch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmWatch880_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Timer1.Enabled = True
         ComCmd.RMonitorConfig = True
         ComCmd.OnCommunicationSet = False
