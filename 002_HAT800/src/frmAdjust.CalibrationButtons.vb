@@ -25,7 +25,7 @@ Partial Public Class frmAdjust
         ' 30% either way. Outside the band nothing is requested, and the technician only gets a
         ' message box.
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = &H232D
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UBC2系数
             ' An empty string clears the error icon that an earlier Set All may have left on this
             ' control.
             Err.SetError(NumericUpDown9, "")
@@ -48,7 +48,7 @@ Partial Public Class frmAdjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min((NumericUpDown21.Value * JZCSData(38)) / RealTimeData(11), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = &H234E
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UBC3系数
             Err.SetError(NumericUpDown21, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -67,7 +67,7 @@ Partial Public Class frmAdjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min((NumericUpDown8.Value * JZCSData(6)) / RealTimeData(22), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = &H232E
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UCA2系数
             Err.SetError(NumericUpDown8, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -86,7 +86,7 @@ Partial Public Class frmAdjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min((NumericUpDown20.Value * JZCSData(39)) / RealTimeData(12), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = &H234F
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UCA3系数
             Err.SetError(NumericUpDown20, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -184,7 +184,7 @@ Partial Public Class frmAdjust
         ' address goes here only after every slot of JZDataBuf holds a value. Slot k lines up with
         ' address &H232C + k, which is why the single buttons for &H232D and &H232E use the same
         ' inputs as slots 1 and 2.
-        ComCmd.WriteJZData = &H232C
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UAB2系数
     End Sub
     Private Sub Linguister()
         ' zh_CN and zh_TW get Chinese captions. Any other language falls back to English.
@@ -361,7 +361,7 @@ Partial Public Class frmAdjust
         JZDataBuf(6) = 1000
         JZDataBuf(7) = 1000
         JZDataBuf(8) = 1000
-        ComCmd.WriteJZData = &H232C
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UAB2系数
 
         ' Every factor is back at its default, so error marks left by an earlier Set All no longer
         ' apply.
@@ -386,7 +386,7 @@ Partial Public Class frmAdjust
         JZDataBuf(3) = 1000
         JZDataBuf(4) = 1000
         JZDataBuf(5) = 1000
-        ComCmd.WriteJZData = &H234D
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UAB3系数
         Err.Clear()
     End Sub
 
@@ -407,7 +407,7 @@ Partial Public Class frmAdjust
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
             ' Addresses &H2335 to &H2338 match slots 0 to 3 of the current Set All buffer, using
             ' the same inputs.
-            ComCmd.WriteJZData = &H2335
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.IA系数
             Err.SetError(NumericUpDown13, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -426,7 +426,7 @@ Partial Public Class frmAdjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(((NumericUpDown18.Value * 10 * JZCSData(14))) / RealTimeData(41), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = &H2336
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.IB系数
             Err.SetError(NumericUpDown18, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -445,7 +445,7 @@ Partial Public Class frmAdjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(((NumericUpDown17.Value * 10 * JZCSData(15))) / RealTimeData(42), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = &H2337
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.IC系数
             Err.SetError(NumericUpDown17, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -464,7 +464,7 @@ Partial Public Class frmAdjust
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(((NumericUpDown16.Value * 10 * JZCSData(16))) / RealTimeData(43), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = &H2338
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.IN系数
             Err.SetError(NumericUpDown16, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -485,7 +485,7 @@ Partial Public Class frmAdjust
         JZDataBuf(1) = 1000
         JZDataBuf(2) = 1000
         JZDataBuf(3) = 1000
-        ComCmd.WriteJZData = &H2335
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.IA系数
         Err.Clear()
     End Sub
 
@@ -552,7 +552,7 @@ Partial Public Class frmAdjust
                 JZDataBuf(3) = 65535
             End If
         End If
-        ComCmd.WriteJZData = &H2335
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.IA系数
     End Sub
 
     ''' <summary>
@@ -569,7 +569,7 @@ Partial Public Class frmAdjust
         ' reading 236 give 240 × 1000 ÷ 236 ≈ 1017.
         JZDataBuf(0) = Math.Min(((NumericUpDown14.Value * 10 * JZCSData(17))) / RealTimeData(80), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = &H2339
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.电池电压系数
             Err.SetError(NumericUpDown14, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -588,7 +588,7 @@ Partial Public Class frmAdjust
         ' Only one slot: the battery factor alone goes back to 1000 at &H2339.
         ReDim JZDataBuf(0)
         JZDataBuf(0) = 1000
-        ComCmd.WriteJZData = &H2339
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.电池电压系数
     End Sub
 
     ''' <summary>
@@ -605,7 +605,7 @@ Partial Public Class frmAdjust
         ' mark on NumericUpDown14 as it is.
         JZDataBuf(0) = Math.Min(((NumericUpDown14.Value * 10 * JZCSData(17))) / RealTimeData(80), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = &H2339
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.电池电压系数
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
         End If

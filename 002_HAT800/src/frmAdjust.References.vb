@@ -284,7 +284,7 @@ Partial Public Class frmAdjust
 
         ' The request is raised last, so the buffer is complete before it is flagged. Rejected
         ' slots are sent as 65535.
-        Common.ComCmd.WriteJZData = &H234D
+        Common.ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UAB3系数
 
     End Sub
 

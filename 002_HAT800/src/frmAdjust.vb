@@ -236,7 +236,7 @@ Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.Event
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
         ' The command code is 9000 plus the JZCSData index used in the calculation (9007 with
         ' JZCSData(7)); keep the two in step when adding or moving a channel.
-        ComCmd.WriteJZData = 9007
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UA1系数
         ' Clears a mark a batch write may have left on this field after refusing it.
         Err.SetError(NumericUpDown1, "")
     Else
@@ -260,7 +260,7 @@ Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.Event
     ReDim JZDataBuf(0)
     JZDataBuf(0) = Math.Min(NumericUpDown2.Value * JZCSData(8) / RealTimeData(4), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-        ComCmd.WriteJZData = 9008
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UB1系数
         Err.SetError(NumericUpDown2, "")
     Else
         MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -276,7 +276,7 @@ Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.Event
     ReDim JZDataBuf(0)
     JZDataBuf(0) = Math.Min(NumericUpDown3.Value * JZCSData(9) / RealTimeData(5), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-        ComCmd.WriteJZData = 9009
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UC1系数
         Err.SetError(NumericUpDown3, "")
     Else
         MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -300,7 +300,7 @@ Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.Event
     JZDataBuf(6) = 1000
     JZDataBuf(7) = 1000
     JZDataBuf(8) = 1000
-    ComCmd.WriteJZData = 9001
+    ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UAB1系数
     ' Removes every field mark left by an earlier batch write, since all values were just
     ' replaced.
     Err.Clear()
@@ -395,7 +395,7 @@ Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.Even
             JZDataBuf(2) = 65535
         End If
     End If
-    ComCmd.WriteJZData = 9001
+    ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UAB1系数
 End Sub
 
 Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -406,7 +406,7 @@ Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.Event
     ReDim JZDataBuf(0)
     JZDataBuf(0) = Math.Min(NumericUpDown4.Value * JZCSData(1) / RealTimeData(0), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-        ComCmd.WriteJZData = 9001
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UAB1系数
         Err.SetError(NumericUpDown4, "")
     Else
         MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -422,7 +422,7 @@ Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.Eve
     ReDim JZDataBuf(0)
     JZDataBuf(0) = Math.Min(NumericUpDown5.Value * JZCSData(2) / RealTimeData(1), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-        ComCmd.WriteJZData = 9002
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UBC1系数
         Err.SetError(NumericUpDown5, "")
     Else
         MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -437,7 +437,7 @@ Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.Eve
     ReDim JZDataBuf(0)
     JZDataBuf(0) = Math.Min(NumericUpDown6.Value * JZCSData(3) / RealTimeData(2), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-        ComCmd.WriteJZData = 9003
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UCA1系数
         Err.SetError(NumericUpDown6, "")
     Else
         MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -452,7 +452,7 @@ End Sub
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(NumericUpDown7.Value * JZCSData(10) / RealTimeData(23), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = 9010
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UA2系数
             Err.SetError(NumericUpDown7, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -467,7 +467,7 @@ End Sub
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(NumericUpDown19.Value * JZCSData(40) / RealTimeData(13), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = 9040
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UA3系数
             Err.SetError(NumericUpDown19, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -482,7 +482,7 @@ End Sub
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(NumericUpDown12.Value * JZCSData(11) / RealTimeData(24), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = 9011
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UB2系数
             Err.SetError(NumericUpDown12, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -497,7 +497,7 @@ End Sub
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(NumericUpDown24.Value * JZCSData(41) / RealTimeData(14), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = 9041
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UB3系数
             Err.SetError(NumericUpDown24, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -512,7 +512,7 @@ End Sub
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(NumericUpDown11.Value * JZCSData(12) / RealTimeData(25), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = 9012
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UC2系数
             Err.SetError(NumericUpDown11, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -526,7 +526,7 @@ End Sub
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(NumericUpDown23.Value * JZCSData(42) / RealTimeData(15), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = 9042
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UC3系数
             Err.SetError(NumericUpDown23, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -541,7 +541,7 @@ Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.Even
     ReDim JZDataBuf(0)
     JZDataBuf(0) = Math.Min(NumericUpDown10.Value * JZCSData(4) / RealTimeData(20), 65535)
     If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-        ComCmd.WriteJZData = 9004
+        ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UAB2系数
         Err.SetError(NumericUpDown10, "")
     Else
         MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
@@ -556,7 +556,7 @@ End Sub
         ReDim JZDataBuf(0)
         JZDataBuf(0) = Math.Min(NumericUpDown22.Value * JZCSData(37) / RealTimeData(10), 65535)
         If JZDataBuf(0) >= 700 And JZDataBuf(0) <= 1300 Then
-            ComCmd.WriteJZData = 9037
+            ComCmd.WriteJZData = Addr_CompanyJZ + CompanyJZ.UAB3系数
             Err.SetError(NumericUpDown22, "")
         Else
             MsgBox(Info(Parameter.info_Text.误差太大_不能写入), MsgBoxStyle.Information, Info(Parameter.info_Text.提示))
