@@ -106,9 +106,16 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub MonitorButton_SendsItsRemoteCommand()
+    Public Sub MonitorScreen_ShowsAlarmsAndSendsItsRemoteCommand()
         Main.TreeView1.SelectedNode = Node("模块监控")
         Dim watch = Assert.IsType(Of frmWatch_833)(Common.fr)
+        ' forced open: bit 2 of status word 504 is the warning, bit 10 of word 503 the fault
+        Peer.Registers(503) = 1 << 10
+        Peer.Registers(504) = 1 << 2
+        Assert.True(RunUntil(Function() watch.ListBox2.Items.Contains("强制分断故障") AndAlso watch.ListBox1.Items.Contains("强制分断警告")))
+        Common.Language = Common._Language.英文
+        Assert.True(RunUntil(Function() watch.ListBox1.Items.Contains("Forced Open Warn") AndAlso watch.ListBox2.Items.Contains("Forced Open Fault")))
+        Common.Language = Common._Language.简体中文
         ' the device's system type (word 2007) is 0, which shows the S2 generator buttons
         Assert.True(RunUntil(Function() watch.S2Start.Visible))
         watch.S2Start.PerformClick()
