@@ -5,6 +5,7 @@ Imports NorleNix
 ''' number shown comes from the label text, not the panel name: Panel7 shows 9.
 ''' </summary>
 Public Class Frm_Output
+    Private ReadValueFailed As Boolean = False
 
 
     Private Sub Frm_Output_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
@@ -18,7 +19,7 @@ Public Class Frm_Output
     End Sub
 
     Private Sub Frm_Output_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ' Writes back on close whatever Common.ReadValueFlag holds.
+        ' Writes back on close whatever Common.ReadValueFlag holds, unless the last ReadValue failed.
         WriteValue()
     End Sub
 
@@ -130,6 +131,7 @@ Public Class Frm_Output
     End Sub
 
     Private Sub ReadValue()
+        ReadValueFailed = False
         Try
             ' Each assignment throws if the stored value is outside -1 to Items.Count-1, and the
             ' catch then skips every later combo, so a bad value at ConfigList(0) leaves all
@@ -165,11 +167,13 @@ Public Class Frm_Output
             ComboBox24.SelectedIndex = (BigConfig_3200.ConfigList(23).IndataValue)
 
         Catch ex As Exception
+            ReadValueFailed = True
             MsgBox(Me.Text + " - ReadValue() Error!", MsgBoxStyle.Information, "提示")
         End Try
     End Sub
 
     Private Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Try
 
             ' An empty selection gives SelectedIndex -1, which CUShort rejects with an

@@ -7,6 +7,7 @@ Imports HAT861.ParaSet_861
 ''' consecutive ConfigList entries.
 ''' </summary>
 Public Class Frm_Output
+    Private ReadValueFailed As Boolean = False
 
     ''' <summary>
     ''' This fires both when the form is enabled and when it is disabled. ReadValueFlag alone
@@ -21,7 +22,7 @@ Public Class Frm_Output
     End Sub
 
     ''' <summary>
-    ''' Closing always saves, whatever ReadValueFlag says.
+    ''' Closing saves whatever ReadValueFlag says, unless the last ReadValue failed.
     ''' </summary>
     Private Sub Frm_Output_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         WriteValue()
@@ -168,6 +169,7 @@ Public Class Frm_Output
     ''' function at index 2n-1, so relay 13 uses ConfigList(24) and ConfigList(25).
     ''' </summary>
     Private Sub ReadValue()
+        ReadValueFailed = False
         Try
             ' An index outside a box's item list throws. That jumps to the Catch, so the remaining
             ' boxes keep their previous selection and only one message is shown.
@@ -202,16 +204,19 @@ Public Class Frm_Output
             ComboBox24.SelectedIndex = BigConfig_3200.ConfigList(23).IndataValue
             ComboBox26.SelectedIndex = BigConfig_3200.ConfigList(25).IndataValue
         Catch ex As Exception
-            ' Errors are only reported. ConfigList keeps whatever was written before the failure.
+            ' Errors are only reported, and WriteValue then writes nothing back until a ReadValue
+            ' succeeds, so boxes left with a stale or no selection never reach ConfigList.
+            ReadValueFailed = True
             MsgBox(Me.Text & " - ReadValue() Error!", vbOKOnly + vbInformation, "提示")
         End Try
     End Sub
 
     ''' <summary>
-    ''' Writes back in the same index layout as ReadValue. A box with nothing selected has
-    ''' SelectedIndex -1, and that -1 is stored as it is.
+    ''' Writes back in the same index layout as ReadValue. After a failed ReadValue nothing is
+    ''' written.
     ''' </summary>
     Private Sub WriteValue()
+        If ReadValueFailed Then Exit Sub
         Try
             BigConfig_3200.ConfigList(0).IndataValue = ComboBox1.SelectedIndex
             BigConfig_3200.ConfigList(2).IndataValue = ComboBox3.SelectedIndex

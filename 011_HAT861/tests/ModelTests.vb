@@ -60,7 +60,7 @@ Public Class ModelTests
     End Sub
 
     <Fact>
-    Public Sub CombinedOutputs_FailedReloadWritesNoStaleChoicesBack()
+    Public Sub OutputScreens_FailedReloadWritesNoStaleChoicesBack()
         Ui.Start()
         Common.ReadValueFlag = False
         For i = 26 To 37
@@ -78,6 +78,20 @@ Public Class ModelTests
         Assert.Equal(999US, Define_861.BigConfig_3200.ConfigList(29).IndataValue)
         Assert.Equal(1US, Define_861.BigConfig_3200.ConfigList(31).IndataValue)
         Define_861.BigConfig_3200.ConfigList(29).IndataValue = 0
+        ' the relay output screen the same way: entry 2 out of range, entry 4 newly 1
+        For i = 0 To 25
+            Define_861.BigConfig_3200.ConfigList(i).IndataValue = 0
+        Next
+        Dim o As New Frm_Output
+        o.Show()
+        Define_861.BigConfig_3200.ConfigList(2).IndataValue = 999
+        Define_861.BigConfig_3200.ConfigList(4).IndataValue = 1
+        read = GetType(Frm_Output).GetMethod("ReadValue", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Assert.Equal(1, Ui.WithMsgBoxes(Sub() read.Invoke(o, Nothing)))
+        o.Close()
+        Assert.Equal(999US, Define_861.BigConfig_3200.ConfigList(2).IndataValue)
+        Assert.Equal(1US, Define_861.BigConfig_3200.ConfigList(4).IndataValue)
+        Define_861.BigConfig_3200.ConfigList(2).IndataValue = 0
     End Sub
 
     <Fact>
