@@ -5,7 +5,7 @@ Imports NorleNix
 ''' <summary>
 ''' Test helper: a device peer on the USB link. socat joins two pseudo-terminals; the program's
 ''' USB_HID opens one, this peer the other, and answers each request frame from a register map
-''' (3/4 reads, 6 writes, 5 coil writes). Requests are kept for the test to inspect.
+''' (3/4 reads, 6 writes, 5 coil writes; 9/10 flash frames when Flash is set). Requests are kept for the test to inspect.
 ''' Test projects include this file by link.
 ''' </summary>
 Public Class LinkPeer
@@ -17,6 +17,8 @@ Public Class LinkPeer
     Public BadCrc As Boolean
     ''' <summary>When set, no reply is sent.</summary>
     Public Silent As Boolean
+    ''' <summary>When set, flash requests (9, 10) are answered with their 4-byte address, as the HAT835 PLC area answers.</summary>
+    Public Flash As Boolean
 
     Private ReadOnly Dir As String
     Private ReadOnly Socat As Process
@@ -84,6 +86,9 @@ Public Class LinkPeer
                 SyncLock Registers
                     Registers(addr) = CUShort(cnt)
                 End SyncLock
+                body.AddRange({req(2), req(3), req(4), req(5)})
+            Case 9, 10
+                If Not Flash Then Return Nothing
                 body.AddRange({req(2), req(3), req(4), req(5)})
             Case Else
                 Return Nothing

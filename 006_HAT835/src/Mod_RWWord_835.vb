@@ -692,9 +692,8 @@ SendAgain:
             For i As UInt16 = 0 To ReadWriteZiKuData.Length - 3
                 Calc_CRC(ReadWriteZiKuData(i))
             Next
-            ' Only function 9 replies are checked against the CRC. A function 10 reply is accepted
-            ' once it has been read.
-            If FunNum = &HA Then
+            ' Replies to both functions are compared against the CRC.
+            If FunNum = &HA And ReadWriteZiKuData(ReadWriteZiKuData.Length - 2) = CRCL And ReadWriteZiKuData(ReadWriteZiKuData.Length - 1) = CRCH Then
                 ReWriteOK = True
             Else
                 If ReadWriteZiKuData(ReadWriteZiKuData.Length - 2) = CRCL And ReadWriteZiKuData(ReadWriteZiKuData.Length - 1) = CRCH Then
@@ -937,6 +936,18 @@ REWRITE_REWRITE_:
                 End If
 
                 If FunNum = &H9 Or FunNum = &HA Then
+                    ' The reply echoes the address, the function and the 4-byte flash address, then
+                    ' the CRC; a missing or corrupt one is sent again, as for the other functions.
+                    CRCH = &HFF
+                    CRCL = &HFF
+                    For i = 0 To ComLeng - 3
+                        Calc_CRC(ComOrder(i))
+                    Next
+                    If ComOrder(ComLeng - 2) <> CRCL Or ComOrder(ComLeng - 1) <> CRCH Then
+                        AgainTimes = AgainTimes - 1
+                        If AgainTimes > 0 Then GoTo REWRITE_REWRITE_
+                        GoTo ErrExitReWriteOK
+                    End If
                 Else
                     ' InData grows to hold this chunk at offset DataWork, and earlier chunks are
                     ' kept.

@@ -43,7 +43,7 @@ Public Class LoopTests
 
     <Fact>
     Public Sub WriteConfig_WritesChangedWordsThenThePlcProgram()
-        Using peer As New LinkPeer
+        Using peer As New LinkPeer With {.Flash = True}
             For Each b In Ui.AllBlocks()
                 For Each c In b.ConfigList
                     peer.Registers(c.Address) = c.IndataValue
@@ -63,6 +63,10 @@ Public Class LoopTests
             Assert.Equal(Enumerable.Range(1, 16).Select(Function(x) CByte(x)).ToArray(), logic.Skip(7).Take(16).ToArray())
             Dim count = peer.Requests.Where(Function(r) r(1) = 10 AndAlso r(5) = 0).First()
             Assert.Equal({CByte(2), CByte(1), CByte(0)}, count.Skip(6).Take(3).ToArray())
+            ' a PLC step the controller does not answer fails the write
+            peer.Flash = False
+            Assert.False(WorkMain_835.WriteConfig())
+            Assert.True(Common.ComData_Err)
         End Using
     End Sub
 
@@ -143,11 +147,15 @@ Public Class LoopTests
     End Sub
 
     <Fact>
-    Public Sub FontWrite_FailsWhenTheControllerDoesNotAnswer()
+    Public Sub FontWrite_FailsWhenTheControllerDoesNotAnswerOrAnswersCorrupt()
         Using peer As New LinkPeer
             Assert.False(ReadWriteZiKu(0, 10, ZK.ChinesePoint_Addr, 2, "0102"))
             Assert.True(Common.ComData_Err)
             Assert.Equal(3, Ui.Frames(peer, 10).Count)
+            ' nor when its answers fail their CRC
+            peer.Flash = True
+            peer.BadCrc = True
+            Assert.False(ReadWriteZiKu(0, 10, ZK.ChinesePoint_Addr, 2, "0102"))
         End Using
     End Sub
 End Class
